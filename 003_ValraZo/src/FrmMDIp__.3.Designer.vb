@@ -1,0 +1,55 @@
+Partial Class FrmMDIpää
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents lblAlennus As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents cheLaskutuslisä As CheckBox
+    Friend WithEvents txtMäärä As TextBox
+    Friend WithEvents txtYksikkö As TextBox
+    Friend WithEvents txtAHinta As TextBox
+    Friend WithEvents txtAlennus As TextBox
+    Friend WithEvents txtSelite As TextBox
+    Friend WithEvents btnPoista As Button
+    Friend WithEvents btnMuokkaa As Button
+    Friend WithEvents btnLisääTallenna As Button
+    Friend WithEvents txtTyöRivitYhteensä As TextBox
+    Friend WithEvents btnMeneLaskutus As Button
+    Friend WithEvents btnMeneAsiakas As Button
+    Friend WithEvents btnTallennaLasku As Button
+    Friend WithEvents Button5 As Button
+    Friend WithEvents btnMeneErittely As Button
+    Friend WithEvents txtLaskunPäivä As TextBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents txtYhteensä As TextBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents txtLaskutuslisä As TextBox
+    Friend WithEvents txtEräpäivä As TextBox
+    Friend WithEvents CloseToolStripButton As ToolStripButton
+    Friend WithEvents txtTyöRivi As TextBox
+    Friend WithEvents VaraosavarastoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TietokannanVarmuuskopiointiToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents tabAuto As TabPage
+    Friend WithEvents tabOsaErittely As TabPage
+    Friend WithEvents ValraZoDataSet As ValraZoDataSet
+    Friend WithEvents txtHuom As TextBox
+    Friend WithEvents txtKm As TextBox
+    Friend WithEvents txtVuosimalli As TextBox
+    Friend WithEvents txtMalli As TextBox
+    Friend WithEvents txtMerkki As TextBox
+    Friend WithEvents txtRekisteritunnus As TextBox
+    Friend WithEvents btnUusiHa As Button
+    Friend WithEvents btnHaeHa As Button
+    Friend WithEvents txtHaAsiakasnumero As TextBox
+    Friend WithEvents txtHaNimi As TextBox
+    Friend WithEvents txtHaOsoite As TextBox
+    Friend WithEvents txtHaPostinumero As TextBox
+    Friend WithEvents txtHaPtp As TextBox
+    Friend WithEvents txtHaPuhelin As TextBox
+    Friend WithEvents txtHaGsm As TextBox
+    Friend WithEvents txtHaSähköposti As TextBox
+    Friend WithEvents txtHaYtunnus As TextBox
+End Class

@@ -1,0 +1,54 @@
+Partial Class FrmMDIpää
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtLisätiedot As System.Windows.Forms.TextBox
+    Friend WithEvents optMuu As System.Windows.Forms.RadioButton
+    Friend WithEvents optHa As System.Windows.Forms.RadioButton
+    Friend WithEvents optOm As System.Windows.Forms.RadioButton
+    Friend WithEvents optKoodi As System.Windows.Forms.RadioButton
+    Friend WithEvents optNimike As System.Windows.Forms.RadioButton
+    Friend WithEvents btnHaeOsa As System.Windows.Forms.Button
+    Friend WithEvents btnAutoTallenna As System.Windows.Forms.Button
+    Friend WithEvents RaportitToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents KuukausimyyntiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AsiakasraportitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TblMaksutavatBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents TblMaksutavatTableAdapter As ValraZo.ValraZoDataSetTableAdapters.tblMaksutavatTableAdapter
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents VarmuuskopionPalautusToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents btnMailPdf As System.Windows.Forms.Button
+    Friend WithEvents ReportViewer1 As Microsoft.Reporting.WinForms.ReportViewer
+    Friend WithEvents tblAsiakkaatBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents tblLaskutBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents tblYritysBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents tblTyöerittelyBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents tblAutotBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents tblOsaerittelyBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents tblAsiakkaatTableAdapter As ValraZo.ValraZoDataSetTableAdapters.tblAsiakkaatTableAdapter
+    Friend WithEvents tblLaskutTableAdapter As ValraZo.ValraZoDataSetTableAdapters.tblLaskutTableAdapter
+    Friend WithEvents tblYritysTableAdapter As ValraZo.ValraZoDataSetTableAdapters.tblYritysTableAdapter
+    Friend WithEvents tblTyöerittelyTableAdapter As ValraZo.ValraZoDataSetTableAdapters.tblTyöerittelyTableAdapter
+    Friend WithEvents tblAutotTableAdapter As ValraZo.ValraZoDataSetTableAdapters.tblAutotTableAdapter
+    Friend WithEvents tblOsaerittelyTableAdapter As ValraZo.ValraZoDataSetTableAdapters.tblOsaerittelyTableAdapter
+    Friend WithEvents cheTyöAlv As System.Windows.Forms.CheckBox
+    Friend WithEvents cheOsaAlv As System.Windows.Forms.CheckBox
+    Friend WithEvents txtTyöYhteensäALV As System.Windows.Forms.TextBox
+    Friend WithEvents txtOsaYhteensäAlv As System.Windows.Forms.TextBox
+    Friend WithEvents txtTyöAlv As System.Windows.Forms.TextBox
+    Friend WithEvents txtOsaAlv As System.Windows.Forms.TextBox
+    Friend WithEvents txtVarastoRivi As System.Windows.Forms.TextBox
+    Friend WithEvents KoipiTiedotVanhastaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AsiakasrekisteriToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VaraosavarastoToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AsentajatToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AutotToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TarkistaPäivityksetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VieTiedotCSVToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnMuutaTallennaOM As System.Windows.Forms.Button
+    Friend WithEvents btnMuutaTallennaMA As System.Windows.Forms.Button
+    Friend WithEvents btnMuutaTallennaHA As System.Windows.Forms.Button
+    Friend WithEvents AjoneuvorekisteriToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tblLaskunbAsiakkaatBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents tblLaskunAutotBindingSource As System.Windows.Forms.BindingSource
+End Class

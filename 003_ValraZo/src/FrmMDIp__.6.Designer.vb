@@ -1,0 +1,52 @@
+Partial Class FrmMDIpää
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tblLaskunbAsiakkaatTableAdapter As ValraZoDataSetTableAdapters.tblLaskunbAsiakkaatTableAdapter
+    Friend WithEvents tblLaskunAutotTableAdapter As ValraZoDataSetTableAdapters.tblLaskunAutotTableAdapter
+    Friend WithEvents btnHaeVanhasta As Button
+    Friend WithEvents AjanvarausToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents btnTulostaLisatiedot As Button
+    Friend WithEvents btnAlas As Button
+    Friend WithEvents btnYlös As Button
+    Friend WithEvents TuoVaraosahinnastoToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Label4 As Label
+    Friend WithEvents txtVerotonMyynti As TextBox
+    Friend WithEvents txtOsienALVyht As TextBox
+    Friend WithEvents cboOsanALV As ComboBox
+    Friend WithEvents txtViivakoodi As TextBox
+    Friend WithEvents VaraosahinnastotToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PalautaEdellinenOhjelmaversioToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents optTyöKoodi As RadioButton
+    Friend WithEvents optTyöNimike As RadioButton
+    Friend WithEvents btnHaeTyö As Button
+    Friend WithEvents OmatTyötToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Label7 As Label
+    Friend WithEvents txtLaskunAlvPro As TextBox
+    Friend WithEvents LaskeALVtUudelleenToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AsennaBetaversioToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents EtäyhteydenValmisteluToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents AsetuksetToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents DataGridViewTextBoxColumn1 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As DataGridViewTextBoxColumn
+    Friend WithEvents YhteensäALV As DataGridViewTextBoxColumn
+    Friend WithEvents ALV As DataGridViewTextBoxColumn
+    Friend WithEvents AlvPro As DataGridViewTextBoxColumn
+    Friend WithEvents LisääAsiakkaalleRekkariToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents RekisteriselosteToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents txtOmaTyöRivi As TextBox
+    Friend WithEvents cheViivakoodi As CheckBox
+    Friend WithEvents MyydytVaraosatToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents cheViivakoodi2 As CheckBox
+    Friend WithEvents PalautaPoistetutVaraosarivitToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents qryLaskuntiedotRaportilleBindingSource As BindingSource
+    Friend WithEvents qryLaskuntiedotRaportilleTableAdapter As ValraZoDataSetTableAdapters.qryLaskuntiedotRaportilleTableAdapter
+    Friend WithEvents cheLuoXml As CheckBox
+    Friend WithEvents AsiakkaanHistoriaToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TietosuojaTulosteToolStripMenuItem As ToolStripMenuItem
+End Class

@@ -1,0 +1,82 @@
+Imports System.ServiceProcess
+Imports System.IO
+Imports System.Environment
+Imports System.Xml
+
+Public NotInheritable Class SplashScreen1
+    Private Sub SplashScreen1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+        Dim dataDirectory As String = GetFolderPath(SpecialFolder.ApplicationData) & "\" & My.Application.Info.CompanyName & "\" & My.Application.Info.AssemblyName
+        Dim Polkunimi As String = GetFolderPath(SpecialFolder.LocalApplicationData)
+
+        ' Set the text of the version information
+        Dim doc As New XmlDocument
+        If My.Application.Info.Title <> "" Then
+            ApplicationTitle.Text = My.Application.Info.Title
+        Else
+            ApplicationTitle.Text = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
+        End If
+        ' Reads the version attribute from the second child node of the executable's .manifest
+        ' file. This runs before On Error, so a missing or differently shaped manifest makes Load
+        ' throw.
+        doc.Load(Application.ExecutablePath & ".manifest")
+        Version.Text = doc.ChildNodes.Item(1).ChildNodes.Item(0).Attributes.GetNamedItem("version").Value
+        Copyright.Text = "Copyright © 2014-" & Date.Now.Year.ToString & " IT-Apu Norrivex"
+
+        ' From here on every error is ignored, so a failed delete or service start never stops the
+        ' splash.
+        On Error Resume Next
+
+        ' The EkaKerta.txt marker makes the database folder delete happen once, because the marker
+        ' is removed right after.
+        If My.Computer.FileSystem.FileExists(dataDirectory & "\EkaKerta.txt") Then
+            'Poistetaan kopioitu tietokanta
+            Directory.Delete(Polkunimi & "\Microsoft\Microsoft SQL Server Data\KORJAAMOSQL", True)
+            My.Computer.FileSystem.DeleteFile(dataDirectory & "\EkaKerta.txt")
+        End If
+
+        StartService()
+
+    End Sub
+
+    ''' <summary>
+    ''' Acts only when the service is Stopped. It runs "net stop" and then "net start" elevated
+    ''' through "runas", which raises a consent prompt. Neither process is waited for before
+    ''' sc.Start, and errors are ignored.
+    ''' </summary>
+    Private Sub StartService()
+
+        'SQL-palvelimen käynnistäminen
+        Dim sc As ServiceController
+        sc = New ServiceController("SQL Server (KORJAAMOSQL)")
+
+        Dim psi As New System.Diagnostics.ProcessStartInfo
+        Dim psi2 As New System.Diagnostics.ProcessStartInfo
+
+        psi.Verb = "runas"
+        psi.FileName = "cmd.exe"
+        psi.Arguments = "/c net stop MSSQL$KORJAAMOSQL"
+        psi2.Verb = "runas"
+        psi2.FileName = "cmd.exe"
+        psi2.Arguments = "/c net start MSSQL$KORJAAMOSQL"
+
+        If sc.Status = ServiceControllerStatus.Stopped Then
+            'Start the service if the current status is stopped.
+            Try
+                If sc.Status = ServiceControllerStatus.Paused Then
+                    'Continue a service after it is paused.
+                    sc.Continue()
+                Else
+                    System.Diagnostics.Process.Start(psi)
+                    System.Diagnostics.Process.Start(psi2)
+                    'Start a service immediately. 
+                    sc.Start()
+                End If
+            Catch ex As Exception
+
+            End Try
+        End If
+
+    End Sub
+
+End Class

@@ -1,0 +1,22 @@
+Public Class frmTietosuojaTuloste
+
+    Private Sub frmTietosuojaTuloste_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' A row chosen elsewhere pre-fills the box and runs the lookup.
+        If AsiakasRivi <> "" Then
+            txtAsNro.Text = AsiakasRivi
+            btnNaytaTiedot_Click(sender, e)
+        End If
+
+        Me.Left = FrmMDIpää.Left + 40
+        Me.Top = FrmMDIpää.Top + 60
+
+        Me.ReportViewer2.RefreshReport()
+    End Sub
+
+    Private Sub btnNaytaTiedot_Click(sender As Object, e As EventArgs) Handles btnNaytaTiedot.Click
+        ' CLng throws on empty or non-numeric text.
+        Me.qryTietosuojaTableAdapter.Fill(Me.ValraZoDataSet.qryTietosuoja, CLng(txtAsNro.Text))
+
+        Me.ReportViewer2.RefreshReport()
+    End Sub
+End Class
