@@ -260,7 +260,7 @@ Partial Public Class FrmMDIpää
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' The setting is multiplied by 3600, so a setting of 2 gives a limit of 7200. A setting
         ' that is not numeric makes CInt throw inside the tick.
-        If it.m > (CInt(My.Settings("IdleTime")) * 3600) Then
+        If it.IdleSeconds > (CInt(My.Settings("IdleTime")) * 3600) Then
             ' The timer is stopped first so no further tick starts another save while this one
             ' saves and exits.
             Timer1.Enabled = False
@@ -358,7 +358,7 @@ Partial Public Class FrmMDIpää
             LaskuRivi = 0
 
             Rekisteritunnus = ""
-            Rivi = 0
+            Auto.Rivi = 0
 
             ' The basic data is reloaded before the VAT fields below are reset from Perus.ALVpro.
             Tietokanta.HaePerustiedot()

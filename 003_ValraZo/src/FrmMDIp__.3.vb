@@ -43,7 +43,7 @@ Partial Public Class FrmMDIpää
                 ' >>  Default tilanne! <<
                 ' Lasketaan ALV-maksu työyhteensä sarakkeesta: 
                 ' ALV-maksu = Työyht - työyht*100/(100 + ALVprosentti)
-                Dim Lkm As Double = (Convert.ToDouble(txtTyöRivitYhteensä.Text) - CDbl(txtTyöRivitYhteensä.Text) * 100 / (100 + AlvPro) + Convert.ToDouble(txtOsienALVyht.Text))
+                Dim Lkm As Double = (Convert.ToDouble(txtTyöRivitYhteensä.Text) - CDbl(txtTyöRivitYhteensä.Text) * 100 / (100 + Lasku.AlvPro) + Convert.ToDouble(txtOsienALVyht.Text))
                 txtALV.Text = Lkm.ToString("N")
                 ALVnolla = False
             End If
@@ -79,7 +79,7 @@ Partial Public Class FrmMDIpää
                 txtSelite.Select()
                 ' The row count is captured when add mode opens. LaskeTyörivi numbers the new row
                 ' as this value + 1.
-                Rivejä = TyöerittelyDataGridView.RowCount
+                Työ.Rivejä = TyöerittelyDataGridView.RowCount
                 txtTyöRivi.Text = TyöerittelyDataGridView.RowCount.ToString
                 txtOmaTyöRivi.Text = "-1"
                 txtSelite.Text = ""
@@ -128,13 +128,13 @@ Partial Public Class FrmMDIpää
         If cheTyöAlv.Checked Then
             ' With cheTyöAlv checked, the VAT-free amount is derived from the total. Example at 24
             ' %: 124,00 / 1,24 = 100,00. The VAT field is then 0,00.
-            txtTyöYhteensäALV.Text = Math.Round(Convert.ToDecimal(txtYhteensä.Text) / (1 + AlvPro / 100), 2).ToString("0.00")
+            txtTyöYhteensäALV.Text = Math.Round(Convert.ToDecimal(txtYhteensä.Text) / (1 + Lasku.AlvPro / 100), 2).ToString("0.00")
             txtTyöAlv.Text = "0,00"
         Else
             txtTyöYhteensäALV.Text = txtYhteensä.Text
             ' Otherwise the VAT included in the total is split out. Example at 24 %: 124,00 −
             ' 124,00/1,24 = 24,00.
-            txtTyöAlv.Text = Math.Round(Convert.ToDecimal(txtYhteensä.Text) - (Convert.ToDecimal(txtYhteensä.Text) / (1 + (AlvPro / 100))), 2).ToString("0.00")
+            txtTyöAlv.Text = Math.Round(Convert.ToDecimal(txtYhteensä.Text) - (Convert.ToDecimal(txtYhteensä.Text) / (1 + (Lasku.AlvPro / 100))), 2).ToString("0.00")
         End If
 
         ' Lisätään Laskun tiedot erittelyyn
@@ -142,7 +142,7 @@ Partial Public Class FrmMDIpää
         If LaskuRivi = 0 Then Tietokanta.LisääLasku()
         ' Jos rivi on tyhjä niin lisätään uusi rivi erittelytauluun
         If txtTyöRivi.Text = "" Then
-            Tietokanta.LisääTyörivi(Rivejä + 1)
+            Tietokanta.LisääTyörivi(Työ.Rivejä + 1)
         Else
             Tietokanta.PäivitäTyörivi(txtTyöRivi.Text)
         End If
@@ -297,7 +297,7 @@ Partial Public Class FrmMDIpää
         Try
             ' Tarkistetaan onko Y-tunnuksen muoto oikein
             If Trim(txtYtunnus.Text) & "" <> "" Then
-                If Not Tarkista(txtYtunnus.Text) Then
+                If Not Ytunnus.Tarkista(txtYtunnus.Text) Then
                     MessageBox.Show("Y-tunnus on virheellinen")
                     txtYtunnus.Select()
                     Exit Sub

@@ -160,7 +160,7 @@ Partial Public Class FrmMDIpää
                 txtOsaYksikkö.Text = "kpl"
                 txtOsaHinta.Text = "0"
                 txtOsaAle.Text = "0"
-                cboOsanALV.Text = AlvPro.ToString
+                cboOsanALV.Text = Lasku.AlvPro.ToString
                 ' An empty row number is what makes LaskeOsarivi insert a new row rather than
                 ' update one.
                 txtOsaRivi.Text = ""
@@ -235,7 +235,7 @@ Partial Public Class FrmMDIpää
                     txtOsaYksikkö.Text = "kpl"
                     txtOsaHinta.Text = "0"
                     txtOsaAle.Text = "0"
-                    cboOsanALV.Text = AlvPro.ToString
+                    cboOsanALV.Text = Lasku.AlvPro.ToString
                     ' The row number is cleared again so the next scanned part is inserted as a
                     ' new row.
                     txtOsaRivi.Text = ""
@@ -286,7 +286,7 @@ Partial Public Class FrmMDIpää
             ' For example, 124.00 with AlvPro 24 gives 100.00, and the row VAT is shown as 0,00.
             If cheOsaAlv.Checked Then
                 'Jos on valittu ALV 0% osille
-                txtOsaYhteensäAlv.Text = Math.Round(Convert.ToDecimal(txtOsaYhteensä.Text) / (1 + AlvPro / 100), 2).ToString("0.00")
+                txtOsaYhteensäAlv.Text = Math.Round(Convert.ToDecimal(txtOsaYhteensä.Text) / (1 + Lasku.AlvPro / 100), 2).ToString("0.00")
                 txtOsaAlv.Text = "0,00"
             Else
                 txtOsaYhteensäAlv.Text = txtOsaYhteensä.Text
@@ -354,7 +354,7 @@ Partial Public Class FrmMDIpää
 
             ' Rows saved without a VAT rate fall back to the default rate.
             If cboOsanALV.Text = "" Then
-                cboOsanALV.Text = AlvPro.ToString
+                cboOsanALV.Text = Lasku.AlvPro.ToString
             End If
 
         Catch ex As Exception
@@ -448,7 +448,7 @@ Partial Public Class FrmMDIpää
             Else
                 ' Work rows are treated as VAT-inclusive at AlvPro. For example, work 124.00 at 24
                 ' % gives 124.00 - 12400 / 124 = 24.00, and the parts VAT total is added to that.
-                txtALV.Text = Convert.ToString(Format((Convert.ToDouble(txtTyöRivitYhteensä.Text) - (CDbl(txtTyöRivitYhteensä.Text) * 100 / (100 + AlvPro)) + Convert.ToDouble(txtOsienALVyht.Text)), "0.00"))
+                txtALV.Text = Convert.ToString(Format((Convert.ToDouble(txtTyöRivitYhteensä.Text) - (CDbl(txtTyöRivitYhteensä.Text) * 100 / (100 + Lasku.AlvPro)) + Convert.ToDouble(txtOsienALVyht.Text)), "0.00"))
             End If
 
         Catch ex As Exception
@@ -620,7 +620,7 @@ Partial Public Class FrmMDIpää
                 If cheALV0.Checked = True Then
                     txtALV.Text = "0.00"
                 Else
-                    txtALV.Text = Convert.ToString(Format((Convert.ToDouble(txtTyöRivitYhteensä.Text) - (CDbl(txtTyöRivitYhteensä.Text) * 100 / (100 + AlvPro)) + Convert.ToDouble(txtOsienALVyht.Text)), "0.00"))
+                    txtALV.Text = Convert.ToString(Format((Convert.ToDouble(txtTyöRivitYhteensä.Text) - (CDbl(txtTyöRivitYhteensä.Text) * 100 / (100 + Lasku.AlvPro)) + Convert.ToDouble(txtOsienALVyht.Text)), "0.00"))
                 End If
 
             End If
@@ -684,9 +684,9 @@ Partial Public Class FrmMDIpää
         Try
             ' An empty registration resets Rivi to 0 and saves nothing.
             If txtRekisteritunnus.Text = "" Then
-                Rivi = 0
+                Auto.Rivi = 0
                 Rekisteritunnus = txtRekisteritunnus.Text
-            ElseIf Uusi Then
+            ElseIf Auto.Uusi Then
                 LisääAuto()
             Else
                 TallennaAuto(Rekisteritunnus)

@@ -183,7 +183,7 @@ Partial Module Tietokanta
                             ' Discount and VAT are reset for every part so values from the
                             ' previous row are not carried over.
                             .txtOsaAle.Text = "0"
-                            .cboOsanALV.Text = AlvPro.ToString
+                            .cboOsanALV.Text = Lasku.AlvPro.ToString
                             .txtVarastoRivi.Text = Convert.ToString(drTyöOsa.Item("Rivi"))
                             ' txtOsaRivi is always blank when LaskeOsarivi runs for a row added
                             ' here.

@@ -39,8 +39,8 @@ Partial Module Tietokanta
                     & "AleProsentti, Rivi, YhteensäALV, ALV) VALUES (" & LaskuRivi & ", 'Laskutuslisä', 1, 'kpl', " _
                     & Replace(Laskutuslisä.ToString(), ",", ".") & ", " _
                     & Replace(Laskutuslisä.ToString(), ",", ".") & ", 0, " & intRivi & ", " _
-                    & Replace(Math.Round(Laskutuslisä / (1 + AlvPro / 100), 2).ToString(), ",", ".") & ", " _
-                    & Replace(Math.Round(Laskutuslisä - Laskutuslisä / (1 + AlvPro / 100), 2).ToString(), ",", ".") & ")"
+                    & Replace(Math.Round(Laskutuslisä / (1 + Lasku.AlvPro / 100), 2).ToString(), ",", ".") & ", " _
+                    & Replace(Math.Round(Laskutuslisä - Laskutuslisä / (1 + Lasku.AlvPro / 100), 2).ToString(), ",", ".") & ")"
 
                 Else
                     ' Without VAT, YhteensäALV holds the whole surcharge, and ALV is computed the
@@ -50,7 +50,7 @@ Partial Module Tietokanta
                     & Replace(Laskutuslisä.ToString(), ",", ".") & ", " _
                     & Replace(Laskutuslisä.ToString(), ",", ".") & ", 0, " & intRivi & ", " _
                     & Replace(Laskutuslisä.ToString(), ",", ".") & ", " _
-                    & Replace(Math.Round(Laskutuslisä - Laskutuslisä / (1 + AlvPro / 100), 2).ToString(), ",", ".") & ")"
+                    & Replace(Math.Round(Laskutuslisä - Laskutuslisä / (1 + Lasku.AlvPro / 100), 2).ToString(), ",", ".") & ")"
 
                 End If
 
@@ -114,16 +114,16 @@ Partial Module Tietokanta
                         & "AleProsentti, Rivi, YhteensäALV, ALV, AlvPro) VALUES (" & LaskuRivi & ", 'Pientarvikelisä', 1, 'kpl', " _
                         & Replace(Pientarvike.ToString(), ",", ".") & ", " _
                         & Replace(Pientarvike.ToString(), ",", ".") & ", 0, " & intRivi & ", " _
-                        & Replace(Math.Round(Pientarvike / (1 + AlvPro / 100), 2).ToString(), ",", ".") & ", " _
-                        & Replace(Math.Round(Pientarvike - Pientarvike / (1 + AlvPro / 100), 2).ToString(), ",", ".") & ", 0)"
+                        & Replace(Math.Round(Pientarvike / (1 + Lasku.AlvPro / 100), 2).ToString(), ",", ".") & ", " _
+                        & Replace(Math.Round(Pientarvike - Pientarvike / (1 + Lasku.AlvPro / 100), 2).ToString(), ",", ".") & ", 0)"
                 Else
                     sqltext = "INSERT INTO tblOsaerittely (Laskurivi, Kuvaus, Määrä, Yksikkö, Veloitus, Yhteensä, " _
                     & "AleProsentti, Rivi, YhteensäALV, ALV, AlvPro) VALUES (" & LaskuRivi & ", 'Pientarvikelisä', 1, 'kpl', " _
                     & Replace(Pientarvike.ToString(), ",", ".") & ", " _
                     & Replace(Pientarvike.ToString(), ",", ".") & ", 0, " & intRivi & ", " _
                     & Replace(Pientarvike.ToString(), ",", ".") & ", " _
-                    & Replace(Math.Round(Pientarvike - Pientarvike / (1 + AlvPro / 100), 2).ToString(), ",", ".") & ", " _
-                    & Replace(Math.Round(AlvPro, 2).ToString(), ",", ".") & ")"
+                    & Replace(Math.Round(Pientarvike - Pientarvike / (1 + Lasku.AlvPro / 100), 2).ToString(), ",", ".") & ", " _
+                    & Replace(Math.Round(Lasku.AlvPro, 2).ToString(), ",", ".") & ")"
                 End If
 
             End If
@@ -471,7 +471,7 @@ Partial Module Tietokanta
     Public Sub MuutaOsaALV(ByVal strRivi As String, ByVal Nolla As Boolean)
         Dim con As New SqlConnection
         Dim sqltext As String = ""
-        Dim LaskutusALV = AlvPro / 100
+        Dim LaskutusALV = Lasku.AlvPro / 100
         Try
             If Nolla Then
                 ' LaskutusALV is the rate as a fraction, e.g. 0.24. Its comma is swapped because
@@ -481,7 +481,7 @@ Partial Module Tietokanta
                 & " WHERE        (LaskuRivi = @LaskuRivi)"
             Else
                 sqltext = "UPDATE tblOsaerittely " _
-                   & "SET YhteensäALV = Yhteensä , ALV = Yhteensä - Yhteensä*100/(100+" & Replace(AlvPro.ToString(), ",", ".") & ")" _
+                   & "SET YhteensäALV = Yhteensä , ALV = Yhteensä - Yhteensä*100/(100+" & Replace(Lasku.AlvPro.ToString(), ",", ".") & ")" _
                    & " WHERE        (LaskuRivi = @LaskuRivi)"
             End If
 

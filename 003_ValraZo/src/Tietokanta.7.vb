@@ -302,7 +302,7 @@ Partial Module Tietokanta
                 Tuntiveloitus = System.Convert.ToDouble(TestValidDouble(myReader.Item("Tuntiveloitus").ToString(), 10.0))
                 Laskutuslisä = System.Convert.ToDouble(TestValidDouble(myReader.Item("Laskutuslisä").ToString(), 0.0))
                 Maksuehto = System.Convert.ToInt32(TestValidInt32(myReader.Item("Maksuehto").ToString(), 14))
-                ALVpro = System.Convert.ToDouble(TestValidDouble(myReader.Item("ALVpros").ToString(), 24.0))
+                Perus.ALVpro = System.Convert.ToDouble(TestValidDouble(myReader.Item("ALVpros").ToString(), 24.0))
                 Pientarvike = System.Convert.ToDouble(TestValidDouble(myReader.Item("Pientarvike").ToString(), 0.0))
                 SMTP = myReader.Item("SMTP").ToString()
                 Yritys = If(myReader.Item("Tunnus").ToString(), "")
@@ -349,7 +349,7 @@ Partial Module Tietokanta
             QuriiriAPI = My.Settings.QuriiriAPI
 
             ' The VAT rate shows as its plain number, so 24.0 gives "24".
-            FrmMDIpää.cboOsanALV.Text = ALVpro.ToString
+            FrmMDIpää.cboOsanALV.Text = Perus.ALVpro.ToString
 
         Catch ex As Exception
             clsTopMostMessageBox.Show("Virhe_HaePerustiedot", ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Warning)

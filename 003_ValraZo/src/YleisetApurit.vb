@@ -43,7 +43,7 @@ Module YleisetApurit
             ' "151225".
             strViivakoodi &= Year(DateTime.ParseExact(strEräpäivä, "dd.MM.yyyy", CultureInfo.InvariantCulture)).ToString.Substring(2, 2) 'Eräpäivän vuosiluvun kaksi viimeistä numeroa
             strViivakoodi &= Month(DateTime.ParseExact(strEräpäivä, "dd.MM.yyyy", CultureInfo.InvariantCulture)).ToString("0#")  'Kuukauden numero aina kahden merkin mittaisena (01.01.2015 -> "01", 25.12.2015 -> "12")
-            strViivakoodi &= Day(DateTime.ParseExact(strEräpäivä, "dd.MM.yyyy", CultureInfo.InvariantCulture)).ToString("0#") 'Päivämäärä aina kahden merkin mittaisena (01.01.2015 -> "01", 25.12.2015 -> "25")
+            strViivakoodi &= DateAndTime.Day(DateTime.ParseExact(strEräpäivä, "dd.MM.yyyy", CultureInfo.InvariantCulture)).ToString("0#") 'Päivämäärä aina kahden merkin mittaisena (01.01.2015 -> "01", 25.12.2015 -> "25")
 
             strMuodostettava = strViivakoodi
 

@@ -47,7 +47,7 @@ Public Class frmMailCSV
             vie.Port = CInt(Portti)
 
             ' Määritellään salataanko vai ei
-            If Salaus = "SSL salattu" Then
+            If Perus.Salaus = "SSL salattu" Then
                 ' Credentials and SSL are used only when the setting is exactly "SSL salattu". Any
                 ' other value sends without login on the same port.
                 vie.Host = SMTP

@@ -29,7 +29,7 @@ Public Class frmSMS
 
                     ' Credentials and SSL are set only for this exact setting text; otherwise the
                     ' mail goes without credentials or SSL.
-                    If Salaus = "SSL salattu" Then
+                    If Perus.Salaus = "SSL salattu" Then
                         MyClient.Host = SMTP
                         MyClient.Credentials = New System.Net.NetworkCredential(MailTunnus, Salasana)
                         MyClient.EnableSsl = True

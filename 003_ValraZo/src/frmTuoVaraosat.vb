@@ -145,10 +145,10 @@ Public Class frmTuoVaraosat
                     If IsNumeric(strHinta) = True Then
                         ' VAT is added only to numeric text. Anything else is stored as it was
                         ' read. CDbl and CStr follow the current culture's decimal separator.
-                        strHinta = CStr(CDbl(strHinta) * (1 + (ALVpro / 100)))
+                        strHinta = CStr(CDbl(strHinta) * (1 + (Perus.ALVpro / 100)))
                     End If
                     If IsNumeric(strNetto) = True Then
-                        strNetto = CStr(CDbl(strNetto) * (1 + (ALVpro / 100)))
+                        strNetto = CStr(CDbl(strNetto) * (1 + (Perus.ALVpro / 100)))
                     End If
                 End If
 
@@ -258,8 +258,8 @@ Public Class frmTuoVaraosat
                         ' The CDbl conversion is outside the Try, so one non-numeric price ends
                         ' the whole import. The fixed-width readers instead store such values
                         ' unchanged. With ALVpro 24, a price of 100 is stored as 124.
-                        strHinta = ((CDbl(currentRow(4)) * (100 + ALVpro)) / 100).ToString
-                        strNetto = ((CDbl(currentRow(5)) * (100 + ALVpro)) / 100).ToString
+                        strHinta = ((CDbl(currentRow(4)) * (100 + Perus.ALVpro)) / 100).ToString
+                        strNetto = ((CDbl(currentRow(5)) * (100 + Perus.ALVpro)) / 100).ToString
                     Else
                         strHinta = CDbl(currentRow(4)).ToString
                         strNetto = CDbl(currentRow(5)).ToString
@@ -358,7 +358,7 @@ Public Class frmTuoVaraosat
 
                     If blnLisääALV = True Then
                         ' Nissens supplies only one price, so Netto is left out of the insert.
-                        strHinta = ((CDbl(currentRow(2)) * (100 + ALVpro)) / 100).ToString
+                        strHinta = ((CDbl(currentRow(2)) * (100 + Perus.ALVpro)) / 100).ToString
                     Else
                         strHinta = CDbl(currentRow(2)).ToString
                     End If
@@ -464,8 +464,8 @@ Public Class frmTuoVaraosat
                     If blnLisääALV = True Then
                         ' Specma prices are rounded to cents after VAT. With ALVpro 24, a price of
                         ' 10.05 gives 12.462, which is stored as 12.46.
-                        strHinta = Math.Round(((CDbl(strHinta) * (100 + ALVpro)) / 100), 2).ToString
-                        strNetto = Math.Round(((CDbl(strNetto) * (100 + ALVpro)) / 100), 2).ToString
+                        strHinta = Math.Round(((CDbl(strHinta) * (100 + Perus.ALVpro)) / 100), 2).ToString
+                        strNetto = Math.Round(((CDbl(strNetto) * (100 + Perus.ALVpro)) / 100), 2).ToString
                     Else
                         strHinta = CDbl(strHinta).ToString
                         strNetto = CDbl(strNetto).ToString
@@ -566,7 +566,7 @@ Public Class frmTuoVaraosat
 
                 If blnLisääALV = True Then
                     If IsNumeric(strHinta) = True Then
-                        strHinta = CStr(CDbl(strHinta) * (1 + (ALVpro / 100)))
+                        strHinta = CStr(CDbl(strHinta) * (1 + (Perus.ALVpro / 100)))
                     End If
                 End If
 

@@ -1,0 +1,60 @@
+using System;
+using System.IO;
+using System.Windows.Forms;
+using Microsoft.Win32;
+using Xunit;
+
+namespace AsennaSQLServer.Tests
+{
+    public class Form1Tests
+    {
+        const string Instances = @"Software\Microsoft\Microsoft SQL Server\Instance Names\SQL";
+
+        // Shows the form and pumps messages until its Shown handlers have run (Shown comes through the
+        // message queue; this handler is added after Form1's own, so it runs after Form1_Shown).
+        static void ShowAndPump(Form form)
+        {
+            bool shown = false;
+            form.Shown += (sender, e) => shown = true;
+            form.Show();
+            for (DateTime until = DateTime.Now.AddSeconds(30); !shown && DateTime.Now < until; )
+                Application.DoEvents();
+            Assert.True(shown);
+        }
+
+        [Fact]
+        public void Shown_RunsSetupAndDeletesIt_ThenClosesOnceInstanceExists()
+        {
+            // The setup stand-in goes where Form1 looks for it (File.Copy leaves a file already there alone).
+            string setup = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "SQLEXPR_x86_ENU.exe");
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SQLEXPR_x86_ENU.exe"), setup);
+            // Mono keeps HKLM under MONO_REGISTRY_PATH; set before anything reads the registry,
+            // and inherited by the setup that Form1 starts.
+            string registry = Path.Combine(Path.GetTempPath(), "AsennaSQLServer.Tests." + Guid.NewGuid().ToString("N"));
+            string previous = Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH");
+            Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", registry);
+            try
+            {
+                Assert.Null(Registry.LocalMachine.OpenSubKey(Instances));
+
+                using (var form = new Form1())
+                    ShowAndPump(form);
+
+                Assert.False(File.Exists(setup));
+                using (RegistryKey key = Registry.LocalMachine.OpenSubKey(Instances))
+                    Assert.Equal("MSSQL11.KORJAAMOSQL", key?.GetValue("KORJAAMOSQL"));
+                Assert.NotEmpty(Directory.GetFileSystemEntries(registry));
+
+                var again = new Form1();
+                ShowAndPump(again);
+                Assert.True(again.IsDisposed);
+            }
+            finally
+            {
+                if (File.Exists(setup)) File.Delete(setup);
+                if (Directory.Exists(registry)) Directory.Delete(registry, true);
+                Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", previous);
+            }
+        }
+    }
+}
