@@ -1,4 +1,4 @@
-Namespace ValraZoDataSet1TableAdapters
+Namespace ValraZoDataSetTableAdapters
     
     '''<summary>
     '''Represents the connection and commands used to retrieve and save data.
@@ -137,6 +137,8 @@ Namespace ValraZoDataSet1TableAdapters
             tableMapping.ColumnMappings.Add("Sähköposti", "Sähköposti")
             tableMapping.ColumnMappings.Add("Ytunnus", "Ytunnus")
             tableMapping.ColumnMappings.Add("Rekisteritunnus", "Rekisteritunnus")
+            tableMapping.ColumnMappings.Add("FinvoiceID", "FinvoiceID")
+            tableMapping.ColumnMappings.Add("FinvoiceMediator", "FinvoiceMediator")
             Me._adapter.TableMappings.Add(tableMapping)
             Me._adapter.DeleteCommand = New Global.System.Data.SqlClient.SqlCommand()
             Me._adapter.DeleteCommand.Connection = Me.Connection
@@ -170,10 +172,12 @@ Namespace ValraZoDataSet1TableAdapters
             Me._adapter.InsertCommand.Connection = Me.Connection
             Me._adapter.InsertCommand.CommandText = "INSERT INTO [dbo].[tblAsiakkaat] ([AsiakkaanNimi], [Laskutusosoite], [Postinumero]"& _ 
                 ", [Postitoimipaikka], [Puhelin], [GSM], [Sähköposti], [Ytunnus], [Rekisteritunnu"& _ 
-                "s]) VALUES (@AsiakkaanNimi, @Laskutusosoite, @Postinumero, @Postitoimipaikka, @P"& _ 
-                "uhelin, @GSM, @Sähköposti, @Ytunnus, @Rekisteritunnus);"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"SELECT Rivi, "& _ 
+                "s], [FinvoiceID], [FinvoiceMediator]) VALUES (@AsiakkaanNimi, @Laskutusosoite, @"& _ 
+                "Postinumero, @Postitoimipaikka, @Puhelin, @GSM, @Sähköposti, @Ytunnus, @Rekister"& _ 
+                "itunnus, @FinvoiceID, @FinvoiceMediator);"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"SELECT Rivi, "& _ 
                 "AsiakkaanNimi, Laskutusosoite, Postinumero, Postitoimipaikka, Puhelin, GSM, Säh"& _ 
-                "köposti, Ytunnus, Rekisteritunnus FROM tblAsiakkaat WHERE (Rivi = SCOPE_IDENTITY"& _ 
+                "köposti, Ytunnus, Rekisteritunnus, FinvoiceID, FinvoiceMediator FROM tblAsiakkaa"& _ 
+                "t WHERE (Rivi = SCOPE_IDENTITY"& _ 
                 "())" 
             Me._adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AsiakkaanNimi", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "AsiakkaanNimi", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
@@ -185,12 +189,15 @@ Namespace ValraZoDataSet1TableAdapters
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Sähköposti", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Sähköposti", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Ytunnus", Global.System.Data.SqlDbType.NChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Ytunnus", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Rekisteritunnus", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Rekisteritunnus", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FinvoiceID", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FinvoiceID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.InsertCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FinvoiceMediator", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FinvoiceMediator", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._adapter.UpdateCommand = New Global.System.Data.SqlClient.SqlCommand()
             Me._adapter.UpdateCommand.Connection = Me.Connection
             Me._adapter.UpdateCommand.CommandText = "UPDATE [dbo].[tblAsiakkaat] SET [AsiakkaanNimi] = @AsiakkaanNimi, [Laskutusosoite"& _ 
                 "] = @Laskutusosoite, [Postinumero] = @Postinumero, [Postitoimipaikka] = @Postito"& _ 
                 "imipaikka, [Puhelin] = @Puhelin, [GSM] = @GSM, [Sähköposti] = @Sähköposti, [Ytun"& _ 
-                "nus] = @Ytunnus, [Rekisteritunnus] = @Rekisteritunnus WHERE (([Rivi] = @Original_"& _ 
+                "nus] = @Ytunnus, [Rekisteritunnus] = @Rekisteritunnus, [FinvoiceID] = @FinvoiceID, ["& _ 
+                "FinvoiceMediator] = @FinvoiceMediator WHERE (([Rivi] = @Original_"& _ 
                 "Rivi) AND ((@IsNull_Postinumero = 1 AND [Postinumero] IS NULL) OR ([Postinumero]"& _ 
                 " = @Original_Postinumero)) AND ((@IsNull_Postitoimipaikka = 1 AND [Postitoimipai"& _ 
                 "kka] IS NULL) OR ([Postitoimipaikka] = @Original_Postitoimipaikka)) AND ((@IsNul"& _ 
@@ -201,7 +208,8 @@ Namespace ValraZoDataSet1TableAdapters
                 "us)) AND ((@IsNull_Rekisteritunnus = 1 AND [Rekisteritunnus] IS NULL) OR ([Rekis"& _ 
                 "teritunnus] = @Original_Rekisteritunnus)));"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"SELECT Rivi, AsiakkaanNimi"& _ 
                 ", Laskutusosoite, Postinumero, Postitoimipaikka, Puhelin, GSM, Sähköposti, Ytunn"& _ 
-                "us, Rekisteritunnus FROM tblAsiakkaat WHERE (Rivi = @Rivi)"
+                "us, Rekisteritunnus, FinvoiceID, FinvoiceMediator FROM tblAsiakkaat WHERE (Rivi "& _ 
+                "= @Rivi)"
             Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
             Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@AsiakkaanNimi", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "AsiakkaanNimi", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
             Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Laskutusosoite", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Laskutusosoite", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
@@ -228,6 +236,8 @@ Namespace ValraZoDataSet1TableAdapters
             Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@IsNull_Rekisteritunnus", Global.System.Data.SqlDbType.Int, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Rekisteritunnus", Global.System.Data.DataRowVersion.Original, true, Nothing, "", "", ""))
             Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Original_Rekisteritunnus", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "Rekisteritunnus", Global.System.Data.DataRowVersion.Original, false, Nothing, "", "", ""))
             Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@Rivi", Global.System.Data.SqlDbType.BigInt, 8, Global.System.Data.ParameterDirection.Input, 0, 0, "Rivi", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FinvoiceID", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FinvoiceID", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
+            Me._adapter.UpdateCommand.Parameters.Add(New Global.System.Data.SqlClient.SqlParameter("@FinvoiceMediator", Global.System.Data.SqlDbType.NVarChar, 0, Global.System.Data.ParameterDirection.Input, 0, 0, "FinvoiceMediator", Global.System.Data.DataRowVersion.Current, false, Nothing, "", "", ""))
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -244,7 +254,8 @@ Namespace ValraZoDataSet1TableAdapters
             Me._commandCollection(0) = New Global.System.Data.SqlClient.SqlCommand()
             Me._commandCollection(0).Connection = Me.Connection
             Me._commandCollection(0).CommandText = "SELECT Rivi, AsiakkaanNimi, Laskutusosoite, Postinumero, Postitoimipaikka, Puhelin"& _ 
-                ", GSM, Sähköposti, Ytunnus, Rekisteritunnus FROM dbo.tblAsiakkaat"
+                ", GSM, Sähköposti, Ytunnus, Rekisteritunnus, FinvoiceID, FinvoiceMediator FROM db"& _ 
+                "o.tblAsiakkaat"
             Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
         End Sub
         
@@ -252,7 +263,7 @@ Namespace ValraZoDataSet1TableAdapters
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
-        Public Overloads Overridable Function Fill(ByVal dataTable As ValraZoDataSet1.tblAsiakkaatDataTable) As Integer
+        Public Overloads Overridable Function Fill(ByVal dataTable As ValraZoDataSet.tblAsiakkaatDataTable) As Integer
             Me.Adapter.SelectCommand = Me.CommandCollection(0)
             If (Me.ClearBeforeFill = true) Then
                 dataTable.Clear
@@ -265,9 +276,9 @@ Namespace ValraZoDataSet1TableAdapters
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
-        Public Overloads Overridable Function GetData() As ValraZoDataSet1.tblAsiakkaatDataTable
+        Public Overloads Overridable Function GetData() As ValraZoDataSet.tblAsiakkaatDataTable
             Me.Adapter.SelectCommand = Me.CommandCollection(0)
-            Dim dataTable As ValraZoDataSet1.tblAsiakkaatDataTable = New ValraZoDataSet1.tblAsiakkaatDataTable()
+            Dim dataTable As ValraZoDataSet.tblAsiakkaatDataTable = New ValraZoDataSet.tblAsiakkaatDataTable()
             Me.Adapter.Fill(dataTable)
             Return dataTable
         End Function
@@ -275,14 +286,14 @@ Namespace ValraZoDataSet1TableAdapters
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-        Public Overloads Overridable Function Update(ByVal dataTable As ValraZoDataSet1.tblAsiakkaatDataTable) As Integer
+        Public Overloads Overridable Function Update(ByVal dataTable As ValraZoDataSet.tblAsiakkaatDataTable) As Integer
             Return Me.Adapter.Update(dataTable)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
-        Public Overloads Overridable Function Update(ByVal dataSet As ValraZoDataSet1) As Integer
+        Public Overloads Overridable Function Update(ByVal dataSet As ValraZoDataSet) As Integer
             Return Me.Adapter.Update(dataSet, "tblAsiakkaat")
         End Function
         
@@ -374,7 +385,7 @@ Namespace ValraZoDataSet1TableAdapters
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Insert, true)>  _
-        Public Overloads Overridable Function Insert(ByVal AsiakkaanNimi As String, ByVal Laskutusosoite As String, ByVal Postinumero As String, ByVal Postitoimipaikka As String, ByVal Puhelin As String, ByVal GSM As String, ByVal Sähköposti As String, ByVal Ytunnus As String, ByVal Rekisteritunnus As String) As Integer
+        Public Overloads Overridable Function Insert(ByVal AsiakkaanNimi As String, ByVal Laskutusosoite As String, ByVal Postinumero As String, ByVal Postitoimipaikka As String, ByVal Puhelin As String, ByVal GSM As String, ByVal Sähköposti As String, ByVal Ytunnus As String, ByVal Rekisteritunnus As String, ByVal FinvoiceID As String, ByVal FinvoiceMediator As String) As Integer
             If (AsiakkaanNimi Is Nothing) Then
                 Me.Adapter.InsertCommand.Parameters(0).Value = Global.System.DBNull.Value
             Else
@@ -420,6 +431,16 @@ Namespace ValraZoDataSet1TableAdapters
             Else
                 Me.Adapter.InsertCommand.Parameters(8).Value = CType(Rekisteritunnus,String)
             End If
+            If (FinvoiceID Is Nothing) Then
+                Me.Adapter.InsertCommand.Parameters(9).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.InsertCommand.Parameters(9).Value = CType(FinvoiceID,String)
+            End If
+            If (FinvoiceMediator Is Nothing) Then
+                Me.Adapter.InsertCommand.Parameters(10).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.InsertCommand.Parameters(10).Value = CType(FinvoiceMediator,String)
+            End If
             Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.InsertCommand.Connection.State
             If ((Me.Adapter.InsertCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
                         <> Global.System.Data.ConnectionState.Open) Then
@@ -439,7 +460,7 @@ Namespace ValraZoDataSet1TableAdapters
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
-        Public Overloads Overridable Function Update(ByVal AsiakkaanNimi As String, ByVal Laskutusosoite As String, ByVal Postinumero As String, ByVal Postitoimipaikka As String, ByVal Puhelin As String, ByVal GSM As String, ByVal Sähköposti As String, ByVal Ytunnus As String, ByVal Rekisteritunnus As String, ByVal Original_Rivi As Long, ByVal Original_Postinumero As String, ByVal Original_Postitoimipaikka As String, ByVal Original_Puhelin As String, ByVal Original_GSM As String, ByVal Original_Sähköposti As String, ByVal Original_Ytunnus As String, ByVal Original_Rekisteritunnus As String, ByVal Rivi As Long) As Integer
+        Public Overloads Overridable Function Update(ByVal AsiakkaanNimi As String, ByVal Laskutusosoite As String, ByVal Postinumero As String, ByVal Postitoimipaikka As String, ByVal Puhelin As String, ByVal GSM As String, ByVal Sähköposti As String, ByVal Ytunnus As String, ByVal Rekisteritunnus As String, ByVal FinvoiceID As String, ByVal FinvoiceMediator As String, ByVal Original_Rivi As Long, ByVal Original_Postinumero As String, ByVal Original_Postitoimipaikka As String, ByVal Original_Puhelin As String, ByVal Original_GSM As String, ByVal Original_Sähköposti As String, ByVal Original_Ytunnus As String, ByVal Original_Rekisteritunnus As String, ByVal Rivi As Long) As Integer
             If (AsiakkaanNimi Is Nothing) Then
                 Me.Adapter.UpdateCommand.Parameters(0).Value = Global.System.DBNull.Value
             Else
@@ -536,6 +557,16 @@ Namespace ValraZoDataSet1TableAdapters
                 Me.Adapter.UpdateCommand.Parameters(23).Value = CType(Original_Rekisteritunnus,String)
             End If
             Me.Adapter.UpdateCommand.Parameters(24).Value = CType(Rivi,Long)
+            If (FinvoiceID Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(25).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(25).Value = CType(FinvoiceID,String)
+            End If
+            If (FinvoiceMediator Is Nothing) Then
+                Me.Adapter.UpdateCommand.Parameters(26).Value = Global.System.DBNull.Value
+            Else
+                Me.Adapter.UpdateCommand.Parameters(26).Value = CType(FinvoiceMediator,String)
+            End If
             Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.UpdateCommand.Connection.State
             If ((Me.Adapter.UpdateCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
                         <> Global.System.Data.ConnectionState.Open) Then
@@ -555,8 +586,8 @@ Namespace ValraZoDataSet1TableAdapters
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0"),  _
          Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
-        Public Overloads Overridable Function Update(ByVal AsiakkaanNimi As String, ByVal Laskutusosoite As String, ByVal Postinumero As String, ByVal Postitoimipaikka As String, ByVal Puhelin As String, ByVal GSM As String, ByVal Sähköposti As String, ByVal Ytunnus As String, ByVal Rekisteritunnus As String, ByVal Original_Rivi As Long, ByVal Original_Postinumero As String, ByVal Original_Postitoimipaikka As String, ByVal Original_Puhelin As String, ByVal Original_GSM As String, ByVal Original_Sähköposti As String, ByVal Original_Ytunnus As String, ByVal Original_Rekisteritunnus As String) As Integer
-            Return Me.Update(AsiakkaanNimi, Laskutusosoite, Postinumero, Postitoimipaikka, Puhelin, GSM, Sähköposti, Ytunnus, Rekisteritunnus, Original_Rivi, Original_Postinumero, Original_Postitoimipaikka, Original_Puhelin, Original_GSM, Original_Sähköposti, Original_Ytunnus, Original_Rekisteritunnus, Original_Rivi)
+        Public Overloads Overridable Function Update(ByVal AsiakkaanNimi As String, ByVal Laskutusosoite As String, ByVal Postinumero As String, ByVal Postitoimipaikka As String, ByVal Puhelin As String, ByVal GSM As String, ByVal Sähköposti As String, ByVal Ytunnus As String, ByVal Rekisteritunnus As String, ByVal FinvoiceID As String, ByVal FinvoiceMediator As String, ByVal Original_Rivi As Long, ByVal Original_Postinumero As String, ByVal Original_Postitoimipaikka As String, ByVal Original_Puhelin As String, ByVal Original_GSM As String, ByVal Original_Sähköposti As String, ByVal Original_Ytunnus As String, ByVal Original_Rekisteritunnus As String) As Integer
+            Return Me.Update(AsiakkaanNimi, Laskutusosoite, Postinumero, Postitoimipaikka, Puhelin, GSM, Sähköposti, Ytunnus, Rekisteritunnus, FinvoiceID, FinvoiceMediator, Original_Rivi, Original_Postinumero, Original_Postitoimipaikka, Original_Puhelin, Original_GSM, Original_Sähköposti, Original_Ytunnus, Original_Rekisteritunnus, Original_Rivi)
         End Function
     End Class
     

@@ -1,0 +1,67 @@
+#!/usr/bin/env bash
+# Starts one of the three programs under Mono: bash start.sh ValraZo | AsennaSQLServer | PalautaWanha
+# Build first (bash test.sh, or dotnet build Korjaamo.slnx). Without a DISPLAY an Xvfb display is started.
+set -eu
+here=$(cd "$(dirname "$0")" && pwd)
+bin=$here/bin
+# MONO_PATH: a program started by another with a backslash path (ValraZo starts 001 and 002 so) gets
+# a wrong base folder under Mono; it finds its assemblies here all the same.
+export MONO_IOMAP=all LANG=fi_FI.UTF-8 MONO_PATH="$bin"
+port=${VALRAZO_SQL_PORT:-14330}
+registry="${MONO_REGISTRY_PATH:-/etc/mono/registry}/LocalMachine/software/microsoft/microsoft sql server"
+
+if [ -z "${DISPLAY:-}" ]; then
+  Xvfb :77 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+  export DISPLAY=:77
+  sleep 1
+fi
+
+# 001 runs the SQL Server setup from the Documents folder ($HOME under Mono) when the instance is not
+# registered; the stand-in setup is put there.
+place_setup() {
+  [ -d "$registry" ] || cp "$bin/stubs/SQLEXPR_x86_ENU.exe" "$HOME/SQLEXPR_x86_ENU.exe"
+}
+
+case "${1:-}" in
+  AsennaSQLServer)
+    place_setup
+    exec mono "$bin/AsennaSQLServer.exe" ;;
+  PalautaWanha)
+    exec mono "$bin/PalautaWanha.exe" ;;
+  ValraZo)
+    place_setup
+    # The SQL Server stand-in, unless something already listens on the port.
+    if ! (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null; then
+      dotnet "$bin/stubs/SqlServer/SqlServer.dll" --port "$port" >/dev/null 2>&1 &
+      for _ in $(seq 50); do (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null && break; sleep 0.2; done
+    fi
+    # The program's server-mode settings point at the stand-in, unless the user has settings already.
+    # Mono keeps them in ~/.local/share/<company>/<exe>_Url_<sha1 of the exe's file URL>/user.config.
+    hash=$(printf '%s' "file://$bin/ValraZo.exe" | sha1sum | cut -d' ' -f1)
+    config="$HOME/.local/share/IT-Apu Norrivex/ValraZo.exe_Url_$hash/user.config"
+    if [ ! -f "$config" ]; then
+      mkdir -p "$(dirname "$config")"
+      cat > "$config" <<XML
+<?xml version="1.0" encoding="utf-8"?>
+<configuration>
+  <configSections>
+    <sectionGroup name="userSettings" type="System.Configuration.UserSettingsGroup, System, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089">
+      <section name="ValraZo.My.MySettings" type="System.Configuration.ClientSettingsSection, System, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089" requirePermission="false" />
+    </sectionGroup>
+  </configSections>
+  <userSettings><ValraZo.My.MySettings>
+    <setting name="radValinta" serializeAs="String"><value>Palvelin</value></setting>
+    <setting name="Palvelin" serializeAs="String"><value>127.0.0.1,$port</value></setting>
+    <setting name="Tietokanta" serializeAs="String"><value>VALRAZO</value></setting>
+    <setting name="Käyttäjätunnus" serializeAs="String"><value>sa</value></setting>
+    <setting name="Salasana" serializeAs="String"><value>valrazo</value></setting>
+  </ValraZo.My.MySettings></userSettings>
+</configuration>
+XML
+    fi
+    cd "$bin"
+    exec mono "$bin/ValraZo.exe" ;;
+  *)
+    echo "usage: bash start.sh ValraZo | AsennaSQLServer | PalautaWanha" >&2
+    exit 2 ;;
+esac
