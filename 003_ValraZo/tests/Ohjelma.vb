@@ -8,7 +8,7 @@ Imports Microsoft.Win32
 ' this assembly (Main below, beside ValraZo.Tests.exe.manifest). The child has HOME, the AppData
 ' folders and Mono's machine registry in a temporary folder of its own, and a database catalog of its
 ' own on the SQL Server stand-in that test.sh starts (VALRAZO_TEST_SQL_PORT).
-Public Class Ohjelma
+Partial Public Class Ohjelma
 
     ''' <summary>
     ''' Runs the Shared Sub named "Class.Method" of this assembly in a child process on the catalog
