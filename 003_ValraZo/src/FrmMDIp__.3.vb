@@ -53,6 +53,7 @@ Partial Public Class FrmMDIpää
     End Sub
 
     Private Sub TabErittely_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabTyoErittely.Enter
+        If Not SivulleTultiin(tabTyoErittely) Then Exit Sub
         ' Kun tähän siirrytään niin laitetaan työerittelyn kentät enabled pois ja muut nappulat
         txtSelite.Enabled = False
         txtMäärä.Enabled = False

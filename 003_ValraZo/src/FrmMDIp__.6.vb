@@ -447,7 +447,7 @@ Partial Public Class FrmMDIpää
             ' Tarkistetaan, onko sama omistajan nimi jo tietokannassa
 
             Asiakasnro = TarkistaHenkilo(txtHaNimi.Text)
-            If Not (Asiakasnro = txtHaAsiakasnumero.Text) Then
+            If Not (Asiakasnro = txtHaAsiakasnumero.Text) AndAlso Not (Asiakasnro = "0") Then
                 ' On samanniminen jo tietokannassa ja numero eri kuin nykyisellä. Kysytään, että poistetaanko ja käytetäänkö sitä, mikä on jo tietokannassa          
                 If MessageBox.Show("Haltija on tietokannassa myös numerolla " & Asiakasnro & "! Poistetaanko tämä tupla asiakas tietokannasta?", "Asiakkaan tallennus", MessageBoxButtons.YesNo) = DialogResult.Yes Then
                     ' Poistetaan ja haetaan samanniminen asiakas
@@ -502,7 +502,7 @@ Partial Public Class FrmMDIpää
             ' Tarkistetaan, onko sama omistajan nimi jo tietokannassa
 
             Asiakasnro = TarkistaHenkilo(txtMaNimi.Text)
-            If Not (Asiakasnro = txtMaAsiakasnumero.Text) Then
+            If Not (Asiakasnro = txtMaAsiakasnumero.Text) AndAlso Not (Asiakasnro = "0") Then
                 ' On samanniminen jo tietokannassa ja numero eri kuin nykyisellä. Kysytään, että poistetaanko ja käytetäänkö sitä, mikä on jo tietokannassa          
                 If MessageBox.Show("Maksaja on tietokannassa myös numerolla " & Asiakasnro & "! Poistetaanko tämä tupla asiakas tietokannasta?", "Asiakkaan tallennus", MessageBoxButtons.YesNo) = DialogResult.Yes Then
                     ' Poistetaan ja haetaan samanniminen asiakas
@@ -554,7 +554,22 @@ Partial Public Class FrmMDIpää
         frmAjoneuvoRekisteri.ShowDialog()
     End Sub
 
+    ' Mono raises a tab page's Enter also when the focus moves between controls inside the page.
+    ' The page that the focus entered is kept until it leaves, so the Enter handlers act only on
+    ' a real entry, as on Windows.
+    Private SivuJollaOllaan As TabPage
+
+    Private Function SivulleTultiin(sivu As TabPage) As Boolean
+        SivulleTultiin = sivu IsNot SivuJollaOllaan
+        SivuJollaOllaan = sivu
+    End Function
+
+    Private Sub Sivulta_Leave(sender As Object, e As EventArgs) Handles tabAuto.Leave, tabAsiakas.Leave, tabTyoErittely.Leave
+        SivuJollaOllaan = Nothing
+    End Sub
+
     Private Sub TabAuto_Enter(sender As Object, e As EventArgs) Handles tabAuto.Enter
+        If Not SivulleTultiin(tabAuto) Then Exit Sub
         ' Entering the tab puts the cursor in the register number field.
         txtRekisteritunnus.Select() ' Hyppää kentän eteen
     End Sub

@@ -78,6 +78,7 @@ Partial Public Class FrmMDIpää
         frmLisätiedot.ShowDialog()
     End Sub
     Private Sub TabAsiakas_Enter(sender As System.Object, e As EventArgs) Handles tabAsiakas.Enter
+        If Not SivulleTultiin(tabAsiakas) Then Exit Sub
         ' Plates longer than 10 characters are refused and nothing is saved.
         If Len(txtRekisteritunnus.Text) > 10 Then
             MessageBox.Show("Rekisteritunnuksen maksimipituus on 10 merkkiä!", "ValraZo")
