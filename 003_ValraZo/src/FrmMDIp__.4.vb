@@ -546,6 +546,7 @@ Partial Public Class FrmMDIpää
     Private Sub OptMuu_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optMuu.CheckedChanged
 
         txtMaAsiakasnumero.Text = "0"
+        MaNro = 0
         txtMaNimi.Text = ""
         txtMaOsoite.Text = ""
         txtMaPostinumero.Text = ""

@@ -52,17 +52,285 @@ Partial Public Class Ohjelma
         Return Global.ValraZo.Lasku.LaskuRivi
     End Function
 
+    ''' <summary>
+    ''' As Kun, for a dialog that the program shows again: Close only hides a modal default
+    ''' instance, so the same form opens the next time. The earlier Kun actions are dropped.
+    ''' </summary>
+    Public Shared Sub UusiKun(Of T As Form)(toimi As Action(Of T))
+        Toimet.Clear()
+        Hoidetut.Clear()
+        Kun(toimi)
+    End Sub
+
 End Class
 
 Public Class LaskutusTests
 
-    ' J06, with the rest of the workflow through UusiLasku: the invoice is saved with the next
-    ' number, its totals and VAT, the reference number and the dates, and the stock went down.
+    ' J01: "Uusi" on an invoice with unsaved rows asks whether to save it, saves on Yes and empties
+    ' the tabs for the next one.
+    <Fact>
+    Public Sub Uusi_KysyyTallennustaJaTyhjentaa()
+        Ohjelma.Aja("LaskutusTests.Uusi")
+    End Sub
+
+    Public Shared Sub Uusi()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Dim rivi = Ohjelma.UusiLasku()
+        ikkuna.txtAsiakasviite.Text = "Tilaus 42"
+        Ohjelma.Vastaukset("Tallennetaanko?") = "Yes"
+        ikkuna.NewToolStripButton.PerformClick()
+        Assert.Contains("Uusi: Laskua ei ole tallennettu, Tallennetaanko?", Ohjelma.Viestit)
+        Assert.Equal("Tilaus 42", CStr(Ohjelma.Kysely("SELECT Asiakasviite FROM tblLaskut WHERE Rivi = @p0", rivi).Rows(0)(0)))
+        Assert.Equal(0, Global.ValraZo.Lasku.LaskuRivi)
+        Assert.Equal("Lastu - Uusi, tallentamaton", ikkuna.Text)
+        Assert.Same(ikkuna.tabAuto, ikkuna.TabControl1.SelectedTab)
+        Assert.Equal("", ikkuna.txtRekisteritunnus.Text & ikkuna.txtAsiakkaanNimi.Text & ikkuna.txtLaskunumero.Text)
+        Assert.Equal(0, ikkuna.TyöerittelyDataGridView.Rows.Count + ikkuna.OsaerittelyDataGridView.Rows.Count)
+    End Sub
+
+    ' J02: a new plate adds a car; a known one brings its make, model and the owner of its last
+    ' invoice; "Tallenna" saves what was changed.
+    <Fact>
+    Public Sub Auto_UusiLisataanJaTunnettuTuoTiedotJaOmistajan()
+        Ohjelma.Aja("LaskutusTests.Auto")
+    End Sub
+
+    Public Shared Sub Auto()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Ohjelma.UusiLasku("ABC-123", "Matti Meikäläinen")
+        ikkuna.UuusiLaskuToolStripMenuItem.PerformClick()
+        ikkuna.txtRekisteritunnus.Text = "XYZ-9"
+        Ohjelma.Laukaise(ikkuna.txtRekisteritunnus, "Leave")
+        Assert.Equal(1, Ohjelma.Kysely("SELECT Rivi FROM tblAutot WHERE Rekisteritunnus = 'XYZ-9'").Rows.Count)
+
+        ikkuna.UuusiLaskuToolStripMenuItem.PerformClick()
+        ikkuna.txtRekisteritunnus.Text = "ABC-123"
+        Ohjelma.Laukaise(ikkuna.txtRekisteritunnus, "Leave")
+        Assert.Equal("Volvo V70 215000", ikkuna.txtMerkki.Text & " " & ikkuna.txtMalli.Text & " " & ikkuna.txtKm.Text)
+        Assert.Equal("Matti Meikäläinen", ikkuna.txtAsiakkaanNimi.Text)
+        Assert.Equal("Matti Meikäläinen", ikkuna.txtMaNimi.Text)
+        ikkuna.txtKm.Text = "220000"
+        ikkuna.btnAutoTallenna.PerformClick()
+        Assert.Equal("220000", CStr(Ohjelma.Kysely("SELECT km FROM tblAutot WHERE Rekisteritunnus = 'ABC-123'").Rows(0)(0)))
+        Assert.Equal(2, Ohjelma.Kysely("SELECT Rivi FROM tblAutot").Rows.Count)
+    End Sub
+
+    ' J03: the owner picked with "Hae...", a new holder with its town from the postal code and a
+    ' checked Y-tunnus, and the holder chosen as the payer.
+    <Fact>
+    Public Sub Asiakas_HaeUusiJaMaksajanValinta()
+        Ohjelma.Aja("LaskutusTests.Asiakas")
+    End Sub
+
+    Public Shared Sub Asiakas()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Ohjelma.Kysely("INSERT INTO tblPostinumerot (Postinumero, Postitoimipaikka) VALUES ('33100', 'TAMPERE')")
+        Ohjelma.UusiLasku("ABC-123", "Matti Meikäläinen")
+        Ohjelma.UusiLasku("BCD-234", "Maija Mehiläinen")
+        ikkuna.UuusiLaskuToolStripMenuItem.PerformClick()
+        ikkuna.txtRekisteritunnus.Text = "XYZ-9"
+        Ohjelma.Laukaise(ikkuna.txtRekisteritunnus, "Leave")
+        ikkuna.btnAutoSeuraava.PerformClick()
+        Ohjelma.Kun(Of frmValitseAsiakas)(
+            Sub(f)
+                f.txtHaku.Text = "meik"
+                f.btnHae.PerformClick()
+                Assert.Equal(1, f.AsiakkaatDataGridView.Rows.Count)
+                f.btnValitse.PerformClick()
+            End Sub)
+        ikkuna.btnHaeAsiakas.PerformClick()
+        Assert.Equal("Matti Meikäläinen", ikkuna.txtAsiakkaanNimi.Text)
+        Assert.Equal("Matti Meikäläinen", ikkuna.txtMaNimi.Text)
+
+        ikkuna.btnUusiHa.PerformClick()
+        ikkuna.txtHaNimi.Text = "Liisa Virtanen"
+        ikkuna.txtHaPostinumero.Text = "33100"
+        Ohjelma.Laukaise(ikkuna.txtHaPostinumero, "LostFocus")
+        Assert.Equal("TAMPERE", ikkuna.txtHaPtp.Text)
+        ikkuna.txtHaYtunnus.Text = "1234567-2"
+        Ohjelma.Laukaise(ikkuna.txtHaYtunnus, "LostFocus")
+        Assert.Contains(": Y-tunnus on virheellinen", Ohjelma.Viestit)
+        ikkuna.txtHaYtunnus.Text = "1234567-1"
+        Ohjelma.Laukaise(ikkuna.txtHaYtunnus, "LostFocus")
+        ikkuna.btnMuutaTallennaHA.PerformClick()
+        Dim haltija = Ohjelma.Kysely("SELECT * FROM tblAsiakkaat WHERE AsiakkaanNimi = 'Liisa Virtanen'").Rows(0)
+        Assert.Equal("TAMPERE", CStr(haltija("Postitoimipaikka")))
+        Assert.Equal("1234567-1", CStr(haltija("Ytunnus")).Trim())
+        ikkuna.optHa.Checked = True
+        Assert.Equal("Liisa Virtanen", ikkuna.txtMaNimi.Text)
+        Assert.Equal(CInt(haltija("Rivi")), Global.ValraZo.Asiakas.MaNro)
+        Assert.Equal(3, Ohjelma.Kysely("SELECT Rivi FROM tblAsiakkaat").Rows.Count)
+        Assert.DoesNotContain(Ohjelma.Viestit, Function(v) v.Contains("numerolla"))
+    End Sub
+
+    ' J04: a labour row added, one edited and one deleted.
+    <Fact>
+    Public Sub Tyorivit_LisaysMuokkausJaPoisto()
+        Ohjelma.Aja("LaskutusTests.Tyorivit")
+    End Sub
+
+    Public Shared Sub Tyorivit()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Dim rivi = Ohjelma.UusiLasku()
+        With ikkuna
+            .TabControl1.SelectedTab = .tabTyoErittely
+            .btnLisääTallenna.PerformClick()
+            .txtSelite.Text = "Jarrupalojen vaihto"
+            .txtMäärä.Text = "2"
+            .txtAHinta.Text = "60"
+            .btnLisääTallenna.PerformClick()
+            Klikkaa(.TyöerittelyDataGridView, 0)
+            .btnMuokkaa.PerformClick()
+            .txtMäärä.Text = "3"
+            .btnLisääTallenna.PerformClick()
+            Klikkaa(.TyöerittelyDataGridView, 1)
+            .btnPoista.PerformClick()
+        End With
+        Dim rivit = Ohjelma.Kysely("SELECT Kuvaus, Määrä, Yhteensä FROM tblTyöerittely WHERE Laskurivi = @p0", rivi)
+        Assert.Equal(1, rivit.Rows.Count)
+        Assert.Equal("Öljynvaihto 3,00 180,00", String.Join(" ", rivit.Rows(0).ItemArray))
+        Assert.Equal("180,00", ikkuna.txtTyöRivitYhteensä.Text)
+    End Sub
+
+    ' J05: a part taken from stock lowers the stock and warns at the alarm limit; "Poista" puts it
+    ' back; "Ylös" moves a row up.
+    <Fact>
+    Public Sub Osarivit_VarastoHalytysPoistoJaSiirto()
+        Ohjelma.Aja("LaskutusTests.Osarivit")
+    End Sub
+
+    Public Shared Sub Osarivit()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Dim rivi = Ohjelma.UusiLasku()
+        Ohjelma.Kysely("INSERT INTO tblVaraosaVarasto (Koodi, Varaosanimike, Yksikköhinta, Yksikkö, Määrä, Hälytysraja) VALUES ('JP-1', 'Jarrupala', '30', 'kpl', '6', '2')")
+        With ikkuna
+            .TabControl1.SelectedTab = .tabOsaErittely
+            .btnLisääOsa.PerformClick()
+            .txtOsaNimike.Text = "JP-1"
+            .txtOsaMäärä.Text = "4"
+            .btnLisääOsa.PerformClick()
+            Assert.Contains("Lastu, Varastosaldo: Jarrupala varastosaldo on alle hälytysrajan", Ohjelma.Viestit)
+            Assert.Equal("2", Varastossa("JP-1"))
+            Klikkaa(.OsaerittelyDataGridView, 1)
+            .btnYlös.PerformClick()
+            Assert.Equal("Jarrupala; JP-1", CStr(.OsaerittelyDataGridView.Rows(0).Cells(0).Value))
+            Klikkaa(.OsaerittelyDataGridView, 1)
+            .btnPoistaOsa.PerformClick()
+        End With
+        Assert.Equal("5", Varastossa("OS-ABC-123"))
+        Dim rivit = Ohjelma.Kysely("SELECT Rivi, Kuvaus, Yhteensä, ALV FROM tblOsaerittely WHERE Laskurivi = @p0", rivi)
+        Assert.Equal("1 Jarrupala; JP-1 120,00 23,23", String.Join(" ", rivit.Rows.Cast(Of DataRow).Single().ItemArray))
+    End Sub
+
+    ' A click on the first cell of a grid row, as the user selects a row.
+    Private Shared Sub Klikkaa(taulukko As DataGridView, rivi As Integer)
+        taulukko.CurrentCell = taulukko.Rows(rivi).Cells(0)
+        taulukko.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(taulukko, {New DataGridViewCellEventArgs(0, rivi)})
+    End Sub
+
+    Private Shared Function Varastossa(koodi As String) As String
+        Return CStr(Ohjelma.Kysely("SELECT Määrä FROM tblVaraosaVarasto WHERE Koodi = @p0", koodi).Rows(0)(0))
+    End Function
+
+    ' J06: the first save of an invoice needs an owner and a payer.
+    <Fact>
+    Public Sub Tallennus_VaatiiOmistajanJaMaksajan()
+        Ohjelma.Aja("LaskutusTests.OmistajaPuuttuu")
+    End Sub
+
+    Public Shared Sub OmistajaPuuttuu()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        With ikkuna
+            .UuusiLaskuToolStripMenuItem.PerformClick()
+            .txtRekisteritunnus.Text = "ABC-123"
+            Ohjelma.Laukaise(.txtRekisteritunnus, "Leave")
+            .TabControl1.SelectedTab = .tabLaskutus
+            .btnTallennaLasku.PerformClick()
+            Assert.Equal({"ValraZo: Olisiko aika tehdä varmuuskopiointi?", ": Omistajan tiedot puuttuu!"}, Ohjelma.Viestit)
+            .TabControl1.SelectedTab = .tabAsiakas
+            .btnUusiAsiakas.PerformClick()
+            .txtAsiakkaanNimi.Text = "Matti Meikäläinen"
+            .btnMuutaTallennaOM.PerformClick()
+            .optMuu.Checked = True
+            .TabControl1.SelectedTab = .tabLaskutus
+            .btnTallennaLasku.PerformClick()
+            Assert.Equal(": Maksajan tiedot puuttuu!", Ohjelma.Viestit.Last())
+        End With
+        Assert.Equal(0, Ohjelma.Kysely("SELECT Rivi FROM tblLaskut").Rows.Count)
+    End Sub
+
+    ' J07: "Hallinnoi laskuja" finds the invoice by its customer and brings it back whole; its
+    ' payment is saved; "Poista" deletes it with its rows.
+    <Fact>
+    Public Sub Hallinta_ValitseMaksettuJaPoisto()
+        Ohjelma.Aja("LaskutusTests.Hallinta")
+    End Sub
+
+    Public Shared Sub Hallinta()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Dim rivi = Ohjelma.UusiLasku("ABC-123", "Matti Meikäläinen")
+        Ohjelma.UusiLasku("BCD-234", "Maija Mehiläinen")
+        ikkuna.UuusiLaskuToolStripMenuItem.PerformClick()
+        Dim löydetyt = 0
+        Ohjelma.Kun(Of frmValitseLasku)(
+            Sub(f)
+                f.txtAsiakas.Text = "meik"
+                f.btnNäytä.PerformClick()
+                löydetyt = f.LaskutDataGridView.Rows.Count
+                f.btnValitse.PerformClick()
+            End Sub)
+        ikkuna.HallinnoiLaskujaToolStripMenuItem.PerformClick()
+        Assert.Equal(1, löydetyt)
+        With ikkuna
+            Assert.Equal(rivi, CLng(Global.ValraZo.Lasku.LaskuRivi))
+            Assert.Equal("Lastu - Laskunumero 1 - ABC-123", .Text)
+            Assert.Equal("ABC-123 Volvo V70 215000", .txtRekisteritunnus.Text & " " & .txtMerkki.Text & " " & .txtMalli.Text & " " & .txtKm.Text)
+            Assert.Equal("Matti Meikäläinen Matti Meikäläinen", .txtAsiakkaanNimi.Text & " " & .txtMaNimi.Text)
+            Assert.Equal("Öljynvaihto", CStr(.TyöerittelyDataGridView.Rows.Cast(Of DataGridViewRow).Single().Cells(0).Value))
+            Assert.Equal("Öljynsuodatin; OS-ABC-123", CStr(.OsaerittelyDataGridView.Rows.Cast(Of DataGridViewRow).Single().Cells(0).Value))
+            Assert.True(.cheValmisLaskutettavaksi.Checked)
+            Assert.Equal("1 10016 " & Date.Today.ToString("dd.MM.yyyy"), .txtLaskunumero.Text & " " & .txtViitenro.Text & " " & .txtLaskunPäivä.Text)
+            Assert.Equal("90,00 25,00 22,26", .txtTyötYhteensä_eur.Text & " " & .txtOsatYhteensä_eur.Text & " " & .txtALV.Text)
+        End With
+
+        Ohjelma.UusiKun(Of frmValitseLasku)(
+            Sub(f)
+                f.radMaksamattomat.Checked = True
+                f.btnNäytä.PerformClick()
+                löydetyt = f.LaskutDataGridView.Rows.Count
+                f.LaskutDataGridView.Rows(1).Cells(9).Value = True
+                f.btnTallenna.PerformClick()
+                f.Close()
+            End Sub)
+        ikkuna.OpenToolStripButton.PerformClick()
+        Assert.Equal(2, löydetyt)
+        Assert.True(CBool(Ohjelma.Kysely("SELECT Maksettu FROM tblLaskut WHERE Rivi = @p0", rivi).Rows(0)(0)))
+
+        Ohjelma.Vastaukset("poistetaan pysyvästi") = "Yes"
+        Ohjelma.UusiKun(Of frmValitseLasku)(
+            Sub(f)
+                f.radKaikki.Checked = True
+                f.txtAsiakas.Text = ""
+                f.btnNäytä.PerformClick()
+                f.TaHallintaBindingSource.Position = f.TaHallintaBindingSource.Find("Rivi", rivi)
+                f.btnPoista.PerformClick()
+                löydetyt = f.LaskutDataGridView.Rows.Count
+                f.Close()
+            End Sub)
+        ikkuna.OpenToolStripButton.PerformClick()
+        Assert.Equal(1, löydetyt)
+        For Each taulu In {"tblLaskunbAsiakkaat", "tblLaskunAutot", "tblOsaerittely", "tblTyöerittely"}
+            Assert.Equal(0, Ohjelma.Kysely("SELECT * FROM " & taulu & " WHERE LaskuRivi = @p0", rivi).Rows.Count)
+        Next
+        Assert.Equal(1, Ohjelma.Kysely("SELECT Rivi FROM tblLaskut").Rows.Count)
+    End Sub
+
+    ' J06: "Valmis laskutettavaksi" and "Tallenna" give the next number, totals, VAT, the reference
+    ' number and the dates; the stock went down (the rest of the workflow through UusiLasku).
     <Fact>
     Public Sub Lasku_TallentuuSeuraavallaNumerolla()
         Ohjelma.Aja("LaskutusTests.TallennaLasku")
     End Sub
-
     Public Shared Sub TallennaLasku()
         Ohjelma.Pääikkuna()
         Ohjelma.Kysely("UPDATE tblYritys SET Seuraavanro = 1500, Maksuehto = 14")
