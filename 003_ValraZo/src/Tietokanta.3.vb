@@ -81,7 +81,8 @@ Partial Module Tietokanta
                                 End If
                                 .txtOsaHinta.Text = Convert.ToString(drVaraosa.Item("Yksikköhinta")).Replace(".", ",")
                                 .txtOsaYksikkö.Text = Convert.ToString(drVaraosa.Item("Yksikkö"))
-                                .txtVarastoRivi.Text = Convert.ToString(drVaraosa.Item("Rivi"))
+                                ' A price-list part has no stock row to lower or works to offer.
+                                .txtVarastoRivi.Text = "-1"
                             End With
                         End While
                     End If

@@ -4,7 +4,11 @@ Imports ValraZo.Tietokanta
 Public Class frmOmatTyöt
 
     Private Sub frmOmatTyöt_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Mono's grid, bound to an empty list that then fills, makes its new row an added item and
+        ' shows none of the rows read; the new row is left out while the list fills.
+        DataGridView1.AllowUserToAddRows = False
         Me.TblOmatTyötTableAdapter.Fill(Me.ValraZoDataSet.tblOmatTyöt)
+        DataGridView1.AllowUserToAddRows = True
 
         Me.Left = FrmMDIpää.Left + 40
         Me.Top = FrmMDIpää.Top + 60

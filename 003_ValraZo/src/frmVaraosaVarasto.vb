@@ -10,6 +10,8 @@ Public Class frmVaraosavarasto
 
     Private Sub frmVaraosavarasto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' This line of code loads data into the 'ValraZoDataSet.tblVaraosaVarasto' table. You can move, or remove it, as needed.
+        ' As in frmOmatTyöt, the grid's new row is left out while the list fills (Mono).
+        TblVaraosaVarastoDataGridView.AllowUserToAddRows = False
         If Osa.Hakutapa = "Koodi" Then
             TblVaraosaVarastoTableAdapter.FillByKoodi(ValraZoDataSet.tblVaraosaVarasto, FrmMDIpää.txtOsaNimike.Text)
         ElseIf Osa.Hakutapa = "Nimike" Then
@@ -17,6 +19,7 @@ Public Class frmVaraosavarasto
         Else
             TblVaraosaVarastoTableAdapter.Fill(Me.ValraZoDataSet.tblVaraosaVarasto)
         End If
+        TblVaraosaVarastoDataGridView.AllowUserToAddRows = True
         ' The search mode is cleared so the next open loads the whole table unless a caller sets
         ' it again.
         Osa.Hakutapa = ""

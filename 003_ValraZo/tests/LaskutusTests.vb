@@ -106,6 +106,8 @@ Public Class LaskutusTests
         ikkuna.UuusiLaskuToolStripMenuItem.PerformClick()
         ikkuna.txtRekisteritunnus.Text = "ABC-123"
         Ohjelma.Laukaise(ikkuna.txtRekisteritunnus, "Leave")
+        ikkuna.txtKm.Select()
+        Assert.Same(ikkuna.txtKm, ikkuna.ActiveControl)
         Assert.Equal("Volvo V70 215000", ikkuna.txtMerkki.Text & " " & ikkuna.txtMalli.Text & " " & ikkuna.txtKm.Text)
         Assert.Equal("Matti Meikäläinen", ikkuna.txtAsiakkaanNimi.Text)
         Assert.Equal("Matti Meikäläinen", ikkuna.txtMaNimi.Text)
@@ -175,6 +177,8 @@ Public Class LaskutusTests
         With ikkuna
             .TabControl1.SelectedTab = .tabTyoErittely
             .btnLisääTallenna.PerformClick()
+            .txtMäärä.Select()
+            Assert.True(.txtSelite.Enabled)
             .txtSelite.Text = "Jarrupalojen vaihto"
             .txtMäärä.Text = "2"
             .txtAHinta.Text = "60"
@@ -220,6 +224,132 @@ Public Class LaskutusTests
         Assert.Equal("5", Varastossa("OS-ABC-123"))
         Dim rivit = Ohjelma.Kysely("SELECT Rivi, Kuvaus, Yhteensä, ALV FROM tblOsaerittely WHERE Laskurivi = @p0", rivi)
         Assert.Equal("1 Jarrupala; JP-1 120,00 23,23", String.Join(" ", rivit.Rows.Cast(Of DataRow).Single().ItemArray))
+    End Sub
+
+    ' J04: the billing surcharge row from tblYritys, an own work taken by its code, and its linked
+    ' part offered and added from stock; an own work picked from "Omat työt" with "Hae".
+    <Fact>
+    Public Sub Tyorivit_LaskutuslisaJaOmatTyot()
+        Ohjelma.Aja("LaskutusTests.OmatTyot")
+    End Sub
+
+    Public Shared Sub OmatTyot()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Ohjelma.Kysely("UPDATE tblYritys SET Laskutuslisä = 5")
+        Dim rivi = Ohjelma.UusiLasku()
+        Dim osa = Ohjelma.Kysely("SELECT Rivi FROM tblVaraosaVarasto WHERE Koodi = 'OS-ABC-123'").Rows(0)(0)
+        Ohjelma.Kysely("INSERT INTO tblOmatTyöt (Koodi, Työnimike, Tuntihinta, Yksikkö, Ahinta) VALUES ('H1', 'Määräaikaishuolto', '2', 'h', '70'); " &
+                       "INSERT INTO tblOmatTyöt (Koodi, Työnimike, Tuntihinta, Yksikkö, Ahinta) VALUES ('R1', 'Renkaanvaihto', '1', 'h', '40'); " &
+                       "INSERT INTO tblOmienTöidenOsat (TyöRivi, OsaRivi, Määrä) VALUES (1, @p0, 1)", osa)
+        Ohjelma.Vastaukset("työhön liittyvät osat") = "Yes"
+        Ohjelma.Kun(Of frmOmatTyöt)(
+            Sub(f)
+                f.DataGridView1.CurrentCell = f.DataGridView1.Rows(1).Cells(0)
+                f.btnSulje.PerformClick()
+            End Sub)
+        With ikkuna
+            .TabControl1.SelectedTab = .tabTyoErittely
+            .cheLaskutuslisä.Checked = True
+            .btnLisääTallenna.PerformClick()
+            .txtSelite.Text = "H1"
+            .btnLisääTallenna.PerformClick()
+            .btnLisääTallenna.PerformClick()
+            .btnHaeTyö.PerformClick()
+            Assert.Equal("R1;Renkaanvaihto", .txtSelite.Text)
+            .btnLisääTallenna.PerformClick()
+            .SaveToolStripButton.PerformClick()
+        End With
+        Dim työt = Ohjelma.Kysely("SELECT Rivi, Kuvaus, Määrä, Veloitus, Yhteensä, ALV FROM tblTyöerittely WHERE Laskurivi = @p0 ORDER BY Rivi", rivi)
+        Assert.Equal({"1 Öljynvaihto 1,50 60,00 90,00 17,42", "2 H1;Määräaikaishuolto 2,00 70,00 140,00 27,10",
+                      "3 R1;Renkaanvaihto 1,00 40,00 40,00 7,74", "999 Laskutuslisä 1,00 5,00 5,00 0,97"},
+                     työt.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+        Assert.Single(Ohjelma.Kysely("SELECT Rivi FROM tblOsaerittely WHERE Laskurivi = @p0 AND Kuvaus = 'Öljynsuodatin'", rivi).Rows)
+        Assert.Equal("2", Varastossa("OS-ABC-123"))
+        Assert.Equal("275,00", ikkuna.txtTyöRivitYhteensä.Text)
+    End Sub
+
+    ' J05: a part at VAT 0 %, the small-supplies row, a part picked from the stock list when its
+    ' code matches two parts, and a price-list part, which has no stock to lower.
+    <Fact>
+    Public Sub Osarivit_Alv0PientarvikeJaValinta()
+        Ohjelma.Aja("LaskutusTests.OsaValinnat")
+    End Sub
+
+    Public Shared Sub OsaValinnat()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Ohjelma.Kysely("UPDATE tblYritys SET Pientarvike = '3,50'")
+        Dim rivi = Ohjelma.UusiLasku()
+        Ohjelma.Kysely("INSERT INTO tblVaraosaVarasto (Koodi, Varaosanimike, Yksikköhinta, Yksikkö, Määrä) VALUES ('JP-1', 'Jarrupala etu', '30', 'kpl', '8'); " &
+                       "INSERT INTO tblVaraosaVarasto (Koodi, Varaosanimike, Yksikköhinta, Yksikkö, Määrä) VALUES ('JP-2', 'Jarrupala taka', '25', 'kpl', '8'); " &
+                       "INSERT INTO tblHinnastot (Koodi, Varaosanimike, Yksikköhinta, Yksikkö) VALUES ('TL-9', 'Tuulilasi', '300', 'kpl')")
+        Ohjelma.Kun(Of frmVaraosavarasto)(
+            Sub(f)
+                f.TblVaraosaVarastoDataGridView.CurrentCell = f.TblVaraosaVarastoDataGridView.Rows(1).Cells(0)
+                f.btnSulje.PerformClick()
+            End Sub)
+        With ikkuna
+            .TabControl1.SelectedTab = .tabOsaErittely
+            .btnLisääOsa.PerformClick()
+            .txtOsaNimike.Text = "Lasinpesuneste"
+            .txtOsaHinta.Text = "10"
+            .cboOsanALV.Text = "0"
+            .radEiHakua.Checked = True
+            .btnLisääOsa.PerformClick()
+            .optKoodi.Checked = True
+            .btnLisääOsa.PerformClick()
+            .txtOsaNimike.Text = "JP-"
+            .btnLisääOsa.PerformClick()
+            .btnLisääOsa.PerformClick()
+            .txtOsaNimike.Text = "TL-9"
+            .btnLisääOsa.PerformClick()
+            .chePientarvike.Checked = True
+        End With
+        Dim osat = Ohjelma.Kysely("SELECT Rivi, Kuvaus, Yhteensä, ALV, AlvPro FROM tblOsaerittely WHERE Laskurivi = @p0 ORDER BY Rivi", rivi)
+        Assert.Equal({"1 Öljynsuodatin; OS-ABC-123 25,00 4,84 24,00", "2 Lasinpesuneste (alv 0%) * 10,00 0,00 0,00",
+                      "3 Jarrupala taka; JP-2 25,00 4,84 24,00", "4 Tuulilasi; TL-9 300,00 58,06 24,00", "999 Pientarvikelisä 3,50 0,68 24,00"},
+                     osat.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+        Assert.Equal({"3", "8", "7"}, {Varastossa("OS-ABC-123"), Varastossa("JP-1"), Varastossa("JP-2")})
+        Assert.Equal("10", ikkuna.txtVerotonMyynti.Text)
+    End Sub
+
+    ' VAT 0 % for the whole invoice ("Lasku ALV 0%" on Laskutus): the rows lose their VAT and the
+    ' saved invoice has none.
+    <Fact>
+    Public Sub Lasku_Alv0()
+        Ohjelma.Aja("LaskutusTests.Alv0")
+    End Sub
+
+    Public Shared Sub Alv0()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Dim rivi = Ohjelma.UusiLasku()
+        ikkuna.cheALV0.Checked = True
+        ikkuna.btnTallennaLasku.PerformClick()
+        Dim lasku = Ohjelma.Kysely("SELECT ALV_nolla, TyötYhteensä_eur, OsatYhteensä_eur, Yhteensä_eur, ALV_eur FROM tblLaskut WHERE Rivi = @p0", rivi).Rows(0)
+        Assert.Equal("True 72,58 20,16 92,74 0,00", String.Join(" ", lasku.ItemArray))
+        Assert.Equal(0D, CDec(Ohjelma.Kysely("SELECT SUM(ALV) FROM tblTyöerittely").Rows(0)(0)) + CDec(Ohjelma.Kysely("SELECT SUM(ALV) FROM tblOsaerittely").Rows(0)(0)))
+    End Sub
+
+    ' The reference number: weights 7, 3, 1 from the right, the check digit takes the sum up to
+    ' the next ten; numbers under four digits get zeros and a leading 1; printed in groups of five.
+    <Theory>
+    <InlineData("1", "10016")>
+    <InlineData("1500", "15008")>
+    <InlineData("1009", "10090")>
+    <InlineData("1234567890", "1 23456 78907")>
+    Public Sub Viitenumero_Tarkiste(laskunumero As String, viite As String)
+        Assert.Equal(viite, Global.ValraZo.Viitenumero.l(laskunumero))
+    End Sub
+
+    ' The Y-tunnus check digit: weights 7, 9, 10, 5, 8, 4, 2; remainder 0 gives 0, remainder 1 is
+    ' never valid, else 11 less the remainder.
+    <Theory>
+    <InlineData("0112038-9", True)>
+    <InlineData("1234567-1", True)>
+    <InlineData("1234567-2", False)>
+    <InlineData("0000000-0", True)>
+    <InlineData("0000030-1", False)>
+    Public Sub Ytunnus_Tarkiste(tunnus As String, oikein As Boolean)
+        Assert.Equal(oikein, Global.ValraZo.Ytunnus.Tarkista(tunnus))
     End Sub
 
     ' A click on the first cell of a grid row, as the user selects a row.
