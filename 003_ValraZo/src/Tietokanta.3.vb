@@ -246,8 +246,8 @@ Partial Module Tietokanta
                             .txtSelite.Text = Convert.ToString(drTyöOsa.Item("Työnimike"))
                             .txtMäärä.Text = Convert.ToString(drTyöOsa.Item("Määrä")).Replace(".", ",")
                             .txtYksikkö.Text = Convert.ToString(drTyöOsa.Item("Yksikkö"))
-                            ' The hourly rate is used as the unit price here.
-                            .txtAHinta.Text = Convert.ToString(drTyöOsa.Item("Tuntihinta")).Replace(".", ",")
+                            ' The unit price is the work's Ahinta, as in HaeOmaTyö; Tuntihinta holds its hours.
+                            If Convert.ToString(drTyöOsa.Item("Ahinta")) <> "" Then .txtAHinta.Text = Convert.ToString(drTyöOsa.Item("Ahinta")).Replace(".", ",")
                             .txtAlennus.Text = "0"
                             .txtTyöRivi.Text = ""
                             .LaskeTyörivi()

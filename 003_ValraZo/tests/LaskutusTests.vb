@@ -269,7 +269,8 @@ Public Class LaskutusTests
     End Sub
 
     ' J05: a part at VAT 0 %, the small-supplies row, a part picked from the stock list when its
-    ' code matches two parts, and a price-list part, which has no stock to lower.
+    ' code matches two parts, with its linked work offered, and a price-list part, which has no
+    ' stock to lower.
     <Fact>
     Public Sub Osarivit_Alv0PientarvikeJaValinta()
         Ohjelma.Aja("LaskutusTests.OsaValinnat")
@@ -281,7 +282,10 @@ Public Class LaskutusTests
         Dim rivi = Ohjelma.UusiLasku()
         Ohjelma.Kysely("INSERT INTO tblVaraosaVarasto (Koodi, Varaosanimike, Yksikköhinta, Yksikkö, Määrä) VALUES ('JP-1', 'Jarrupala etu', '30', 'kpl', '8'); " &
                        "INSERT INTO tblVaraosaVarasto (Koodi, Varaosanimike, Yksikköhinta, Yksikkö, Määrä) VALUES ('JP-2', 'Jarrupala taka', '25', 'kpl', '8'); " &
-                       "INSERT INTO tblHinnastot (Koodi, Varaosanimike, Yksikköhinta, Yksikkö) VALUES ('TL-9', 'Tuulilasi', '300', 'kpl')")
+                       "INSERT INTO tblHinnastot (Koodi, Varaosanimike, Yksikköhinta, Yksikkö) VALUES ('TL-9', 'Tuulilasi', '300', 'kpl'); " &
+                       "INSERT INTO tblOmatTyöt (Koodi, Työnimike, Tuntihinta, Yksikkö, Ahinta) VALUES ('J1', 'Jarrujen huolto', '2', 'h', '65'); " &
+                       "INSERT INTO tblOsienTyöt (OsaRivi, TyöRivi, Määrä) VALUES (3, 1, 1.5)")
+        Ohjelma.Vastaukset("varaosaan liittyvät työt") = "Yes"
         Ohjelma.Kun(Of frmVaraosavarasto)(
             Sub(f)
                 f.TblVaraosaVarastoDataGridView.CurrentCell = f.TblVaraosaVarastoDataGridView.Rows(1).Cells(0)
@@ -310,6 +314,9 @@ Public Class LaskutusTests
                      osat.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
         Assert.Equal({"3", "8", "7"}, {Varastossa("OS-ABC-123"), Varastossa("JP-1"), Varastossa("JP-2")})
         Assert.Equal("10", ikkuna.txtVerotonMyynti.Text)
+        ' The work linked to the part picked (JP-2) was offered and added.
+        Dim työ = Ohjelma.Kysely("SELECT Kuvaus, Määrä, Veloitus, Yhteensä FROM tblTyöerittely WHERE Laskurivi = @p0 AND Rivi = 2", rivi).Rows(0)
+        Assert.Equal("Jarrujen huolto 1,50 65,00 97,50", String.Join(" ", työ.ItemArray))
     End Sub
 
     ' VAT 0 % for the whole invoice ("Lasku ALV 0%" on Laskutus): the rows lose their VAT and the
