@@ -8,6 +8,7 @@ Partial Public Class Ohjelma
     ''' (2 pcs at 12,50; the stock part, code "OS-" and the plate, 5 in stock, is put in first),
     ''' "Valmis laskutettavaksi" and "Tallenna". Call it in a scenario after Pääikkuna(); it returns
     ''' the invoice's tblLaskut.Rivi (Lasku.LaskuRivi), and the invoice stays open in the window.
+    ''' Give each call in a scenario a plate of its own (its stock code must match one part only).
     ''' </summary>
     Public Shared Function UusiLasku(Optional rekisteritunnus As String = "ABC-123", Optional omistaja As String = "Matti Meikäläinen") As Long
         Dim ikkuna = Global.ValraZo.My.MyProject.Forms.FrmMDIpää
