@@ -7,7 +7,7 @@ bin=$here/bin
 # MONO_PATH: a program started by another with a backslash path (ValraZo starts 001 and 002 so) gets
 # a wrong base folder under Mono; it finds its assemblies here all the same.
 export MONO_IOMAP=all LANG=fi_FI.UTF-8 MONO_PATH="$bin"
-port=${VALRAZO_SQL_PORT:-14330}
+port=${VALRAZO_SQL_PORT:-14330} smtp=${VALRAZO_SMTP_PORT:-2525} com=${VALRAZO_COM:-4}
 registry="${MONO_REGISTRY_PATH:-/etc/mono/registry}/LocalMachine/software/microsoft/microsoft sql server"
 
 if [ -z "${DISPLAY:-}" ]; then
@@ -59,6 +59,18 @@ case "${1:-}" in
 </configuration>
 XML
     fi
+    # Mail: an SMTP server on 127.0.0.1 port $smtp (Debian's aiosmtpd) that keeps each message as a
+    # file in ~/.local/share/ValraZoMail/new, unless something listens there already.
+    mkdir -p "$HOME/.local/share"
+    if ! (exec 3<>"/dev/tcp/127.0.0.1/$smtp") 2>/dev/null; then
+      /usr/bin/python3 -m aiosmtpd -n -l "127.0.0.1:$smtp" -c aiosmtpd.handlers.Mailbox "$HOME/.local/share/ValraZoMail" >/dev/null 2>&1 &
+    fi
+    # The SMS modem stand-in on a pseudo-terminal, linked as COM$com in bin where ValraZo runs (Mono
+    # opens the port name as a path), unless it runs already; it writes what it is sent to
+    # ~/.local/share/ValraZoSms.log. Its serial lines are loaded into ValraZo.
+    pgrep -f "stubs/Modem/modem.py $bin/COM$com " >/dev/null ||
+      python3 "$here/stubs/Modem/modem.py" "$bin/COM$com" "$HOME/.local/share/ValraZoSms.log" >/dev/null 2>&1 &
+    export LD_PRELOAD="$bin/stubs/Modem/libptyserial.so${LD_PRELOAD:+:$LD_PRELOAD}"
     cd "$bin"
     exec mono "$bin/ValraZo.exe" ;;
   *)

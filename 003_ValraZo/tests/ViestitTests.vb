@@ -1,0 +1,371 @@
+Imports System.Text.RegularExpressions
+
+' E-mail, SMS and the invoice CSV export (jobs J15, J16, J30, J41). The mail goes to the SMTP server
+' that test.sh starts on loopback (VALRAZO_TEST_SMTP_PORT), which keeps each message as a file in
+' VALRAZO_TEST_SMTP_DIR/new; the SMS modem is the stand-in on a pseudo-terminal linked as
+' VALRAZO_TEST_MODEM (COM<n>), which writes what it was sent to VALRAZO_TEST_MODEM_LOG.
+Partial Public Class Ohjelma
+
+    ''' <summary>
+    ''' The company's mail settings (as frmEmailSettings saves them) point at the test's SMTP server,
+    ''' and its e-mail address, which every mail of the test is sent from, is the test's own; "Uusi"
+    ''' reads them into the program. Call after Pääikkuna.
+    ''' </summary>
+    Public Shared Function Postiasetukset() As String
+        Dim lähettäjä = Global.ValraZo.My.MySettings.Default.Tietokanta & "@korjaamo.example"
+        Kysely("UPDATE tblYritys SET Nimi = @p0, Sähköposti = @p1, SMTP = @p2, Portti = @p3, Salaus = @p4, Allekirjoitus = @p5, IBAN = @p6",
+               "Autokorjaamo Oy", lähettäjä, "127.0.0.1", Environment.GetEnvironmentVariable("VALRAZO_TEST_SMTP_PORT"), "Salaamaton",
+               "Terveisin Autokorjaamo", "FI2112345600000785")
+        Global.ValraZo.My.MyProject.Forms.FrmMDIpää.NewToolStripButton.PerformClick()
+        Return lähettäjä
+    End Function
+
+    ''' <summary>
+    ''' A finished invoice of the given date and number, made with parameterised SQL: the car
+    ''' ABC-123, its owner who pays (GSM as given, e-mail maija@example.fi), one labour row
+    ''' "Jarrujen huolto" and one parts row "Jarrupalat". With avaa it is loaded into the main window
+    ''' as the user does, through "Hallinnoi laskuja" and "Valitse". Returns tblLaskut.Rivi.
+    ''' </summary>
+    Public Shared Function ViestiLasku(numero As Long, pvm As Date, Optional avaa As Boolean = True, Optional valmis As Boolean = True, Optional gsm As String = "0401234567") As Long
+        Kysely("INSERT INTO tblAsiakkaat (AsiakkaanNimi, Laskutusosoite, Postinumero, Postitoimipaikka, GSM, Sähköposti) VALUES (@p0, @p1, @p2, @p3, @p4, @p5); " &
+               "INSERT INTO tblAutot (Rekisteritunnus, Merkki, Malli) VALUES (@p6, @p7, @p8)",
+               "Maija Maksaja", "Kotikatu 1", "00100", "HELSINKI", gsm, "maija@example.fi", "ABC-123", "Volvo", "V70")
+        Dim asiakas = CLng(Kysely("SELECT MAX(Rivi) FROM tblAsiakkaat").Rows(0)(0))
+        Dim auto = CLng(Kysely("SELECT MAX(Rivi) FROM tblAutot").Rows(0)(0))
+        Kysely("INSERT INTO tblLaskut (Valmis, Laskunpvm, Viitenumero, Eräpvm, Yhteensä_eur, ALV_eur, Laskutuslisä, ALV_nolla, Maksettu, Laskunumero, " &
+               "TyötYhteensä_eur, OsatYhteensä_eur, Maksutapa, OmRivi, HaRivi, MaRivi, Autorivi, Maksaja, AlvPro) " &
+               "VALUES (@p0, @p1, @p2, @p3, 124.00, 24.00, 0, 0, 0, @p4, 74.40, 49.60, 'Lasku', @p5, 0, @p5, @p6, 'OM', '24')",
+               valmis, pvm, numero & "3", pvm.AddDays(14), numero, asiakas, auto)
+        Dim rivi = CLng(Kysely("SELECT MAX(Rivi) FROM tblLaskut").Rows(0)(0))
+        Kysely("INSERT INTO tblLaskunAutot (LaskuRivi, Rivi, Rekisteritunnus, Merkki, Malli) VALUES (@p0, @p1, 'ABC-123', 'Volvo', 'V70'); " &
+               "INSERT INTO tblLaskunbAsiakkaat (LaskuRivi, AsiakasRivi, Rooli, AsiakkaanNimi, Laskutusosoite, Postinumero, Postitoimipaikka, GSM, Sähköposti) " &
+               "SELECT @p0, Rivi, 'OM', AsiakkaanNimi, Laskutusosoite, Postinumero, Postitoimipaikka, GSM, Sähköposti FROM tblAsiakkaat WHERE Rivi = @p2; " &
+               "INSERT INTO tblLaskunbAsiakkaat (LaskuRivi, AsiakasRivi, Rooli, AsiakkaanNimi, Laskutusosoite, Postinumero, Postitoimipaikka, GSM, Sähköposti) " &
+               "SELECT @p0, Rivi, 'MA', AsiakkaanNimi, Laskutusosoite, Postinumero, Postitoimipaikka, GSM, Sähköposti FROM tblAsiakkaat WHERE Rivi = @p2; " &
+               "INSERT INTO tblTyöerittely (Laskurivi, Rivi, Kuvaus, Määrä, Yksikkö, Veloitus, AleProsentti, Yhteensä, YhteensäALV, ALV, EiLaskulle) VALUES (@p0, 1, 'Jarrujen huolto', 1.5, 'h', 40, 0, 60, 74.40, 24, 0); " &
+               "INSERT INTO tblOsaerittely (Laskurivi, Rivi, Kuvaus, Määrä, Yksikkö, Veloitus, AleProsentti, Yhteensä, YhteensäALV, ALV, AlvPro) VALUES (@p0, 1, 'Jarrupalat', 2, 'kpl', 20, 0, 40, 49.60, 24, 24)",
+               rivi, auto, asiakas)
+        If avaa Then
+            Kun(Of frmValitseLasku)(
+                Sub(f)
+                    f.LaskutDataGridView.CurrentCell = f.LaskutDataGridView.Rows.Cast(Of DataGridViewRow).First(Function(r) CLng(r.Cells(0).Value) = rivi).Cells(1)
+                    f.btnValitse.PerformClick()
+                End Sub)
+            Global.ValraZo.My.MyProject.Forms.FrmMDIpää.HallinnoiLaskujaToolStripMenuItem.PerformClick()
+        End If
+        Return rivi
+    End Function
+
+    ''' <summary>
+    ''' Disposes the dialogs that the scenario acted on, the newest first: Mono finalizes the forms
+    ''' still alive at exit, and a dialog finalized after its owner lays out from the finalizer
+    ''' thread, which fails.
+    ''' </summary>
+    Public Shared Sub Hävitä()
+        For Each f In Hoidetut.Reverse().ToList()
+            f.Dispose()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Like Kun, but acts only once valmis holds for the form and no message box is open: frmMail's
+    ''' and frmSMS's Load let messages through (their warnings), and would be acted on half-way.
+    ''' </summary>
+    Public Shared Sub KunValmis(Of T As Form)(valmis As Func(Of T, Boolean), toimi As Action(Of T))
+        Kun(Of T)(
+            Sub(f)
+                If valmis(f) AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(l) l.GetType().Name = "MessageBoxForm") Then
+                    toimi(f)
+                Else
+                    Hoidetut.Remove(f)
+                End If
+            End Sub)
+    End Sub
+
+    ''' <summary>Saves as polku in the file dialog that opens (Mono's FileDialog shows a form of its own).</summary>
+    Public Shared Sub Tallenna(polku As String)
+        Const Kentat = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Kun(Of Form)(
+            Sub(f)
+                Dim dialogi = TryCast(f.GetType().GetField("owner", Kentat)?.GetValue(f), FileDialog)
+                If dialogi Is Nothing Then Return
+                CType(GetType(FileDialog).GetField("fileNameComboBox", Kentat).GetValue(dialogi), ComboBox).Text = polku
+                CType(GetType(FileDialog).GetField("openSaveButton", Kentat).GetValue(dialogi), Button).PerformClick()
+            End Sub)
+    End Sub
+
+    ''' <summary>The messages that the test's SMTP server got from lähettäjä, as they were sent.</summary>
+    Public Shared Function Postit(lähettäjä As String) As List(Of String)
+        Dim kansio = Path.Combine(Environment.GetEnvironmentVariable("VALRAZO_TEST_SMTP_DIR"), "new")
+        Return Directory.GetFiles(kansio).Select(Function(f) File.ReadAllText(f)).Where(Function(t) t.Contains("X-MailFrom: " & lähettäjä)).ToList()
+    End Function
+
+    ''' <summary>The attachment of a mail by its file name, decoded from Base64.</summary>
+    Public Shared Function Liite(viesti As String, nimi As String) As Byte()
+        Dim osa = Regex.Match(viesti, "name=""?" & Regex.Escape(nimi) & "[\s\S]*?\r?\n\r?\n([A-Za-z0-9+/=\r\n]+)")
+        Assert.True(osa.Success, "liite " & nimi)
+        Return Convert.FromBase64String(osa.Groups(1).Value)
+    End Function
+
+End Class
+
+Public Class ViestitTests
+
+    ' J30: "Sähköpostiasetukset" of "Yrityksen tiedot" refuses a missing server, and a missing user
+    ' for SSL, with its own messages; then saves the settings, the password encrypted, and "Uusi"
+    ' reads them back.
+    <Fact>
+    Public Sub Sahkopostiasetukset_TarkistaaJaTallentaa()
+        Ohjelma.Aja("ViestitTests.Sahkopostiasetukset")
+    End Sub
+
+    Public Shared Sub Sahkopostiasetukset()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Ohjelma.Kun(Of frmEmailSettings)(
+            Sub(f)
+                f.txtSMTP.Text = ""
+                f.btnTallenna.PerformClick()
+                f.txtSMTP.Text = "127.0.0.1"
+                f.cboTapa.Text = "SSL salattu"
+                f.btnTallenna.PerformClick()
+                f.txtTunnus.Text = "korjaamo"
+                f.btnTallenna.PerformClick()
+                f.txtSalasana.Text = "salainen"
+                f.cboPortti.Text = "2525"
+                f.txtAllekirjoitus.Text = "Terveisin Autokorjaamo"
+                f.btnTallenna.PerformClick()
+            End Sub)
+        Ohjelma.Kun(Of frmYritys)(
+            Sub(f)
+                f.btnSähköposti.PerformClick()
+                f.Cancel_Button.PerformClick()
+            End Sub)
+        ikkuna.YrityksenTiedotToolStripMenuItem.PerformClick()
+        Assert.Equal({"ValraZo: Olisiko aika tehdä varmuuskopiointi?", "Varoitus: Palvelimen osoite puuttuu!",
+                      "Varoitus: Käyttäjätunnus puuttuu!", "Varoitus: Salasana puuttuu!"}, Ohjelma.Viestit)
+        Dim yritys = Ohjelma.Kysely("SELECT SMTP, Salaus, Portti, MailTunnus, Salasana, Allekirjoitus FROM tblYritys").Rows(0)
+        Assert.Equal({"127.0.0.1", "SSL salattu", "2525", "korjaamo", "Terveisin Autokorjaamo"},
+                     {yritys("SMTP"), yritys("Salaus"), yritys("Portti"), yritys("MailTunnus"), yritys("Allekirjoitus")})
+        Assert.NotEqual("salainen", CStr(yritys("Salasana")))
+        ikkuna.NewToolStripButton.PerformClick()
+        Assert.Equal({"127.0.0.1", "SSL salattu", "2525", "korjaamo", "salainen"}, {Perus.SMTP, Perus.Salaus, Perus.Portti, Perus.MailTunnus, Perus.Salasana})
+        Ohjelma.Hävitä()
+    End Sub
+
+    ' J15: "Lähetä lasku sähköpostilla" renders the invoice to a PDF and mails it to the payer.
+    <Fact>
+    Public Sub LaskuSahkopostilla_LahettaaPdfnMaksajalle()
+        Ohjelma.Aja("ViestitTests.LaskuSahkopostilla")
+    End Sub
+
+    Public Shared Sub LaskuSahkopostilla()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Dim lähettäjä = Ohjelma.Postiasetukset()
+        Ohjelma.ViestiLasku(1001, Date.Today)
+        Ohjelma.KunValmis(Of frmMail)(Function(f) f.txtLiite.Text <> "",
+            Sub(f)
+                Assert.Equal("maija@example.fi", f.txtTo.Text)
+                f.OK_Button.PerformClick()
+            End Sub)
+        ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
+        ikkuna.btnMailPdf.PerformClick()
+        Dim viesti = Assert.Single(Ohjelma.Postit(lähettäjä))
+        Assert.Contains("X-RcptTo: maija@example.fi", viesti)
+        Assert.Contains("Subject: Lasku", viesti)
+        Dim pdf = Text.Encoding.GetEncoding("iso-8859-1").GetString(Ohjelma.Liite(viesti, "Lasku_liite.pdf"))
+        Assert.StartsWith("%PDF", pdf)
+        Assert.Contains("Jarrujen huolto", pdf)
+        Assert.Contains("Jarrupalat", pdf)
+        Ohjelma.Hävitä()
+    End Sub
+
+    ' J16 by e-mail: "SMS" fills the text from the SMSviesti setting and the payer's GSM number and,
+    ' with the Quriiri setting on, mails it to the gateway with the API key as the subject.
+    <Fact>
+    Public Sub TekstiviestiQuriirilla_LahettaaPostinaYhdyskaytavalle()
+        Ohjelma.Aja("ViestitTests.TekstiviestiQuriirilla")
+    End Sub
+
+    Public Shared Sub TekstiviestiQuriirilla()
+        With Global.ValraZo.My.MySettings.Default
+            .Quriiri = True
+            .QuriiriAPI = "avain-123"
+            .ComPortti = "1"
+            .SMSviesti = "Autonne [rekkari] ([merkki] [malli]) on valmis. [yritys], [vastuuhenkilö]"
+        End With
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Ohjelma.Kysely("UPDATE tblYritys SET Tunnus = @p0, Vastuuhenkilö = @p1", "Autokorjaamo Oy", "Pekka")
+        Dim lähettäjä = Ohjelma.Postiasetukset()
+        Ohjelma.ViestiLasku(1001, Date.Today)
+        Ohjelma.KunValmis(Of frmSMS)(Function(f) f.txtBody.Text <> "", Sub(f) f.OK_Button.PerformClick())
+        ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
+        ikkuna.btnSMS.PerformClick()
+        Assert.Contains("OK_Button_Click: Viesti lähetetty", Ohjelma.Viestit)
+        Dim viesti = Assert.Single(Ohjelma.Postit(lähettäjä))
+        Assert.Contains("X-RcptTo: +358401234567@smsapi.quriiri.fi", viesti)
+        Assert.Contains("Subject: avain-123", viesti)
+        Assert.Contains("Autonne ABC-123 (Volvo V70) on valmis. Autokorjaamo Oy, Pekka", viesti)
+        Ohjelma.Hävitä()
+    End Sub
+
+    ' J16 by the modem: with Quriiri off, "Lähetä" sends the text through SMS.SMSCOMMS on the COM
+    ' port of the ComPortti setting (Mono opens COM<n> from the working folder).
+    <Fact>
+    Public Sub TekstiviestiModeemilla_LahettaaAtKomennoin()
+        Ohjelma.Aja("ViestitTests.TekstiviestiModeemilla")
+    End Sub
+
+    Public Shared Sub TekstiviestiModeemilla()
+        Dim modeemi = Environment.GetEnvironmentVariable("VALRAZO_TEST_MODEM")
+        Directory.SetCurrentDirectory(Path.GetDirectoryName(modeemi))
+        With Global.ValraZo.My.MySettings.Default
+            .Quriiri = False
+            .ComPortti = Path.GetFileName(modeemi).Substring(3)
+            .SMSviesti = "Autonne [rekkari] on valmis."
+        End With
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Ohjelma.ViestiLasku(1001, Date.Today)
+        Ohjelma.KunValmis(Of frmSMS)(Function(f) f.txtBody.Text <> "",
+            Sub(f)
+                f.OK_Button.PerformClick()
+                f.Cancel_Button.PerformClick()
+            End Sub)
+        ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
+        ikkuna.btnSMS.PerformClick()
+        Assert.EndsWith("AT" & vbLf & "AT+CMGF=1" & vbLf & "AT+CMGS=""+358401234567""" & vbLf & "+358401234567: Autonne ABC-123 on valmis." & vbLf,
+                        File.ReadAllText(Environment.GetEnvironmentVariable("VALRAZO_TEST_MODEM_LOG")))
+        Ohjelma.Hävitä()
+    End Sub
+
+    ' J41: "Vie laskujen tiedot tiedostoon" writes the finished invoices of the dates as ;-CSV with a
+    ' header, and frmMailCSV mails the file.
+    <Fact>
+    Public Sub LaskutCsv_KirjoittaaKaudenLaskutJaLahettaa()
+        Ohjelma.Aja("ViestitTests.LaskutCsv")
+    End Sub
+
+    Public Shared Sub LaskutCsv()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Dim lähettäjä = Ohjelma.Postiasetukset()
+        Ohjelma.ViestiLasku(1001, #1/10/2024#, avaa:=False)
+        Ohjelma.ViestiLasku(1002, #1/31/2024#, avaa:=False)
+        Ohjelma.ViestiLasku(1003, #2/1/2024#, avaa:=False)
+        Ohjelma.ViestiLasku(1004, #1/15/2024#, avaa:=False, valmis:=False)
+        Ohjelma.Kun(Of FrmLaskutCSV)(
+            Sub(f)
+                f.txtAlku.Text = "1.1.2024"
+                f.txtLoppu.Text = "31.1.2024"
+                f.OK_Button.PerformClick()
+            End Sub)
+        Ohjelma.Tallenna(Path.GetFullPath("Laskut_tammikuu.csv"))
+        Ohjelma.Kun(Of frmMailCSV)(
+            Sub(f)
+                Assert.Equal("Kuukauden 1/2024 laskut", f.txtHeader.Text)
+                f.txtTo.Text = "kirjanpito@example.fi"
+                f.OK_Button.PerformClick()
+            End Sub)
+        ikkuna.VieTiedotCSVToolStripMenuItem.PerformClick()
+        Dim viesti = Assert.Single(Ohjelma.Postit(lähettäjä))
+        Assert.Contains("Subject: Kuukauden 1/2024 laskut", viesti)
+        Dim rivit = Text.Encoding.UTF8.GetString(Ohjelma.Liite(viesti, "Laskut_tammikuu.csv")).Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        Assert.Equal("Laskunpvm;Rekisteritunnus;Merkki;Malli;Omistaja;Haltija;Maksaja;Tyot;Osat;Alv;Yhteensa;Viitenumero;Erapvm;Laskunumero;Maksutapa;OM_asnro;HA_asnro;MA_asnro", rivit(0))
+        Assert.Equal({"1001", "1002"}, rivit.Skip(1).Select(Function(r) r.Split(";"c)(13)).OrderBy(Function(n) n))
+        Ohjelma.Hävitä()
+    End Sub
+
+    ' frmMail without the company's SMTP server: Load warns, and "Lähetä" refuses a missing recipient
+    ' and then the missing server with the form's own messages; nothing is sent.
+    <Fact>
+    Public Sub Lasku_IlmanPalvelintaEiLaheta()
+        Ohjelma.Aja("ViestitTests.IlmanPalvelinta")
+    End Sub
+
+    Public Shared Sub IlmanPalvelinta()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Dim lähettäjä = Ohjelma.Postiasetukset()
+        Ohjelma.Kysely("UPDATE tblYritys SET SMTP = NULL")
+        ikkuna.NewToolStripButton.PerformClick()
+        Ohjelma.ViestiLasku(1001, Date.Today)
+        Ohjelma.KunValmis(Of frmMail)(Function(f) f.txtLiite.Text <> "",
+            Sub(f)
+                f.txtTo.Text = ""
+                f.OK_Button.PerformClick()
+                f.txtTo.Text = "maija@example.fi"
+                f.OK_Button.PerformClick()
+                f.Cancel_Button.PerformClick()
+            End Sub)
+        ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
+        ikkuna.btnMailPdf.PerformClick()
+        Assert.Equal({"Varoitus: SMTP-palvelimen osoite puuttuu!" & Environment.NewLine & "Lisää palvelin perustietoihin.",
+                      "Varoitus: Vastaanottaja puuttuu!", "Varoitus: SMTP-palvelimen osoite puuttuu!"}, Ohjelma.Viestit.Skip(1))
+        Assert.Empty(Ohjelma.Postit(lähettäjä))
+        Ohjelma.Hävitä()
+    End Sub
+
+    ' frmSMS: a number that starts with "+" is kept as it is; only the placeholders as written are
+    ' replaced; a missing COM port is warned about, and a missing recipient refused.
+    <Fact>
+    Public Sub Tekstiviesti_NumeroJaPaikanpitajat()
+        Ohjelma.Aja("ViestitTests.TekstiviestinTeksti")
+    End Sub
+
+    Public Shared Sub TekstiviestinTeksti()
+        With Global.ValraZo.My.MySettings.Default
+            .ComPortti = ""
+            .SMSviesti = "[rekkari] [REKKARI] [merkki] [malli] [yritys]"
+        End With
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Ohjelma.Kysely("UPDATE tblYritys SET Tunnus = @p0", "Autokorjaamo Oy")
+        ikkuna.NewToolStripButton.PerformClick()
+        Ohjelma.ViestiLasku(1001, Date.Today, gsm:="+46701234567")
+        Ohjelma.KunValmis(Of frmSMS)(Function(f) f.txtBody.Text <> "",
+            Sub(f)
+                Assert.Equal("+46701234567", f.txtTo.Text)
+                Assert.Equal("ABC-123 [REKKARI] Volvo V70 Autokorjaamo Oy", f.txtBody.Text)
+                f.txtTo.Text = ""
+                f.OK_Button.PerformClick()
+                f.Cancel_Button.PerformClick()
+            End Sub)
+        ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
+        ikkuna.btnSMS.PerformClick()
+        Assert.Equal({"Varoitus: COM-portin tiedot puuttuu!" & Environment.NewLine & "Lisää portti perustietoihin.",
+                      "Varoitus: Vastaanottaja puuttuu!"}, Ohjelma.Viestit.Skip(1))
+        Ohjelma.Hävitä()
+    End Sub
+
+    ' FrmLaskutCSV: a date that doesn't parse is refused; "Procountor testi" writes, without a header,
+    ' the first N finished invoices of the dates, each as an M row followed by its labour and parts rows.
+    <Fact>
+    Public Sub LaskutCsv_ProcountorTesti()
+        Ohjelma.Aja("ViestitTests.ProcountorTesti")
+    End Sub
+
+    Public Shared Sub ProcountorTesti()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Ohjelma.Postiasetukset()
+        Ohjelma.ViestiLasku(1001, #1/10/2024#, avaa:=False)
+        Ohjelma.ViestiLasku(1002, #1/20/2024#, avaa:=False)
+        Dim tiedosto = Path.GetFullPath("Procountor.csv")
+        Ohjelma.Kun(Of FrmLaskutCSV)(
+            Sub(f)
+                f.txtAlku.Text = "32.1.2024"
+                f.OK_Button.PerformClick()
+                f.txtAlku.Text = "1.1.2024"
+                f.txtLoppu.Text = "31.1.2024"
+                f.cheProC.Checked = True
+                f.txtlkm.Text = "1"
+                f.OK_Button.PerformClick()
+            End Sub)
+        Ohjelma.Tallenna(tiedosto)
+        Ohjelma.Kun(Of frmMailCSV)(Sub(f) f.Cancel_Button.PerformClick())
+        ikkuna.VieTiedotCSVToolStripMenuItem.PerformClick()
+        Assert.Equal({"Virhe_VieLaskuCSV: Alkaen pvm virheellinen"}, Ohjelma.Viestit.Skip(1))
+        Dim rivit = File.ReadAllLines(tiedosto)
+        Assert.Equal(3, rivit.Length)
+        Assert.StartsWith("M;EUR;", rivit(0))
+        Assert.StartsWith(";Jarrujen huolto;;1.50;h;40.00;", rivit(1))
+        Assert.StartsWith(";Jarrupalat;;2.00;kpl;20.00;", rivit(2))
+        Ohjelma.Hävitä()
+    End Sub
+
+End Class
