@@ -42,8 +42,8 @@ Partial Public Class Ohjelma
                "SELECT @p0, Rivi, 'OM', AsiakkaanNimi, Laskutusosoite, Postinumero, Postitoimipaikka, GSM, Sähköposti FROM tblAsiakkaat WHERE Rivi = @p2; " &
                "INSERT INTO tblLaskunbAsiakkaat (LaskuRivi, AsiakasRivi, Rooli, AsiakkaanNimi, Laskutusosoite, Postinumero, Postitoimipaikka, GSM, Sähköposti) " &
                "SELECT @p0, Rivi, 'MA', AsiakkaanNimi, Laskutusosoite, Postinumero, Postitoimipaikka, GSM, Sähköposti FROM tblAsiakkaat WHERE Rivi = @p2; " &
-               "INSERT INTO tblTyöerittely (Laskurivi, Rivi, Kuvaus, Määrä, Yksikkö, Veloitus, AleProsentti, Yhteensä, YhteensäALV, ALV, EiLaskulle) VALUES (@p0, 1, 'Jarrujen huolto', 1.5, 'h', 40, 0, 60, 74.40, 24, 0); " &
-               "INSERT INTO tblOsaerittely (Laskurivi, Rivi, Kuvaus, Määrä, Yksikkö, Veloitus, AleProsentti, Yhteensä, YhteensäALV, ALV, AlvPro) VALUES (@p0, 1, 'Jarrupalat', 2, 'kpl', 20, 0, 40, 49.60, 24, 24)",
+               "INSERT INTO tblTyöerittely (Laskurivi, Rivi, Kuvaus, Määrä, Yksikkö, Veloitus, AleProsentti, Yhteensä, YhteensäALV, ALV, EiLaskulle, YhtEiAlv) VALUES (@p0, 1, 'Jarrujen huolto', 1.5, 'h', 49.60, 0, 74.40, 74.40, 14.40, '', 60); " &
+               "INSERT INTO tblOsaerittely (Laskurivi, Rivi, Kuvaus, Määrä, Yksikkö, Veloitus, AleProsentti, Yhteensä, YhteensäALV, ALV, AlvPro, YhtEiAlv) VALUES (@p0, 1, 'Jarrupalat', 2, 'kpl', 24.80, 0, 49.60, 49.60, 9.60, 24, 40)",
                rivi, auto, asiakas)
         If avaa Then
             Kun(Of frmValitseLasku)(
@@ -161,7 +161,7 @@ Public Class ViestitTests
     Public Shared Sub LaskuSahkopostilla()
         Dim ikkuna = Ohjelma.Pääikkuna()
         Dim lähettäjä = Ohjelma.Postiasetukset()
-        Ohjelma.ViestiLasku(1001, Date.Today)
+        Dim rivi = Ohjelma.ViestiLasku(1001, Date.Today)
         Ohjelma.KunValmis(Of frmMail)(Function(f) f.txtLiite.Text <> "",
             Sub(f)
                 Assert.Equal("maija@example.fi", f.txtTo.Text)
@@ -176,6 +176,9 @@ Public Class ViestitTests
         Assert.StartsWith("%PDF", pdf)
         Assert.Contains("Jarrujen huolto", pdf)
         Assert.Contains("Jarrupalat", pdf)
+        ' The bank barcode: 4, the IBAN's digits, the cents, 000, the reference, the due date.
+        Assert.Equal("4" & "2112345600000785" & "00012400" & "000" & "10013".PadLeft(20, "0"c) & Date.Today.AddDays(14).ToString("yyMMdd"),
+                     CStr(Ohjelma.Kysely("SELECT VirtuaaliViivakoodi FROM tblLaskut WHERE Rivi = @p0", rivi).Rows(0)(0)))
         Ohjelma.Hävitä()
     End Sub
 
@@ -363,8 +366,8 @@ Public Class ViestitTests
         Dim rivit = File.ReadAllLines(tiedosto)
         Assert.Equal(3, rivit.Length)
         Assert.StartsWith("M;EUR;", rivit(0))
-        Assert.StartsWith(";Jarrujen huolto;;1.50;h;40.00;", rivit(1))
-        Assert.StartsWith(";Jarrupalat;;2.00;kpl;20.00;", rivit(2))
+        Assert.StartsWith(";Jarrujen huolto;;1.50;h;49.60;", rivit(1))
+        Assert.StartsWith(";Jarrupalat;;2.00;kpl;24.80;", rivit(2))
         Ohjelma.Hävitä()
     End Sub
 
