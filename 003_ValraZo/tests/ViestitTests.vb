@@ -89,6 +89,12 @@ Partial Public Class Ohjelma
             Sub(f)
                 Dim dialogi = TryCast(f.GetType().GetField("owner", Kentat)?.GetValue(f), FileDialog)
                 If dialogi Is Nothing Then Return
+                ' Mono fills the file list from a thread of its own, which fails when the dialog has
+                ' closed before it has done: the dialog is answered once the list is there.
+                If CType(GetType(FileDialog).GetField("mwfFileView", Kentat).GetValue(dialogi), ListView).Items.Count = 0 Then
+                    Hoidetut.Remove(f)
+                    Return
+                End If
                 CType(GetType(FileDialog).GetField("fileNameComboBox", Kentat).GetValue(dialogi), ComboBox).Text = polku
                 CType(GetType(FileDialog).GetField("openSaveButton", Kentat).GetValue(dialogi), Button).PerformClick()
             End Sub)
