@@ -84,6 +84,10 @@ Public Module Driver
 
     Private typedName As Boolean
 
+    Private Function Descendants(control As Control) As IEnumerable(Of Control)
+        Return control.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Descendants(c)))
+    End Function
+
     ' Mono's MessageBox and file dialog are managed forms. The file dialog gets the bare file name, so it
     ' opens the file only if it was opened in WanhatVersiot; shown again, it is cancelled.
     Private Sub AnswerDialogs(form As Form, answer As String)
@@ -94,6 +98,8 @@ Public Module Driver
                 button = buttons.First(Function(b) b.Text = answer OrElse b.Text = "OK")
             ElseIf typedName Then
                 button = buttons.First(Function(b) b.Text = "Cancel")
+            ElseIf Not Descendants(dialog).OfType(Of ListView)().Any(Function(l) l.Items.Count > 0) Then
+                Continue For ' Mono fills the file list from a thread of its own, which fails if the dialog closes first
             Else
                 Dim fileName = dialog.Controls.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.Text = "*.exe")
                 If fileName IsNot Nothing Then fileName.Text = "ValraZo_old.exe"
