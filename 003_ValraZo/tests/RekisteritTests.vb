@@ -2,20 +2,43 @@
 ' J42, J44, J47, J50-J52 and the idle exit), run from the main window's menus as a user runs them.
 Public Class RekisteritTests
 
-    ''' <summary>Clicks, and runs toimi on the dialog of type T that opens; then closes it. What
-    ''' fails inside the dialog fails here.</summary>
+    ' Mono finalizes the forms still alive at exit, and a dialog form finalized after its owner or
+    ' owned forms lays them out from the finalizer thread, which fails: the dialogs that the program
+    ' keeps are disposed before, the newest first.
+    Private Shared ReadOnly Dialogit As New List(Of Form)
+
+    Shared Sub New()
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Dialogit.AsEnumerable().Reverse().ToList().ForEach(Sub(f) f.Dispose())
+    End Sub
+
+    ''' <summary>Clicks, and runs toimi once on the dialog of type T that opens (the program opens the
+    ''' same default instance again and again); then closes it. What fails inside fails here.</summary>
     Friend Shared Sub Dialogissa(Of T As Form)(klikkaa As Action, toimi As Action(Of T))
         Dim virhe As Exception = Nothing
-        Ohjelma.Kun(Of T)(Sub(f)
-                              Try
-                                  toimi(f)
-                              Catch ex As Exception
-                                  virhe = ex
-                              End Try
-                              f.Close()
-                          End Sub)
+        Dim avattu = False
+        Dim ajastin As New Timer With {.Interval = 100}
+        AddHandler ajastin.Tick,
+            Sub()
+                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(l) l.Visible)
+                If f Is Nothing OrElse avattu Then Return
+                avattu = True
+                ajastin.Stop()
+                If Not Dialogit.Contains(f) Then Dialogit.Add(f)
+                f.BeginInvoke(New MethodInvoker(
+                    Sub()
+                        Try
+                            toimi(f)
+                        Catch ex As Exception
+                            virhe = ex
+                        End Try
+                        f.Close()
+                    End Sub))
+            End Sub
+        ajastin.Start()
         klikkaa()
+        ajastin.Dispose()
         If virhe IsNot Nothing Then Throw New Exception(GetType(T).Name, virhe)
+        Assert.True(avattu, GetType(T).Name)
     End Sub
 
     ''' <summary>Clicks the cell of the row whose column sarake holds arvo.</summary>
@@ -91,5 +114,155 @@ Public Class RekisteritTests
                      asiakkaat.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
         Assert.Empty(Ohjelma.Viestit.Skip(1))
     End Sub
+
+    ' ---- J19 own works and the parts linked to a work ----
+
+    <Fact>
+    Public Sub OmatTyot_TallentaaTyonJaSenOsat()
+        Ohjelma.Aja("RekisteritTests.OmatTyot")
+    End Sub
+
+    Public Shared Sub OmatTyot()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Ohjelma.Kysely("INSERT INTO tblVaraosaVarasto (Koodi, Varaosanimike, Yksikköhinta, Yksikkö) VALUES ('OS-1', 'Öljynsuodatin', '12,50', 'kpl');" &
+                       "INSERT INTO tblOmatTyöt (Koodi, Työnimike) VALUES ('VANHA', 'Poistuva työ')")
+        Dialogissa(Of frmOmatTyöt)(AddressOf ikkuna.OmatTyötToolStripMenuItem.PerformClick,
+            Sub(f)
+                Dim grid = f.DataGridView1
+                f.BindingNavigatorAddNewItem.PerformClick()
+                grid.CurrentCell = grid.Rows(f.TblOmatTyötBindingSource.Count - 1).Cells(0)
+                Kirjoita(grid, "KoodiDataGridViewTextBoxColumn", "OV")
+                Kirjoita(grid, "TyönimikeDataGridViewTextBoxColumn", "Öljynvaihto")
+                Kirjoita(grid, "TuntihintaDataGridViewTextBoxColumn", "1")
+                Kirjoita(grid, "Yksikkö", "h")
+                Kirjoita(grid, "Ahinta", "80")
+                f.SaveToolStripButton.PerformClick()
+                ' The parts of the work: the filter is moved over and given a quantity.
+                Valitse(grid, "KoodiDataGridViewTextBoxColumn", "OV")
+                Dialogissa(Of frmTyönOsat)(AddressOf f.btnLisääOsat.PerformClick,
+                    Sub(o)
+                        Assert.Equal("Öljynvaihto", o.lblOsaNimike.Text)
+                        Valitse(o.dgvOmatVaraosat, "Column0", "OS-1")
+                        o.btnLisää.PerformClick()
+                        Valitse(o.dgvTyönVaraosat, "DataGridViewTextBoxColumn1", "OS-1")
+                        Kirjoita(o.dgvTyönVaraosat, "DataGridViewTextBoxColumn6", "2,5")
+                        o.btnTallenna.PerformClick()
+                    End Sub)
+                Valitse(grid, "KoodiDataGridViewTextBoxColumn", "VANHA")
+                f.BindingNavigatorDeleteItem.PerformClick()
+            End Sub)
+        Dim tyo = Ohjelma.Kysely("SELECT Koodi, Työnimike, Tuntihinta, Yksikkö, Ahinta, Rivi FROM tblOmatTyöt").Rows.Cast(Of DataRow).Single()
+        Assert.Equal("OV Öljynvaihto 1 h 80", String.Join(" ", tyo.ItemArray.Take(5)))
+        Dim osa = Ohjelma.Kysely("SELECT o.Koodi, t.Määrä FROM tblOmienTöidenOsat t JOIN tblVaraosaVarasto o ON o.Rivi = t.OsaRivi WHERE t.TyöRivi = @p0", tyo("Rivi")).Rows.Cast(Of DataRow).Single()
+        Assert.Equal("OS-1", osa(0))
+        Assert.Equal(2.5D, CDec(osa(1)))
+        Assert.Empty(Ohjelma.Viestit.Skip(1))
+    End Sub
+
+    ' ---- J20 parts stock ----
+
+    <Fact>
+    Public Sub Varaosavarasto_HakeeTallentaaPoistaaHinnastorivitJaLiittaaTyon()
+        Ohjelma.Aja("RekisteritTests.Varaosavarasto")
+    End Sub
+
+    Public Shared Sub Varaosavarasto()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Ohjelma.Kysely("INSERT INTO tblVaraosaVarasto (Koodi, Varaosanimike, Toimittaja, Määrä) VALUES ('JP-1', 'Jarrupala', 'Oma', '1');" &
+                       "INSERT INTO tblVaraosaVarasto (Koodi, Varaosanimike, Toimittaja) VALUES ('AF-1', 'Jarrulevy', 'Autofutur - AD');" &
+                       "INSERT INTO tblVaraosaVarasto (Koodi, Varaosanimike, Toimittaja) VALUES ('BM-1', 'Suodatin', 'BMW');" &
+                       "INSERT INTO tblVaraosaVarasto (Koodi, Varaosanimike, Toimittaja) VALUES ('OR-1', 'Hihna', 'Örum');" &
+                       "INSERT INTO tblOmatTyöt (Koodi, Työnimike, Tuntihinta) VALUES ('JV', 'Jarrujen vaihto', '1,5')")
+        Ohjelma.Vastaukset("Jatketaanko?") = "Yes"
+        Dialogissa(Of frmVaraosavarasto)(AddressOf ikkuna.VaraosavarastoToolStripMenuItem.PerformClick,
+            Sub(f)
+                Dim grid = f.TblVaraosaVarastoDataGridView
+                Assert.Equal(4, f.TblVaraosaVarastoBindingSource.Count)
+                f.optNimike.Checked = True
+                f.txtOsa.Text = "jarru"
+                f.btnHae.PerformClick()
+                Assert.Equal(2, f.TblVaraosaVarastoBindingSource.Count)
+                Valitse(grid, "DataGridViewTextBoxColumn1", "JP-1")
+                Kirjoita(grid, "DataGridViewTextBoxColumn6", "5")
+                f.TblVaraosaVarastoBindingNavigatorSaveItem.PerformClick()
+                f.btnPoistaHinnastoRivit.PerformClick()
+                Assert.Equal(1, f.TblVaraosaVarastoBindingSource.Count)
+                Valitse(grid, "DataGridViewTextBoxColumn1", "JP-1")
+                Dialogissa(Of frmOsanTyöt)(AddressOf f.btnOsanTyöt.PerformClick,
+                    Sub(o)
+                        Valitse(o.dgvOmatTyöt, "Column0", "JV")
+                        o.btnLisää.PerformClick()
+                        Valitse(o.dgvOsanTyöt, "DataGridViewTextBoxColumn1", "JV")
+                        Kirjoita(o.dgvOsanTyöt, "DataGridViewTextBoxColumn3", "2")
+                        o.btnTallenna.PerformClick()
+                    End Sub)
+            End Sub)
+        Assert.Equal({"JP-1 Jarrupala 5"}, Ohjelma.Kysely("SELECT Koodi, Varaosanimike, Määrä FROM tblVaraosaVarasto").Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+        Dim tyo = Ohjelma.Kysely("SELECT t.Koodi, l.Määrä FROM tblOsienTyöt l JOIN tblOmatTyöt t ON t.Rivi = l.TyöRivi JOIN tblVaraosaVarasto o ON o.Rivi = l.OsaRivi WHERE o.Koodi = 'JP-1'").Rows.Cast(Of DataRow).Single()
+        Assert.Equal("JV", tyo(0))
+        Assert.Equal(2D, CDec(tyo(1)))
+        Assert.Equal({"ValraZo: Olisiko aika tehdä varmuuskopiointi?",
+                      "Rivien poisto: Kaikki hinnastoista tuodut varaosarivit poistetaan Varaosavarastosta, toimintoa ei voi peruuttaa. Jatketaanko?",
+                      ": Kaikki hinnastorivit on poistettu"}, Ohjelma.Viestit)
+    End Sub
+
+    ' ---- J21 price change by supplier or product group ----
+
+    <Fact>
+    Public Sub Hintojenmuutos_KorottaaToimittajanTaiTuoteryhmanHinnat()
+        Ohjelma.Aja("RekisteritTests.Hintojenmuutos")
+    End Sub
+
+    Public Shared Sub Hintojenmuutos()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        Ohjelma.Kysely("INSERT INTO tblVaraosaVarasto (Koodi, Yksikköhinta, Netto, Toimittaja, Tuoteryhmä) VALUES ('A', '10,00', '8', 'Oma', 'Jarrut');" &
+                       "INSERT INTO tblVaraosaVarasto (Koodi, Yksikköhinta, Netto, Toimittaja, Tuoteryhmä) VALUES ('B', '20', '', 'Muu', 'Jarrut');" &
+                       "INSERT INTO tblVaraosaVarasto (Koodi, Yksikköhinta, Netto, Toimittaja, Tuoteryhmä) VALUES ('C', '', '5', 'Muu', 'Suodattimet')")
+        Dim hinnat = Function() Ohjelma.Kysely("SELECT Koodi, Yksikköhinta, Netto FROM tblVaraosaVarasto ORDER BY Koodi").Rows.Cast(Of DataRow).
+            Select(Function(r) r(0) & " " & Hinta(r(1)) & " " & Hinta(r(2))).ToArray()
+        Dialogissa(Of frmVaraosavarasto)(AddressOf ikkuna.VaraosavarastoToolStripMenuItem.PerformClick,
+            Sub(f)
+                ' The sale prices of one supplier up 10 %.
+                Dialogissa(Of frmHintojenmuutos)(AddressOf f.btnHintojenmuutos.PerformClick,
+                    Sub(h)
+                        Assert.Equal({"Muu", "Oma"}, h.cboToimittaja.Items.Cast(Of String).OrderBy(Function(t) t))
+                        h.cboToimittaja.Text = "Oma"
+                        h.txtMuutos.Text = "10 %"
+                        h.btnTeeMuutos.PerformClick()
+                        h.btnPeruuta.PerformClick()
+                    End Sub)
+                Assert.Equal({"A 11 8", "B 20 ", "C  5"}, hinnat())
+                ' The net prices of a product group down 50 %: an empty price counts as 0.
+                Dialogissa(Of frmHintojenmuutos)(AddressOf f.btnHintojenmuutos.PerformClick,
+                    Sub(h)
+                        h.cboTuoteryhma.Text = "Jarrut"
+                        h.radNetto.PerformClick()
+                        h.txtMuutos.Text = "-50"
+                        h.btnTeeMuutos.PerformClick()
+                        h.btnPeruuta.PerformClick()
+                    End Sub)
+                Assert.Equal({"A 11 4", "B 20 0", "C  5"}, hinnat())
+                ' Neither given: the whole stock, only after a Yes; a percentage that is no number is refused.
+                Dialogissa(Of frmHintojenmuutos)(AddressOf f.btnHintojenmuutos.PerformClick,
+                    Sub(h)
+                        h.txtMuutos.Text = "100"
+                        h.btnTeeMuutos.PerformClick()
+                        h.txtMuutos.Text = "kymmenen"
+                        h.btnTeeMuutos.PerformClick()
+                    End Sub)
+                Assert.Equal({"A 11 4", "B 20 0", "C  5"}, hinnat())
+                Assert.Equal("A", Convert.ToString(f.TblVaraosaVarastoDataGridView(0, 0).Value))
+            End Sub)
+        Assert.Equal({"ValraZo: Olisiko aika tehdä varmuuskopiointi?",
+                      "Virhe_Hintojenkorotus: Hinnan muutos valmis!", "Virhe_Hintojenkorotus: Hinnan muutos valmis!",
+                      "Virhe_Hintojenkorotus: Hinnanmuutos kohdistuu koko varastoon! Haluatko jatkaa?",
+                      "Virhe_Hintojenkorotus: Alennusprosentti virheellinen!"}, Ohjelma.Viestit)
+    End Sub
+
+    ''' <summary>A price as stored text, read as a number (decimal point or comma), or "" when empty.</summary>
+    Private Shared Function Hinta(arvo As Object) As String
+        Dim teksti = Convert.ToString(arvo)
+        Return If(teksti = "", "", CDec(Val(teksti.Replace(",", "."))).ToString("0.##"))
+    End Function
 
 End Class
