@@ -13,13 +13,13 @@ Public Class RekisteritTests
 
     ''' <summary>Clicks, and runs toimi once on the dialog of type T that opens (the program opens the
     ''' same default instance again and again); then closes it. What fails inside fails here.</summary>
-    Friend Shared Sub Dialogissa(Of T As Form)(klikkaa As Action, toimi As Action(Of T))
+    Friend Shared Sub Dialogissa(Of T As Form)(klikkaa As Action, toimi As Action(Of T), Optional onko As Func(Of T, Boolean) = Nothing)
         Dim virhe As Exception = Nothing
         Dim avattu = False
         Dim ajastin As New Timer With {.Interval = 100}
         AddHandler ajastin.Tick,
             Sub()
-                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(l) l.Visible)
+                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(l) l.Visible AndAlso (onko Is Nothing OrElse onko(l)))
                 If f Is Nothing OrElse avattu Then Return
                 avattu = True
                 ajastin.Stop()
@@ -39,6 +39,18 @@ Public Class RekisteritTests
         ajastin.Dispose()
         If virhe IsNot Nothing Then Throw New Exception(GetType(T).Name, virhe)
         Assert.True(avattu, GetType(T).Name)
+    End Sub
+
+    ''' <summary>Clicks, and opens the file polku in the file dialog that opens (Mono's FileDialog
+    ''' shows a form of its own that holds the dialog).</summary>
+    Friend Shared Sub Tiedostolla(klikkaa As Action, polku As String)
+        Const Kentat = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim dialogi = Function(f As Form) TryCast(f.GetType().GetField("owner", Kentat)?.GetValue(f), FileDialog)
+        Dialogissa(Of Form)(klikkaa,
+            Sub(f)
+                CType(GetType(FileDialog).GetField("fileNameComboBox", Kentat).GetValue(dialogi(f)), ComboBox).Text = polku
+                CType(GetType(FileDialog).GetField("openSaveButton", Kentat).GetValue(dialogi(f)), Button).PerformClick()
+            End Sub, Function(f) dialogi(f) IsNot Nothing)
     End Sub
 
     ''' <summary>Clicks the cell of the row whose column sarake holds arvo.</summary>
