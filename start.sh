@@ -59,6 +59,8 @@ case "${1:-}" in
 </configuration>
 XML
     fi
+    # The program's data folder (%AppData%\<company>\ValraZo), where it keeps its copy of the settings.
+    mkdir -p "${XDG_CONFIG_HOME:-$HOME/.config}/IT-Apu Norrivex/ValraZo"
     cd "$bin"
     exec mono "$bin/ValraZo.exe" ;;
   *)

@@ -1,11 +1,10 @@
 Public Class frmAjoneuvoRekisteri
 
     Private Sub frmAjoneuvoRekisteri_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Without the new-row line while rows arrive: Mono's grid otherwise starts a new row of its own
-        ' at the first one and shows none of them.
+        ' Mono's grid mishandles its new-row line: rows that arrive while it is shown stay hidden, and
+        ' a new row started there adds another. Rows are added with the navigator's Add new.
         Me.DataGridView1.AllowUserToAddRows = False
         Me.TblAutotTableAdapter.Fill(Me.ValraZoDataSet.tblAutot)
-        Me.DataGridView1.AllowUserToAddRows = True
         ' Opens 40 pixels right of and 60 below the main window.
         Me.Left = (My.Forms.FrmMDIpää.Left + 40)
         Me.Top = (My.Forms.FrmMDIpää.Top + 60)

@@ -10,6 +10,8 @@ Public Class frmAsentajat
     End Sub
 
     Private Sub frmAsentajat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Rows are added with the navigator's Add new (Mono, frmAjoneuvoRekisteri).
+        Me.TblAsentajatDataGridView.AllowUserToAddRows = False
         Me.TblAsentajatTableAdapter.Fill(Me.ValraZoDataSet.tblAsentajat)
         Me.Left = My.Forms.FrmMDIpää.Left + 40
         Me.Top = My.Forms.FrmMDIpää.Top + 60

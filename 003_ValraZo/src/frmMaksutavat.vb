@@ -24,6 +24,8 @@ Public Class frmMaksutavat
 
 
     Private Sub frmMaksutavat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Rows are added with the navigator's Add new (Mono, frmAjoneuvoRekisteri).
+        Me.TblMaksutavatDataGridView.AllowUserToAddRows = False
         Me.TblMaksutavatTableAdapter.Fill(Me.ValraZoDataSet.tblMaksutavat)
         ' Places the dialog 40 px right of and 60 px below FrmMDIpää.
         Me.Left = FrmMDIpää.Left + 40

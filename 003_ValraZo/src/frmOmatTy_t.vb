@@ -4,10 +4,9 @@ Imports ValraZo.Tietokanta
 Public Class frmOmatTyöt
 
     Private Sub frmOmatTyöt_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Mono's grid shows the rows only when they arrive without its new-row line (frmAjoneuvoRekisteri).
+        ' Rows are added with the navigator's Add new (Mono, frmAjoneuvoRekisteri).
         Me.DataGridView1.AllowUserToAddRows = False
         Me.TblOmatTyötTableAdapter.Fill(Me.ValraZoDataSet.tblOmatTyöt)
-        Me.DataGridView1.AllowUserToAddRows = True
 
         Me.Left = FrmMDIpää.Left + 40
         Me.Top = FrmMDIpää.Top + 60
@@ -74,9 +73,7 @@ Public Class frmOmatTyöt
         ' the grid matches the database.
         Tietokanta.PoistaOmaTyö(Convert.ToString(Me.DataGridView1.Item(5, iRivi).Value))
 
-        Me.DataGridView1.AllowUserToAddRows = False
         Me.TblOmatTyötTableAdapter.Fill(Me.ValraZoDataSet.tblOmatTyöt)
-        Me.DataGridView1.AllowUserToAddRows = True
 
     End Sub
 End Class

@@ -1,11 +1,10 @@
 Public Class frmVaraosaHinnastot
 
     Private Sub frmVaraosavarasto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Rows are added with the navigator's Add new (Mono, frmAjoneuvoRekisteri).
+        Me.DataGridView1.AllowUserToAddRows = False
         Cursor = Cursors.WaitCursor
-        ' Mono's grid shows the rows only when they arrive without its new-row line (frmAjoneuvoRekisteri).
-        DataGridView1.AllowUserToAddRows = False
         Me.TblHinnastotTableAdapter.Fill(Me.ValraZoDataSet.tblHinnastot)
-        DataGridView1.AllowUserToAddRows = True
         Left = FrmMDIpää.Left + 40
         Top = FrmMDIpää.Top + 60
         Cursor = Cursors.Default
@@ -16,7 +15,6 @@ Public Class frmVaraosaHinnastot
     End Sub
 
     Private Sub btnHae_Click(sender As Object, e As EventArgs) Handles btnHae.Click
-        DataGridView1.AllowUserToAddRows = False
         If optNimike.Checked Then
             ' ClearBeforeFill makes each search replace the table's rows rather than add to them.
             Me.TblHinnastotTableAdapter.FillByNimike(Me.ValraZoDataSet.tblHinnastot, txtOsa.Text)
@@ -24,7 +22,6 @@ Public Class frmVaraosaHinnastot
         If optNumero.Checked Then
             Me.TblHinnastotTableAdapter.FillByKoodi(Me.ValraZoDataSet.tblHinnastot, txtOsa.Text)
         End If
-        DataGridView1.AllowUserToAddRows = True
     End Sub
 
     Private Sub btnKopioi_Click(sender As Object, e As EventArgs) Handles btnKopioi.Click
@@ -48,9 +45,7 @@ Public Class frmVaraosaHinnastot
 
             ' Refill after emptying so the grid stops showing deleted rows; ClearBeforeFill drops
             ' the old ones.
-            DataGridView1.AllowUserToAddRows = False
             Me.TblHinnastotTableAdapter.Fill(Me.ValraZoDataSet.tblHinnastot)
-            DataGridView1.AllowUserToAddRows = True
             Cursor = Cursors.Default
         End If
     End Sub

@@ -9,9 +9,9 @@ Public Class frmVaraosavarasto
     End Sub
 
     Private Sub frmVaraosavarasto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Rows are added with the navigator's Add new (Mono, frmAjoneuvoRekisteri).
+        Me.TblVaraosaVarastoDataGridView.AllowUserToAddRows = False
         ' This line of code loads data into the 'ValraZoDataSet.tblVaraosaVarasto' table. You can move, or remove it, as needed.
-        ' Mono's grid shows the rows only when they arrive without its new-row line (frmAjoneuvoRekisteri).
-        TblVaraosaVarastoDataGridView.AllowUserToAddRows = False
         If Osa.Hakutapa = "Koodi" Then
             TblVaraosaVarastoTableAdapter.FillByKoodi(ValraZoDataSet.tblVaraosaVarasto, FrmMDIpää.txtOsaNimike.Text)
         ElseIf Osa.Hakutapa = "Nimike" Then
@@ -19,7 +19,6 @@ Public Class frmVaraosavarasto
         Else
             TblVaraosaVarastoTableAdapter.Fill(Me.ValraZoDataSet.tblVaraosaVarasto)
         End If
-        TblVaraosaVarastoDataGridView.AllowUserToAddRows = True
         ' The search mode is cleared so the next open loads the whole table unless a caller sets
         ' it again.
         Osa.Hakutapa = ""
@@ -81,14 +80,12 @@ Public Class frmVaraosavarasto
     End Sub
 
     Private Sub btnHae_Click(sender As Object, e As EventArgs) Handles btnHae.Click
-        TblVaraosaVarastoDataGridView.AllowUserToAddRows = False
         If optNimike.Checked Then
             Me.TblVaraosaVarastoTableAdapter.FillByNimike(Me.ValraZoDataSet.tblVaraosaVarasto, txtOsa.Text)
         End If
         If optNumero.Checked Then
             Me.TblVaraosaVarastoTableAdapter.FillByKoodi(Me.ValraZoDataSet.tblVaraosaVarasto, txtOsa.Text)
         End If
-        TblVaraosaVarastoDataGridView.AllowUserToAddRows = True
     End Sub
 
     Private Sub btnPoistaHinnastoRivit_Click(sender As Object, e As EventArgs) Handles btnPoistaHinnastoRivit.Click
@@ -109,9 +106,7 @@ Public Class frmVaraosavarasto
             aCommand.ExecuteNonQuery()
             aCommand.Dispose()
             ' The grid is refilled so deleted rows are no longer shown.
-            TblVaraosaVarastoDataGridView.AllowUserToAddRows = False
             Me.TblVaraosaVarastoTableAdapter.Fill(ValraZoDataSet.tblVaraosaVarasto)
-            TblVaraosaVarastoDataGridView.AllowUserToAddRows = True
             MessageBox.Show("Kaikki hinnastorivit on poistettu")
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Virhe_btnPoistaHinnastoRivit_Click")
@@ -139,8 +134,6 @@ Postitus:
     Private Sub btnHintojenmuutos_Click(sender As Object, e As EventArgs) Handles btnHintojenmuutos.Click
         frmHintojenmuutos.ShowDialog()
         ' The grid is refilled after the dialog closes so it shows current database prices.
-        TblVaraosaVarastoDataGridView.AllowUserToAddRows = False
         Me.TblVaraosaVarastoTableAdapter.Fill(ValraZoDataSet.tblVaraosaVarasto)
-        TblVaraosaVarastoDataGridView.AllowUserToAddRows = True
     End Sub
 End Class

@@ -5,6 +5,13 @@
 Public Class frmYritys
 
     Private Sub frmYritys_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' A number field left empty stores NULL. Mono's Binding would refuse the empty text and keep
+        ' the field, and then the form, from closing.
+        For Each kenttä As Control In Me.Controls
+            For Each sidos As Binding In kenttä.DataBindings
+                AddHandler sidos.Parse, Sub(s As Object, a As ConvertEventArgs) If Equals(a.Value, "") AndAlso a.DesiredType.IsValueType Then a.Value = DBNull.Value
+            Next
+        Next
         Me.TblYritysTableAdapter.Fill(Me.ValraZoDataSet.tblYritys)
         Me.Left = FrmMDIpää.Left + 40
         Me.Top = FrmMDIpää.Top + 60
