@@ -143,6 +143,9 @@ Partial Public Class frmRekisteröi
             TunnusTextBox.Enabled = True
             OK_Button.Enabled = True
             Me.Validate()
+            ' Mono's EndEdit leaves the fields' text out of the row; .NET's takes it there.
+            TunnusTextBox.DataBindings(0).WriteValue()
+            txtSalattu.DataBindings(0).WriteValue()
             TblYritysBindingSource.EndEdit()
             TblYritysTableAdapter.Update(Me.ValraZoDataSet.tblYritys)
             Me.ValraZoDataSet.AcceptChanges()

@@ -20,6 +20,12 @@ Public Class frmYritys
     Private Sub btnTallenna_Click(sender As Object, e As EventArgs) Handles btnTallenna.Click
         Try
             Me.Validate()
+            ' Mono's EndEdit leaves the fields' text out of the row; .NET's takes it there.
+            For Each kenttä As Control In Me.Controls
+                For Each sidos As Binding In kenttä.DataBindings
+                    sidos.WriteValue()
+                Next
+            Next
             Me.TblYritysBindingSource.EndEdit()
             Me.TblYritysTableAdapter.Update(Me.ValraZoDataSet.tblYritys)
         Catch ex As Exception

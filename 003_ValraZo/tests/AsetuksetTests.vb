@@ -13,14 +13,13 @@ Public Class AsetuksetTests
         Dim ikkuna = Ohjelma.Pääikkuna()
         RekisteritTests.Dialogissa(Of frmYritys)(AddressOf ikkuna.YrityksenTiedotToolStripMenuItem.PerformClick,
             Sub(f)
-                RekisteritTests.Syota(f.NimiTextBox, "Autokorjaamo Testi Oy")
-                RekisteritTests.Syota(f.IBANTextBox, "FI4250001510000023")
-                RekisteritTests.Syota(f.TuntiveloitusTextBox, "45,50")
-                RekisteritTests.Syota(f.ALVprosTextBox, "25,5")
-                RekisteritTests.Syota(f.MaksuehtoTextBox, "21")
-                RekisteritTests.Syota(f.SeuraavanroTextBox, "1001")
+                f.NimiTextBox.Text = "Autokorjaamo Testi Oy"
+                f.IBANTextBox.Text = "FI4250001510000023"
+                f.TuntiveloitusTextBox.Text = "45,50"
+                f.ALVprosTextBox.Text = "25,5"
+                f.MaksuehtoTextBox.Text = "21"
+                f.SeuraavanroTextBox.Text = "1001"
                 f.AleSarakeCheckBox.Checked = True
-                RekisteritTests.Syota(f.AleSarakeCheckBox)
                 f.btnTallenna.PerformClick()
             End Sub)
         Dim rivi = Ohjelma.Kysely("SELECT Nimi, IBAN, Tuntiveloitus, ALVpros, Maksuehto, Seuraavanro, AleSarake FROM tblYritys").Rows.Cast(Of DataRow).Single()

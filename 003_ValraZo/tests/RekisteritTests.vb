@@ -53,15 +53,6 @@ Public Class RekisteritTests
             End Sub, Function(f) dialogi(f) IsNot Nothing)
     End Sub
 
-    ''' <summary>Types into a field and leaves it as the user does: the field validates, which
-    ''' hands a bound value to its row (Mono's Form.Validate, called on saving, does nothing).</summary>
-    Friend Shared Sub Syota(kenttä As Control, Optional teksti As String = Nothing)
-        If teksti IsNot Nothing Then kenttä.Text = teksti
-        Dim peru As New ComponentModel.CancelEventArgs()
-        kenttä.GetType().GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(kenttä, {peru})
-        Assert.False(peru.Cancel, kenttä.Name)
-    End Sub
-
     ''' <summary>Clicks the cell of the row whose column sarake holds arvo.</summary>
     Friend Shared Sub Valitse(grid As DataGridView, sarake As String, arvo As String)
         grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) Convert.ToString(r.Cells(sarake).Value) = arvo).Cells(sarake)
