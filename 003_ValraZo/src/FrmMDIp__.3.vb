@@ -76,7 +76,9 @@ Partial Public Class FrmMDIpää
                 txtAlennus.Enabled = True
                 btnHaeTyö.Enabled = True
                 cheEiLaskulle.Enabled = True
-                txtSelite.Select()
+                ' As on .NET, only a control that can be selected (its tab shown): Mono's Select would
+                ' enter the hidden tab, whose Enter locks these fields again (Luo työmääräys).
+                If txtSelite.CanSelect Then txtSelite.Select()
                 ' The row count is captured when add mode opens. LaskeTyörivi numbers the new row
                 ' as this value + 1.
                 Työ.Rivejä = TyöerittelyDataGridView.RowCount
