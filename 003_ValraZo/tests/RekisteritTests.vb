@@ -1,5 +1,5 @@
-' The registers, stock, price lists, settings and the Tietoja/Apuohjelmat menus (jobs J17-J28,
-' J42, J44, J47, J50-J52 and the idle exit), run from the main window's menus as a user runs them.
+' The registers and the parts stock (J17-J21), run from the main window's menus as a user runs them;
+' and the helpers that the other test files of these jobs use for dialogs, files and grids.
 Public Class RekisteritTests
 
     ' Mono finalizes the forms still alive at exit, and a dialog form finalized after its owner or
