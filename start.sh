@@ -71,6 +71,8 @@ XML
     pgrep -f "stubs/Modem/modem.py $bin/COM$com " >/dev/null ||
       python3 "$here/stubs/Modem/modem.py" "$bin/COM$com" "$HOME/.local/share/ValraZoSms.log" >/dev/null 2>&1 &
     export LD_PRELOAD="$bin/stubs/Modem/libptyserial.so${LD_PRELOAD:+:$LD_PRELOAD}"
+    # The program's data folder (%AppData%\<company>\ValraZo), where it keeps its copy of the settings.
+    mkdir -p "${XDG_CONFIG_HOME:-$HOME/.config}/IT-Apu Norrivex/ValraZo"
     cd "$bin"
     exec mono "$bin/ValraZo.exe" ;;
   *)

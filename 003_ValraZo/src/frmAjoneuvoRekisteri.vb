@@ -1,6 +1,9 @@
 Public Class frmAjoneuvoRekisteri
 
     Private Sub frmAjoneuvoRekisteri_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Mono's grid mishandles its new-row line: rows that arrive while it is shown stay hidden, and
+        ' a new row started there adds another. Rows are added with the navigator's Add new.
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.TblAutotTableAdapter.Fill(Me.ValraZoDataSet.tblAutot)
         ' Opens 40 pixels right of and 60 below the main window.
         Me.Left = (My.Forms.FrmMDIpää.Left + 40)

@@ -1,5 +1,7 @@
 Public Class frmAsiakasRekisteri
     Private Sub frmAsiakasRekisteri_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Rows are added with the navigator's Add new (Mono, frmAjoneuvoRekisteri).
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.TblAsiakkaatTableAdapter.Fill(Me.ValraZoDataSet.tblAsiakkaat)
 
         Me.Left = FrmMDIpää.Left + 40

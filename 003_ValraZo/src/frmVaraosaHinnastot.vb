@@ -1,6 +1,8 @@
 Public Class frmVaraosaHinnastot
 
     Private Sub frmVaraosavarasto_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Rows are added with the navigator's Add new (Mono, frmAjoneuvoRekisteri).
+        Me.DataGridView1.AllowUserToAddRows = False
         Cursor = Cursors.WaitCursor
         Me.TblHinnastotTableAdapter.Fill(Me.ValraZoDataSet.tblHinnastot)
         Left = FrmMDIpää.Left + 40
