@@ -6,7 +6,7 @@ here=$(cd "$(dirname "$0")" && pwd)
 bin=$here/bin
 # MONO_PATH: a program started by another with a backslash path (ValraZo starts 001 and 002 so) gets
 # a wrong base folder under Mono; it finds its assemblies here all the same.
-export MONO_IOMAP=all LANG=fi_FI.UTF-8 MONO_PATH="$bin"
+export MONO_IOMAP=all LANG=fi_FI MONO_PATH="$bin"
 port=${VALRAZO_SQL_PORT:-14330} smtp=${VALRAZO_SMTP_PORT:-2525} com=${VALRAZO_COM:-4}
 registry="${MONO_REGISTRY_PATH:-/etc/mono/registry}/LocalMachine/software/microsoft/microsoft sql server"
 

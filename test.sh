@@ -4,7 +4,7 @@
 # that keeps each message in a folder, the SMS modem stand-in) and runs all tests.
 set -eu
 cd "$(dirname "$0")"
-export MONO_IOMAP=all LANG=fi_FI.UTF-8
+export MONO_IOMAP=all LANG=fi_FI
 dotnet build Korjaamo.slnx
 
 work=$(mktemp -d)

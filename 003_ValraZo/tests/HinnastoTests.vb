@@ -12,8 +12,8 @@ Public Class HinnastoTests
         Return teksti.ToString()
     End Function
 
-    ''' <summary>Writes a supplier's file. The fixed-width readers read the system's code page
-    ''' (ASCII in the tests' C locale), the ;-readers UTF-8 or, as Specma's euro sign, Windows-1252.</summary>
+    ''' <summary>Writes a supplier's file. The fixed-width readers read the system's ANSI code page
+    ''' (Windows-1252), the ;-readers UTF-8 or, as Specma's euro sign, Windows-1252.</summary>
     Private Shared Function Tiedosto(koodaus As Text.Encoding, ParamArray rivit() As String) As String
         Dim polku = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), Guid.NewGuid().ToString("N") & ".txt")
         File.WriteAllLines(polku, rivit, koodaus)
@@ -59,15 +59,15 @@ Public Class HinnastoTests
         ' Autofutur: code 0-30, name 32-94, price 97-103, net 113-119; a line without a name is
         ' counted but not stored, a price that is no number gets no VAT; each Autofutur list
         ' replaces only its own rows.
-        Tuo(ikkuna, "Autofutur - AD", Tiedosto(Text.Encoding.Default,
+        Tuo(ikkuna, "Autofutur - AD", Tiedosto(Text.Encoding.GetEncoding(1252),
             Rivi(0, "AD-1", 32, "Jarrupala 'etu'", 97, "  12,50", 113, "   8,00"),
             Rivi(0, "AD-2", 97, "   5,00", 113, "   4,00"),
-            Rivi(0, "AD-3", 32, "Tulppa", 97, "    kpl", 113, "   2,00")), alv:=True)
+            Rivi(0, "AD-3", 32, "Öljytulppa", 97, "    kpl", 113, "   2,00")), alv:=True)
         ' Örum again, only the rows with a bar code, and the VAT added.
         Tuo(ikkuna, "Örum", orum, alv:=True, viivakoodilliset:=True)
         Assert.Equal({"Autofutur - HL|HL-1|Vanha|1,00|1,00|",
                       "Autofutur - AD|AD-1|Jarrupala ""etu""|15,5|9,92|",
-                      "Autofutur - AD|AD-3|Tulppa|kpl|2,48|",
+                      "Autofutur - AD|AD-3|Öljytulppa|kpl|2,48|",
                       "Örum|OR-1|Hihna|15,5||6400000000017"}, Hinnasto())
         Assert.Equal({": Tuotiin 1 riviä", ": Tuotiin 2 riviä", ": Tuotiin 1 riviä", ": Tuotiin 3 riviä", ": Tuotiin 2 riviä"}, Ohjelma.Viestit.Skip(1))
     End Sub

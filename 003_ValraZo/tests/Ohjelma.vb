@@ -27,7 +27,7 @@ Partial Public Class Ohjelma
             start.EnvironmentVariables("XDG_DATA_HOME") = Path.Combine(juuri, "data")
             start.EnvironmentVariables("MONO_REGISTRY_PATH") = Path.Combine(juuri, "registry")
             start.EnvironmentVariables("MONO_IOMAP") = "all"
-            start.EnvironmentVariables("LANG") = "fi_FI.UTF-8"
+            start.EnvironmentVariables("LANG") = "fi_FI"
             Using lapsi = Process.Start(start)
                 Dim tuloste = lapsi.StandardOutput.ReadToEndAsync()
                 Dim virheet = lapsi.StandardError.ReadToEndAsync()
