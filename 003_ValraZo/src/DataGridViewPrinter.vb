@@ -45,7 +45,10 @@ Public Class DataGridViewPrinter
     End Function
 
     Private Sub TulostaSivu(ByVal sender As Object, ByVal e As PrintPageEventArgs)
-        Dim alue As Rectangle = e.MarginBounds
+        ' Drawn in points, the margins (hundredths of an inch) turned into points: Mono places text on a
+        ' printer page in points whatever the page unit, so lines and text meet only in points.
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim alue As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
         Dim sarakkeet = Taulukko.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).OrderBy(Function(c) c.DisplayIndex).ToList()
         Dim leveys As Integer = sarakkeet.Sum(Function(c) c.Width)
         Dim kerroin As Single = If(SovitaLeveys AndAlso leveys > 0, CSng(alue.Width / leveys), 1.0F)

@@ -10,7 +10,10 @@ Public Class frmAsentajat
     End Sub
 
     Private Sub frmAsentajat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Mono's grid shows the rows only when they arrive without its new-row line (frmAjoneuvoRekisteri).
+        Me.TblAsentajatDataGridView.AllowUserToAddRows = False
         Me.TblAsentajatTableAdapter.Fill(Me.ValraZoDataSet.tblAsentajat)
+        Me.TblAsentajatDataGridView.AllowUserToAddRows = True
         Me.Left = My.Forms.FrmMDIpää.Left + 40
         Me.Top = My.Forms.FrmMDIpää.Top + 60
     End Sub

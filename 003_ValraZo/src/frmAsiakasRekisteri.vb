@@ -1,6 +1,9 @@
 Public Class frmAsiakasRekisteri
     Private Sub frmAsiakasRekisteri_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Mono's grid shows the rows only when they arrive without its new-row line (frmAjoneuvoRekisteri).
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.TblAsiakkaatTableAdapter.Fill(Me.ValraZoDataSet.tblAsiakkaat)
+        Me.DataGridView1.AllowUserToAddRows = True
 
         Me.Left = FrmMDIpää.Left + 40
         Me.Top = FrmMDIpää.Top + 60

@@ -24,6 +24,7 @@ Partial Class frmTietosuojaTuloste
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim ReportDataSource2 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource()
+        Dim ReportDataSource3 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmTietosuojaTuloste))
         Me.tblYritysBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.ValraZoDataSet = New ValraZo.ValraZoDataSet()
@@ -98,7 +99,10 @@ Partial Class frmTietosuojaTuloste
         '
         ReportDataSource2.Name = "DataSet1"
         ReportDataSource2.Value = Me.tblYritysBindingSource
+        ReportDataSource3.Name = "DataSet2"
+        ReportDataSource3.Value = Me.qryTietosuojaBindingSource
         Me.ReportViewer2.LocalReport.DataSources.Add(ReportDataSource2)
+        Me.ReportViewer2.LocalReport.DataSources.Add(ReportDataSource3)
         Me.ReportViewer2.LocalReport.ReportEmbeddedResource = "ValraZo.Tietosuojaseloste.rdlc"
         Me.ReportViewer2.Location = New System.Drawing.Point(12, 36)
         Me.ReportViewer2.Name = "ReportViewer2"

@@ -1,6 +1,7 @@
 Public Class frmTietosuojaTuloste
 
     Private Sub frmTietosuojaTuloste_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.tblYritysTableAdapter.Fill(Me.ValraZoDataSet.tblYritys)
         ' A row chosen elsewhere pre-fills the box and runs the lookup.
         If AsiakasRivi <> "" Then
             txtAsNro.Text = AsiakasRivi

@@ -36,6 +36,7 @@ Public Class frmTulostaVarastolista
         ' rows and this title wins.
         If Puutteet = True Then
             tblVaraosaVarastoTableAdapter.FillByPuutteet(ValraZoDataSet.tblVaraosaVarasto)
+            Nimi.Values.Clear()
             Nimi.Values.Add("Varastolista puutteet")
             Me.Text = "Varastolista puutteet"
 

@@ -207,7 +207,7 @@ Partial Class frmVaraosat_viivakoodi
         'ReportViewer1
         '
         ReportDataSource1.Name = "ValraZoDataSet_tblVaraosaVarasto"
-        ReportDataSource1.Value = Nothing
+        ReportDataSource1.Value = Me.ValraZoDataSet.tblVaraosaVarasto
         Me.ReportViewer1.LocalReport.DataSources.Add(ReportDataSource1)
         Me.ReportViewer1.LocalReport.ReportEmbeddedResource = "ValraZo.VaraosaViivaKoodit.rdlc"
         Me.ReportViewer1.Location = New System.Drawing.Point(19, 111)
