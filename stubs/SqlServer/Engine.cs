@@ -78,13 +78,13 @@ namespace SqlServer
             Db.CreateFunction("tsql_conv", (object v, object t, object src, object style, object assign) =>
                 Guard(() => Conv.To(v, Type(t), src is string s ? Type(s) : null, Convert.ToInt32(style), Convert.ToInt64(assign) != 0)), true);
             Db.CreateFunction("tsql_add", (object a, object b) => Guard(() => Add(a, b)), true);
-            Db.CreateFunction("tsql_like", (object v, object p) => v is DBNull || p is DBNull ? null : (object)(Conv.Like(Str(v), Str(p), null) ? 1L : 0L), true);
-            Db.CreateFunction("tsql_like", (object v, object p, object e) => v is DBNull || p is DBNull ? null : (object)(Conv.Like(Str(v), Str(p), Str(e)[0]) ? 1L : 0L), true);
+            Db.CreateFunction("tsql_like", (object v, object p) => v is null or DBNull || p is null or DBNull ? null : (object)(Conv.Like(Str(v), Str(p), null) ? 1L : 0L), true);
+            Db.CreateFunction("tsql_like", (object v, object p, object e) => v is null or DBNull || p is null or DBNull ? null : (object)(Conv.Like(Str(v), Str(p), Str(e)[0]) ? 1L : 0L), true);
             Db.CreateFunction("tsql_datepart", (object part, object v) => Guard(() => DatePart(Str(part), v)), true);
             Db.CreateFunction("tsql_now", () => DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss.fff", CultureInfo.InvariantCulture));
-            Db.CreateFunction("tsql_upper", (object v) => v is DBNull ? null : (object)Str(v).ToUpperInvariant(), true);
-            Db.CreateFunction("tsql_lower", (object v) => v is DBNull ? null : (object)Str(v).ToLowerInvariant(), true);
-            Db.CreateFunction("tsql_replace", (object v, object a, object b) => v is DBNull || a is DBNull || b is DBNull ? null : (object)Str(v).Replace(Str(a), Str(b), StringComparison.OrdinalIgnoreCase), true);
+            Db.CreateFunction("tsql_upper", (object v) => v is null or DBNull ? null : (object)Str(v).ToUpperInvariant(), true);
+            Db.CreateFunction("tsql_lower", (object v) => v is null or DBNull ? null : (object)Str(v).ToLowerInvariant(), true);
+            Db.CreateFunction("tsql_replace", (object v, object a, object b) => v is null or DBNull || a is null or DBNull || b is null or DBNull ? null : (object)Str(v).Replace(Str(a), Str(b), StringComparison.OrdinalIgnoreCase), true);
             Db.CreateFunction("tsql_isnumeric", (object v) => v is long || v is double || (v is string s && double.TryParse(s, NumberStyles.Float | NumberStyles.AllowThousands | NumberStyles.AllowCurrencySymbol, CultureInfo.InvariantCulture, out _)) ? 1L : 0L, true);
         }
 
