@@ -39,7 +39,7 @@ Public Class ApuohjelmatTests
         File.WriteAllLines(polku, {"Koodi;Varaosanimike;Yksikköhinta;Yksikkö;Toimittaja;Määrä;Netto;x;KuvaPolku",
                                    "K-1;Kytkinsarja 'iso';199,00;kpl;Oma;2;150,00;;file:///kuvat/k1.png",
                                    "K-2; ;5;kpl;Oma;1;4;;"}, Text.Encoding.Default)
-        RekisteritTests.Tiedostolla(AddressOf ikkuna.PalautaPoistetutVaraosarivitToolStripMenuItem.PerformClick, polku)
+        Ohjelma.Tiedostodialogissa(AddressOf ikkuna.PalautaPoistetutVaraosarivitToolStripMenuItem.PerformClick, polku)
         Assert.Equal({"K-1|Kytkinsarja ""iso""|199,00|kpl|Oma|2|150,00|file:///kuvat/k1.png"},
                      Ohjelma.Kysely("SELECT Koodi, Varaosanimike, Yksikköhinta, Yksikkö, Toimittaja, Määrä, Netto, KuvaPolku FROM tblVaraosaVarasto").Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)))
         Assert.Equal(": Tuotiin 3 riviä", Ohjelma.Viestit.Last())
@@ -55,7 +55,7 @@ Public Class ApuohjelmatTests
     Public Shared Sub Rekisterointi()
         Dim ikkuna = Ohjelma.Pääikkuna()
         Dim kokeilu = Ohjelma.Kysely("SELECT Demopvm, Demopvm2 FROM tblYritys").Rows(0).ItemArray
-        RekisteritTests.Dialogissa(Of frmRekisteröi)(AddressOf ikkuna.RekisteröiToolStripMenuItem.PerformClick,
+        Ohjelma.Dialogissa(Of frmRekisteröi)(AddressOf ikkuna.RekisteröiToolStripMenuItem.PerformClick,
             Sub(f)
                 Assert.True(f.OK_Button.Enabled)
                 f.TunnusTextBox.Text = "Autokorjaamo Oy"
@@ -74,7 +74,7 @@ Public Class ApuohjelmatTests
         SaveSetting("ValraZo", "Param", "Lisenssi", salattu)
         Global.ValraZo.My.MySettings.Default.Lisenssi = salattu
         Ohjelma.Vastaukset("poistaa lisenssin") = "Yes"
-        RekisteritTests.Dialogissa(Of frmRekisteröi)(AddressOf ikkuna.RekisteröiToolStripMenuItem.PerformClick,
+        Ohjelma.Dialogissa(Of frmRekisteröi)(AddressOf ikkuna.RekisteröiToolStripMenuItem.PerformClick,
             Sub(f)
                 Assert.Equal("ABCD-EFGH", f.LisenssiTextBox.Text)
                 Assert.False(f.OK_Button.Enabled)
@@ -128,7 +128,7 @@ Public Class ApuohjelmatTests
 
     Public Shared Sub TietojaOhjelmasta()
         Dim ikkuna = Ohjelma.Pääikkuna()
-        RekisteritTests.Dialogissa(Of frmTietoja)(AddressOf ikkuna.TietojaOhjelmastaToolStripMenuItem.PerformClick,
+        Ohjelma.Dialogissa(Of frmTietoja)(AddressOf ikkuna.TietojaOhjelmastaToolStripMenuItem.PerformClick,
             Sub(f)
                 ' The running program's title: here the tests' own exe.
                 Assert.Equal("ValraZo.Tests", f.LabelProductName.Text)

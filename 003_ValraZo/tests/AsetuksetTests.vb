@@ -11,7 +11,7 @@ Public Class AsetuksetTests
 
     Public Shared Sub YrityksenTiedot()
         Dim ikkuna = Ohjelma.Pääikkuna()
-        RekisteritTests.Dialogissa(Of frmYritys)(AddressOf ikkuna.YrityksenTiedotToolStripMenuItem.PerformClick,
+        Ohjelma.Dialogissa(Of frmYritys)(AddressOf ikkuna.YrityksenTiedotToolStripMenuItem.PerformClick,
             Sub(f)
                 f.NimiTextBox.Text = "Autokorjaamo Testi Oy"
                 f.IBANTextBox.Text = "FI4250001510000023"
@@ -60,7 +60,7 @@ Public Class AsetuksetTests
         Ohjelma.Odota(Function() f.Visible)
         ' Without the copy of the settings that the form keeps, its Load stops before it shows them.
         Assert.Equal("", f.txtPalvelin.Text)
-        RekisteritTests.Dialogissa(Of frmMaksutavat)(AddressOf f.btnMaksutavat.PerformClick,
+        Ohjelma.Dialogissa(Of frmMaksutavat)(AddressOf f.btnMaksutavat.PerformClick,
             Sub(m)
                 Dim grid = m.TblMaksutavatDataGridView
                 m.BindingNavigatorAddNewItem.PerformClick()
@@ -70,7 +70,7 @@ Public Class AsetuksetTests
                 RekisteritTests.Valitse(grid, "DataGridViewTextBoxColumn1", "Shekki")
                 m.BindingNavigatorDeleteItem.PerformClick()
             End Sub)
-        RekisteritTests.Dialogissa(Of frmAsentajat)(AddressOf f.btnAsentajat.PerformClick,
+        Ohjelma.Dialogissa(Of frmAsentajat)(AddressOf f.btnAsentajat.PerformClick,
             Sub(a)
                 Dim grid = a.TblAsentajatDataGridView
                 a.BindingNavigatorAddNewItem.PerformClick()

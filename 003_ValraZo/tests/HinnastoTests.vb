@@ -22,12 +22,12 @@ Public Class HinnastoTests
 
     ''' <summary>Imports the file as the supplier chosen in "Tuo varaosahinnasto".</summary>
     Private Shared Sub Tuo(ikkuna As FrmMDIpää, toimittaja As String, polku As String, Optional alv As Boolean = False, Optional viivakoodilliset As Boolean = False)
-        RekisteritTests.Dialogissa(Of frmTuoVaraosat)(AddressOf ikkuna.TuoVaraosahinnastoToolStripMenuItem.PerformClick,
+        Ohjelma.Dialogissa(Of frmTuoVaraosat)(AddressOf ikkuna.TuoVaraosahinnastoToolStripMenuItem.PerformClick,
             Sub(f)
                 f.cboToimittaja.SelectedItem = toimittaja
                 f.cheLisääALV.Checked = alv
                 f.cheViivakoodi.Checked = viivakoodilliset
-                RekisteritTests.Tiedostolla(AddressOf f.btnTuoHinnasto.PerformClick, polku)
+                Ohjelma.Tiedostodialogissa(AddressOf f.btnTuoHinnasto.PerformClick, polku)
             End Sub)
     End Sub
 
@@ -113,7 +113,7 @@ Public Class HinnastoTests
             Rivi(0, "AF-100", 32, "Jarrupala etu", 97, "  12,50", 113, "   8,00"),
             Rivi(0, "AF-200", 32, "Jarrulevy", 97, "  40,00", 113, "  30,00")))
         Ohjelma.Vastaukset("haluatko jatkaa?") = "Yes"
-        RekisteritTests.Dialogissa(Of frmVaraosaHinnastot)(AddressOf ikkuna.VaraosahinnastotToolStripMenuItem.PerformClick,
+        Ohjelma.Dialogissa(Of frmVaraosaHinnastot)(AddressOf ikkuna.VaraosahinnastotToolStripMenuItem.PerformClick,
             Sub(f)
                 Assert.Equal(2, f.TblHinnastotBindingSource.Count)
                 f.optNumero.Checked = True

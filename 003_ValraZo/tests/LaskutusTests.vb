@@ -53,16 +53,6 @@ Partial Public Class Ohjelma
         Return Global.ValraZo.Lasku.LaskuRivi
     End Function
 
-    ''' <summary>
-    ''' As Kun, for a dialog that the program shows again: Close only hides a modal default
-    ''' instance, so the same form opens the next time. The earlier Kun actions are dropped.
-    ''' </summary>
-    Public Shared Sub UusiKun(Of T As Form)(toimi As Action(Of T))
-        Toimet.Clear()
-        Hoidetut.Clear()
-        Kun(toimi)
-    End Sub
-
 End Class
 
 Public Class LaskutusTests
@@ -134,14 +124,13 @@ Public Class LaskutusTests
         ikkuna.txtRekisteritunnus.Text = "XYZ-9"
         Ohjelma.Laukaise(ikkuna.txtRekisteritunnus, "Leave")
         ikkuna.btnAutoSeuraava.PerformClick()
-        Ohjelma.Kun(Of frmValitseAsiakas)(
+        Ohjelma.Dialogissa(Of frmValitseAsiakas)(AddressOf ikkuna.btnHaeAsiakas.PerformClick,
             Sub(f)
                 f.txtHaku.Text = "meik"
                 f.btnHae.PerformClick()
                 Assert.Equal(1, f.AsiakkaatDataGridView.Rows.Count)
                 f.btnValitse.PerformClick()
             End Sub)
-        ikkuna.btnHaeAsiakas.PerformClick()
         Assert.Equal("Matti Meikäläinen", ikkuna.txtAsiakkaanNimi.Text)
         Assert.Equal("Matti Meikäläinen", ikkuna.txtMaNimi.Text)
 
@@ -184,11 +173,11 @@ Public Class LaskutusTests
             .txtMäärä.Text = "2"
             .txtAHinta.Text = "60"
             .btnLisääTallenna.PerformClick()
-            Klikkaa(.TyöerittelyDataGridView, 0)
+            Ohjelma.Klikkaa(.TyöerittelyDataGridView, "CellClick", 0)
             .btnMuokkaa.PerformClick()
             .txtMäärä.Text = "3"
             .btnLisääTallenna.PerformClick()
-            Klikkaa(.TyöerittelyDataGridView, 1)
+            Ohjelma.Klikkaa(.TyöerittelyDataGridView, "CellClick", 1)
             .btnPoista.PerformClick()
         End With
         Dim rivit = Ohjelma.Kysely("SELECT Kuvaus, Määrä, Yhteensä FROM tblTyöerittely WHERE Laskurivi = @p0", rivi)
@@ -216,10 +205,10 @@ Public Class LaskutusTests
             .btnLisääOsa.PerformClick()
             Assert.Contains("Lastu, Varastosaldo: Jarrupala varastosaldo on alle hälytysrajan", Ohjelma.Viestit)
             Assert.Equal("2", Varastossa("JP-1"))
-            Klikkaa(.OsaerittelyDataGridView, 1)
+            Ohjelma.Klikkaa(.OsaerittelyDataGridView, "CellClick", 1)
             .btnYlös.PerformClick()
             Assert.Equal("Jarrupala; JP-1", CStr(.OsaerittelyDataGridView.Rows(0).Cells(0).Value))
-            Klikkaa(.OsaerittelyDataGridView, 1)
+            Ohjelma.Klikkaa(.OsaerittelyDataGridView, "CellClick", 1)
             .btnPoistaOsa.PerformClick()
         End With
         Assert.Equal("5", Varastossa("OS-ABC-123"))
@@ -243,11 +232,6 @@ Public Class LaskutusTests
                        "INSERT INTO tblOmatTyöt (Koodi, Työnimike, Tuntihinta, Yksikkö, Ahinta) VALUES ('R1', 'Renkaanvaihto', '1', 'h', '40'); " &
                        "INSERT INTO tblOmienTöidenOsat (TyöRivi, OsaRivi, Määrä) VALUES (1, @p0, 1)", osa)
         Ohjelma.Vastaukset("työhön liittyvät osat") = "Yes"
-        Ohjelma.Kun(Of frmOmatTyöt)(
-            Sub(f)
-                f.DataGridView1.CurrentCell = f.DataGridView1.Rows(1).Cells(0)
-                f.btnSulje.PerformClick()
-            End Sub)
         With ikkuna
             .TabControl1.SelectedTab = .tabTyoErittely
             .cheLaskutuslisä.Checked = True
@@ -255,7 +239,11 @@ Public Class LaskutusTests
             .txtSelite.Text = "H1"
             .btnLisääTallenna.PerformClick()
             .btnLisääTallenna.PerformClick()
-            .btnHaeTyö.PerformClick()
+            Ohjelma.Dialogissa(Of frmOmatTyöt)(AddressOf .btnHaeTyö.PerformClick,
+                Sub(f)
+                    f.DataGridView1.CurrentCell = f.DataGridView1.Rows(1).Cells(0)
+                    f.btnSulje.PerformClick()
+                End Sub)
             Assert.Equal("R1;Renkaanvaihto", .txtSelite.Text)
             .btnLisääTallenna.PerformClick()
             .SaveToolStripButton.PerformClick()
@@ -287,11 +275,6 @@ Public Class LaskutusTests
                        "INSERT INTO tblOmatTyöt (Koodi, Työnimike, Tuntihinta, Yksikkö, Ahinta) VALUES ('J1', 'Jarrujen huolto', '2', 'h', '65'); " &
                        "INSERT INTO tblOsienTyöt (OsaRivi, TyöRivi, Määrä) VALUES (3, 1, 1.5)")
         Ohjelma.Vastaukset("varaosaan liittyvät työt") = "Yes"
-        Ohjelma.Kun(Of frmVaraosavarasto)(
-            Sub(f)
-                f.TblVaraosaVarastoDataGridView.CurrentCell = f.TblVaraosaVarastoDataGridView.Rows(1).Cells(0)
-                f.btnSulje.PerformClick()
-            End Sub)
         With ikkuna
             .TabControl1.SelectedTab = .tabOsaErittely
             .btnLisääOsa.PerformClick()
@@ -303,7 +286,11 @@ Public Class LaskutusTests
             .optKoodi.Checked = True
             .btnLisääOsa.PerformClick()
             .txtOsaNimike.Text = "JP-"
-            .btnLisääOsa.PerformClick()
+            Ohjelma.Dialogissa(Of frmVaraosavarasto)(AddressOf .btnLisääOsa.PerformClick,
+                Sub(f)
+                    f.TblVaraosaVarastoDataGridView.CurrentCell = f.TblVaraosaVarastoDataGridView.Rows(1).Cells(0)
+                    f.btnSulje.PerformClick()
+                End Sub)
             .btnLisääOsa.PerformClick()
             .txtOsaNimike.Text = "TL-9"
             .btnLisääOsa.PerformClick()
@@ -360,12 +347,6 @@ Public Class LaskutusTests
         Assert.Equal(oikein, Global.ValraZo.Ytunnus.Tarkista(tunnus))
     End Sub
 
-    ' A click on the first cell of a grid row, as the user selects a row.
-    Private Shared Sub Klikkaa(taulukko As DataGridView, rivi As Integer)
-        taulukko.CurrentCell = taulukko.Rows(rivi).Cells(0)
-        taulukko.GetType().GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(taulukko, {New DataGridViewCellEventArgs(0, rivi)})
-    End Sub
-
     Private Shared Function Varastossa(koodi As String) As String
         Return CStr(Ohjelma.Kysely("SELECT Määrä FROM tblVaraosaVarasto WHERE Koodi = @p0", koodi).Rows(0)(0))
     End Function
@@ -410,14 +391,13 @@ Public Class LaskutusTests
         Ohjelma.UusiLasku("BCD-234", "Maija Mehiläinen")
         ikkuna.UuusiLaskuToolStripMenuItem.PerformClick()
         Dim löydetyt = 0
-        Ohjelma.Kun(Of frmValitseLasku)(
+        Ohjelma.Dialogissa(Of frmValitseLasku)(AddressOf ikkuna.HallinnoiLaskujaToolStripMenuItem.PerformClick,
             Sub(f)
                 f.txtAsiakas.Text = "meik"
                 f.btnNäytä.PerformClick()
                 löydetyt = f.LaskutDataGridView.Rows.Count
                 f.btnValitse.PerformClick()
             End Sub)
-        ikkuna.HallinnoiLaskujaToolStripMenuItem.PerformClick()
         Assert.Equal(1, löydetyt)
         With ikkuna
             Assert.Equal(rivi, CLng(Global.ValraZo.Lasku.LaskuRivi))
@@ -431,21 +411,19 @@ Public Class LaskutusTests
             Assert.Equal("90,00 25,00 22,26", .txtTyötYhteensä_eur.Text & " " & .txtOsatYhteensä_eur.Text & " " & .txtALV.Text)
         End With
 
-        Ohjelma.UusiKun(Of frmValitseLasku)(
+        Ohjelma.Dialogissa(Of frmValitseLasku)(AddressOf ikkuna.OpenToolStripButton.PerformClick,
             Sub(f)
                 f.radMaksamattomat.Checked = True
                 f.btnNäytä.PerformClick()
                 löydetyt = f.LaskutDataGridView.Rows.Count
                 f.LaskutDataGridView.Rows(1).Cells(9).Value = True
                 f.btnTallenna.PerformClick()
-                f.Close()
             End Sub)
-        ikkuna.OpenToolStripButton.PerformClick()
         Assert.Equal(2, löydetyt)
         Assert.True(CBool(Ohjelma.Kysely("SELECT Maksettu FROM tblLaskut WHERE Rivi = @p0", rivi).Rows(0)(0)))
 
         Ohjelma.Vastaukset("poistetaan pysyvästi") = "Yes"
-        Ohjelma.UusiKun(Of frmValitseLasku)(
+        Ohjelma.Dialogissa(Of frmValitseLasku)(AddressOf ikkuna.OpenToolStripButton.PerformClick,
             Sub(f)
                 f.radKaikki.Checked = True
                 f.txtAsiakas.Text = ""
@@ -453,9 +431,7 @@ Public Class LaskutusTests
                 f.TaHallintaBindingSource.Position = f.TaHallintaBindingSource.Find("Rivi", rivi)
                 f.btnPoista.PerformClick()
                 löydetyt = f.LaskutDataGridView.Rows.Count
-                f.Close()
             End Sub)
-        ikkuna.OpenToolStripButton.PerformClick()
         Assert.Equal(1, löydetyt)
         For Each taulu In {"tblLaskunbAsiakkaat", "tblLaskunAutot", "tblOsaerittely", "tblTyöerittely"}
             Assert.Equal(0, Ohjelma.Kysely("SELECT * FROM " & taulu & " WHERE LaskuRivi = @p0", rivi).Rows.Count)

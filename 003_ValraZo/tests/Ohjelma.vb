@@ -47,8 +47,9 @@ Partial Public Class Ohjelma
     Public Shared ReadOnly Viestit As New List(Of String)
     ''' <summary>Answers to message boxes, by a part of their text; others get OK, or else No.</summary>
     Public Shared ReadOnly Vastaukset As New Dictionary(Of String, String)
-    Private Shared ReadOnly Toimet As New List(Of Tuple(Of Type, Action(Of Form)))
     Private Shared ReadOnly Hoidetut As New HashSet(Of Form)
+    ''' <summary>The dialogs that Dialogissa acted on, in the order they first opened.</summary>
+    Private Shared ReadOnly Dialogit As New List(Of Form)
 
     Public Shared Function Main(args As String()) As Integer
         Dim tulos = 1
@@ -71,6 +72,10 @@ Partial Public Class Ohjelma
             Dim nimi = args(0).Split("."c)
             Dim metodi = GetType(Ohjelma).Assembly.GetTypes().Single(Function(t) t.Name = nimi(0)).GetMethod(nimi(1))
             metodi.Invoke(Nothing, Nothing)
+            ' Mono finalizes the forms still alive at exit, and a dialog finalized after its owner or
+            ' owned forms lays them out from the finalizer thread, which fails: the dialogs are
+            ' disposed before, the newest first.
+            Dialogit.AsEnumerable().Reverse().ToList().ForEach(Sub(f) f.Dispose())
             tulos = 0
         Catch ex As TargetInvocationException
             Console.WriteLine(ex.InnerException.ToString())
@@ -83,35 +88,80 @@ Partial Public Class Ohjelma
         Return tulos
     End Function
 
-    ''' <summary>Runs toimi on each form of type T that opens from now on (modal dialogs too).</summary>
-    Public Shared Sub Kun(Of T As Form)(toimi As Action(Of T))
-        Toimet.Add(Tuple.Create(Of Type, Action(Of Form))(GetType(T), Sub(f) toimi(CType(f, T))))
-    End Sub
-
     ' Runs on a timer, also inside the modal loops of message boxes and dialogs. Mono's MessageBox is a
-    ' managed form with its text in msgbox_text. A click is queued with BeginInvoke, so a dialog that it
-    ' opens is answered too.
+    ' managed form with its text in msgbox_text.
     Private Shared Sub Vastaa(sender As Object, e As EventArgs)
-        For Each lomake In Application.OpenForms.Cast(Of Form)().ToList()
-            If Hoidetut.Contains(lomake) OrElse Not lomake.Visible Then Continue For
-            If lomake.GetType().Name = "MessageBoxForm" Then
-                Hoidetut.Add(lomake)
-                Dim teksti = CStr(lomake.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(lomake))
-                Viestit.Add(lomake.Text & ": " & teksti)
-                Dim napit = lomake.Controls.OfType(Of Button)().ToList()
-                Dim vastaus = Vastaukset.FirstOrDefault(Function(v) teksti.Contains(v.Key)).Value
-                Dim nappi = If(napit.FirstOrDefault(Function(b) b.Text = vastaus),
-                               If(napit.FirstOrDefault(Function(b) b.Text = "OK"), napit.First(Function(b) b.Text = "No")))
-                nappi.BeginInvoke(New MethodInvoker(AddressOf nappi.PerformClick))
-            Else
-                For Each toimi In Toimet.Where(Function(t) t.Item1.IsInstanceOfType(lomake)).ToList()
-                    Hoidetut.Add(lomake)
-                    Dim f = lomake
-                    lomake.BeginInvoke(New MethodInvoker(Sub() toimi.Item2.Invoke(f)))
-                Next
-            End If
+        For Each lomake In Application.OpenForms.Cast(Of Form)().Where(Function(l) l.GetType().Name = "MessageBoxForm" AndAlso l.Visible AndAlso Not Hoidetut.Contains(l)).ToList()
+            Hoidetut.Add(lomake)
+            Dim teksti = CStr(lomake.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(lomake))
+            Viestit.Add(lomake.Text & ": " & teksti)
+            Dim napit = lomake.Controls.OfType(Of Button)().ToList()
+            Dim vastaus = Vastaukset.FirstOrDefault(Function(v) teksti.Contains(v.Key)).Value
+            Dim nappi = If(napit.FirstOrDefault(Function(b) b.Text = vastaus),
+                           If(napit.FirstOrDefault(Function(b) b.Text = "OK"), napit.First(Function(b) b.Text = "No")))
+            nappi.BeginInvoke(New MethodInvoker(AddressOf nappi.PerformClick))
         Next
     End Sub
+
+    ''' <summary>
+    ''' Opens the dialog T by avaa (a click), runs toimi in it once it is ready, then closes it and
+    ''' returns when it has closed. The dialog is the first form of type T that shows during avaa, so a
+    ''' default instance that the program shows again is acted on again, and a dialog that opens from
+    ''' another one is acted on by a Dialogissa inside the other's toimi. Ready is: no message box open
+    ''' and valmis holds (a Load that pumps messages may still be running when the form shows). A
+    ''' failure in toimi, or a dialog not ready in 20 s, fails the caller.
+    ''' </summary>
+    Public Shared Sub Dialogissa(Of T As Form)(avaa As Action, toimi As Action(Of T), Optional valmis As Func(Of T, Boolean) = Nothing)
+        Dim näkyvät = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToList()
+        Dim dialogi As T = Nothing, suljettu = False, virhe As Exception = Nothing, loppu As Date
+        Dim ajastin As New Timer With {.Interval = 50}
+        AddHandler ajastin.Tick,
+            Sub()
+                If dialogi Is Nothing Then
+                    dialogi = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible AndAlso Not näkyvät.Contains(f) AndAlso f.GetType().Name <> "MessageBoxForm")
+                    If dialogi Is Nothing Then Return
+                    loppu = Date.Now.AddSeconds(20)
+                End If
+                Dim valmiina = (valmis Is Nothing OrElse valmis(dialogi)) AndAlso Not Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "MessageBoxForm")
+                If Not valmiina AndAlso Date.Now < loppu Then Return
+                ajastin.Dispose()
+                If Not Dialogit.Contains(dialogi) Then Dialogit.Add(dialogi)
+                Try
+                    If Not valmiina Then Throw New TimeoutException("valmis")
+                    toimi(dialogi)
+                Catch ex As Exception
+                    virhe = ex
+                End Try
+                dialogi.Close()
+                suljettu = True
+            End Sub
+        ajastin.Start()
+        avaa()
+        Odota(Function() suljettu AndAlso Not dialogi.Visible)
+        If virhe IsNot Nothing Then Throw New Exception(GetType(T).Name & ": " & virhe.Message, virhe)
+    End Sub
+
+    ''' <summary>
+    ''' Opens a file dialog by avaa (a click) and answers it with the file polku and its Open or Save
+    ''' button. Mono's FileDialog shows a form of its own that holds the dialog (owner), and fills its
+    ''' file list from a thread of its own, which fails when the dialog has closed before it has done:
+    ''' the dialog is answered once the list is there.
+    ''' </summary>
+    Public Shared Sub Tiedostodialogissa(avaa As Action, polku As String)
+        Const Kentat = BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim kenttä = Function(f As Form, nimi As String) GetType(FileDialog).GetField(nimi, Kentat).GetValue(f.GetType().GetField("owner", Kentat).GetValue(f))
+        Dialogissa(Of Form)(avaa,
+            Sub(f)
+                CType(kenttä(f, "fileNameComboBox"), ComboBox).Text = polku
+                CType(kenttä(f, "openSaveButton"), Button).PerformClick()
+            End Sub,
+            Function(f) TypeOf f.GetType().GetField("owner", Kentat)?.GetValue(f) Is FileDialog AndAlso CType(kenttä(f, "mwfFileView"), ListView).Items.Count > 0)
+    End Sub
+
+    ''' <summary>The controls inside kontrolli, at every depth, each before those inside it.</summary>
+    Public Shared Function Kaikki(kontrolli As Control) As IEnumerable(Of Control)
+        Return kontrolli.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Kaikki(c)))
+    End Function
 
     ''' <summary>Starts the main window as the program does (its Load runs) and returns it.</summary>
     Public Shared Function Pääikkuna() As FrmMDIpää
@@ -136,6 +186,12 @@ Partial Public Class Ohjelma
     Public Shared Sub Laukaise(kontrolli As Control, tapahtuma As String)
         kontrolli.GetType().GetMethod("On" & tapahtuma, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(kontrolli, {EventArgs.Empty})
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>Raises a grid's cell event (CellClick, CellDoubleClick) on a row, as a click does.</summary>
+    Public Shared Sub Klikkaa(taulukko As DataGridView, tapahtuma As String, rivi As Integer)
+        taulukko.CurrentCell = taulukko.Rows(rivi).Cells(1)
+        taulukko.GetType().GetMethod("On" & tapahtuma, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(taulukko, {New DataGridViewCellEventArgs(1, rivi)})
     End Sub
 
     ''' <summary>Reads the program's database (the test's own SQL, values as parameters @p0, @p1, ...).</summary>

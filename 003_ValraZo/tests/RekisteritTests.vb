@@ -1,57 +1,6 @@
 ' The registers and the parts stock (J17-J21), run from the main window's menus as a user runs them;
-' and the helpers that the other test files of these jobs use for dialogs, files and grids.
+' and the helpers that the other test files of these jobs use for grids.
 Public Class RekisteritTests
-
-    ' Mono finalizes the forms still alive at exit, and a dialog form finalized after its owner or
-    ' owned forms lays them out from the finalizer thread, which fails: the dialogs that the program
-    ' keeps are disposed before, the newest first.
-    Private Shared ReadOnly Dialogit As New List(Of Form)
-
-    Shared Sub New()
-        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Dialogit.AsEnumerable().Reverse().ToList().ForEach(Sub(f) f.Dispose())
-    End Sub
-
-    ''' <summary>Clicks, and runs toimi once on the dialog of type T that opens (the program opens the
-    ''' same default instance again and again); then closes it. What fails inside fails here.</summary>
-    Friend Shared Sub Dialogissa(Of T As Form)(klikkaa As Action, toimi As Action(Of T), Optional onko As Func(Of T, Boolean) = Nothing)
-        Dim virhe As Exception = Nothing
-        Dim avattu = False
-        Dim ajastin As New Timer With {.Interval = 100}
-        AddHandler ajastin.Tick,
-            Sub()
-                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(l) l.Visible AndAlso (onko Is Nothing OrElse onko(l)))
-                If f Is Nothing OrElse avattu Then Return
-                avattu = True
-                ajastin.Stop()
-                If Not Dialogit.Contains(f) Then Dialogit.Add(f)
-                f.BeginInvoke(New MethodInvoker(
-                    Sub()
-                        Try
-                            toimi(f)
-                        Catch ex As Exception
-                            virhe = ex
-                        End Try
-                        f.Close()
-                    End Sub))
-            End Sub
-        ajastin.Start()
-        klikkaa()
-        ajastin.Dispose()
-        If virhe IsNot Nothing Then Throw New Exception(GetType(T).Name, virhe)
-        Assert.True(avattu, GetType(T).Name)
-    End Sub
-
-    ''' <summary>Clicks, and opens the file polku in the file dialog that opens (Mono's FileDialog
-    ''' shows a form of its own that holds the dialog).</summary>
-    Friend Shared Sub Tiedostolla(klikkaa As Action, polku As String)
-        Const Kentat = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        Dim dialogi = Function(f As Form) TryCast(f.GetType().GetField("owner", Kentat)?.GetValue(f), FileDialog)
-        Dialogissa(Of Form)(klikkaa,
-            Sub(f)
-                CType(GetType(FileDialog).GetField("fileNameComboBox", Kentat).GetValue(dialogi(f)), ComboBox).Text = polku
-                CType(GetType(FileDialog).GetField("openSaveButton", Kentat).GetValue(dialogi(f)), Button).PerformClick()
-            End Sub, Function(f) dialogi(f) IsNot Nothing)
-    End Sub
 
     ''' <summary>Clicks the cell of the row whose column sarake holds arvo.</summary>
     Friend Shared Sub Valitse(grid As DataGridView, sarake As String, arvo As String)
@@ -76,7 +25,7 @@ Public Class RekisteritTests
     Public Shared Sub Ajoneuvorekisteri()
         Dim ikkuna = Ohjelma.Pääikkuna()
         Ohjelma.Kysely("INSERT INTO tblAutot (Rekisteritunnus, Merkki) VALUES ('POI-1', 'Lada'); INSERT INTO tblAutot (Rekisteritunnus, Merkki) VALUES ('MUU-2', 'Saab')")
-        Dialogissa(Of frmAjoneuvoRekisteri)(AddressOf ikkuna.AjoneuvorekisteriToolStripMenuItem.PerformClick,
+        Ohjelma.Dialogissa(Of frmAjoneuvoRekisteri)(AddressOf ikkuna.AjoneuvorekisteriToolStripMenuItem.PerformClick,
             Sub(f)
                 Dim grid = f.DataGridView1
                 ' Change the Saab, delete the Lada, add a Volvo.
@@ -107,7 +56,7 @@ Public Class RekisteritTests
     Public Shared Sub Asiakasrekisteri()
         Dim ikkuna = Ohjelma.Pääikkuna()
         Ohjelma.Kysely("INSERT INTO tblAsiakkaat (AsiakkaanNimi, Puhelin) VALUES ('Poistuva Oy', '111'); INSERT INTO tblAsiakkaat (AsiakkaanNimi, Puhelin) VALUES ('Muuttuva Oy', '222')")
-        Dialogissa(Of frmAsiakasRekisteri)(AddressOf ikkuna.AsiakasrekisteriToolStripMenuItem.PerformClick,
+        Ohjelma.Dialogissa(Of frmAsiakasRekisteri)(AddressOf ikkuna.AsiakasrekisteriToolStripMenuItem.PerformClick,
             Sub(f)
                 Dim grid = f.DataGridView1
                 Valitse(grid, "AsiakkaanNimiDataGridViewTextBoxColumn", "Muuttuva Oy")
@@ -138,7 +87,7 @@ Public Class RekisteritTests
         Dim ikkuna = Ohjelma.Pääikkuna()
         Ohjelma.Kysely("INSERT INTO tblVaraosaVarasto (Koodi, Varaosanimike, Yksikköhinta, Yksikkö) VALUES ('OS-1', 'Öljynsuodatin', '12,50', 'kpl');" &
                        "INSERT INTO tblOmatTyöt (Koodi, Työnimike) VALUES ('VANHA', 'Poistuva työ')")
-        Dialogissa(Of frmOmatTyöt)(AddressOf ikkuna.OmatTyötToolStripMenuItem.PerformClick,
+        Ohjelma.Dialogissa(Of frmOmatTyöt)(AddressOf ikkuna.OmatTyötToolStripMenuItem.PerformClick,
             Sub(f)
                 Dim grid = f.DataGridView1
                 f.BindingNavigatorAddNewItem.PerformClick()
@@ -151,7 +100,7 @@ Public Class RekisteritTests
                 f.SaveToolStripButton.PerformClick()
                 ' The parts of the work: the filter is moved over and given a quantity.
                 Valitse(grid, "KoodiDataGridViewTextBoxColumn", "OV")
-                Dialogissa(Of frmTyönOsat)(AddressOf f.btnLisääOsat.PerformClick,
+                Ohjelma.Dialogissa(Of frmTyönOsat)(AddressOf f.btnLisääOsat.PerformClick,
                     Sub(o)
                         Assert.Equal("Öljynvaihto", o.lblOsaNimike.Text)
                         Valitse(o.dgvOmatVaraosat, "Column0", "OS-1")
@@ -186,7 +135,7 @@ Public Class RekisteritTests
                        "INSERT INTO tblVaraosaVarasto (Koodi, Varaosanimike, Toimittaja) VALUES ('OR-1', 'Hihna', 'Örum');" &
                        "INSERT INTO tblOmatTyöt (Koodi, Työnimike, Tuntihinta) VALUES ('JV', 'Jarrujen vaihto', '1,5')")
         Ohjelma.Vastaukset("Jatketaanko?") = "Yes"
-        Dialogissa(Of frmVaraosavarasto)(AddressOf ikkuna.VaraosavarastoToolStripMenuItem.PerformClick,
+        Ohjelma.Dialogissa(Of frmVaraosavarasto)(AddressOf ikkuna.VaraosavarastoToolStripMenuItem.PerformClick,
             Sub(f)
                 Dim grid = f.TblVaraosaVarastoDataGridView
                 Assert.Equal(4, f.TblVaraosaVarastoBindingSource.Count)
@@ -200,7 +149,7 @@ Public Class RekisteritTests
                 f.btnPoistaHinnastoRivit.PerformClick()
                 Assert.Equal(1, f.TblVaraosaVarastoBindingSource.Count)
                 Valitse(grid, "DataGridViewTextBoxColumn1", "JP-1")
-                Dialogissa(Of frmOsanTyöt)(AddressOf f.btnOsanTyöt.PerformClick,
+                Ohjelma.Dialogissa(Of frmOsanTyöt)(AddressOf f.btnOsanTyöt.PerformClick,
                     Sub(o)
                         Valitse(o.dgvOmatTyöt, "Column0", "JV")
                         o.btnLisää.PerformClick()
@@ -232,10 +181,10 @@ Public Class RekisteritTests
                        "INSERT INTO tblVaraosaVarasto (Koodi, Yksikköhinta, Netto, Toimittaja, Tuoteryhmä) VALUES ('C', '', '5', 'Muu', 'Suodattimet')")
         Dim hinnat = Function() Ohjelma.Kysely("SELECT Koodi, Yksikköhinta, Netto FROM tblVaraosaVarasto ORDER BY Koodi").Rows.Cast(Of DataRow).
             Select(Function(r) r(0) & " " & Hinta(r(1)) & " " & Hinta(r(2))).ToArray()
-        Dialogissa(Of frmVaraosavarasto)(AddressOf ikkuna.VaraosavarastoToolStripMenuItem.PerformClick,
+        Ohjelma.Dialogissa(Of frmVaraosavarasto)(AddressOf ikkuna.VaraosavarastoToolStripMenuItem.PerformClick,
             Sub(f)
                 ' The sale prices of one supplier up 10 %.
-                Dialogissa(Of frmHintojenmuutos)(AddressOf f.btnHintojenmuutos.PerformClick,
+                Ohjelma.Dialogissa(Of frmHintojenmuutos)(AddressOf f.btnHintojenmuutos.PerformClick,
                     Sub(h)
                         Assert.Equal({"Muu", "Oma"}, h.cboToimittaja.Items.Cast(Of String).OrderBy(Function(t) t))
                         h.cboToimittaja.Text = "Oma"
@@ -245,7 +194,7 @@ Public Class RekisteritTests
                     End Sub)
                 Assert.Equal({"A 11 8", "B 20 ", "C  5"}, hinnat())
                 ' The net prices of a product group down 50 %: an empty price counts as 0.
-                Dialogissa(Of frmHintojenmuutos)(AddressOf f.btnHintojenmuutos.PerformClick,
+                Ohjelma.Dialogissa(Of frmHintojenmuutos)(AddressOf f.btnHintojenmuutos.PerformClick,
                     Sub(h)
                         h.cboTuoteryhma.Text = "Jarrut"
                         h.radNetto.PerformClick()
@@ -255,7 +204,7 @@ Public Class RekisteritTests
                     End Sub)
                 Assert.Equal({"A 11 4", "B 20 0", "C  5"}, hinnat())
                 ' Neither given: the whole stock, only after a Yes; a percentage that is no number is refused.
-                Dialogissa(Of frmHintojenmuutos)(AddressOf f.btnHintojenmuutos.PerformClick,
+                Ohjelma.Dialogissa(Of frmHintojenmuutos)(AddressOf f.btnHintojenmuutos.PerformClick,
                     Sub(h)
                         h.txtMuutos.Text = "100"
                         h.btnTeeMuutos.PerformClick()

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Xml.Linq
 Imports Microsoft.Reporting.WinForms
 
@@ -201,7 +200,7 @@ Public Class TulosteetTests
         Ohjelma.OmaLasku(ikkuna, "Liisa Laskutettava", "ABC-123", Date.Today)
         Ohjelma.OmaLasku(ikkuna, "Kalle Edellinen", "XYZ-999", Date.Today)
         Dim teksti As String = Nothing
-        Ohjelma.Ikkunassa(Of frmAsiakasRekisteri)(Sub() ikkuna.AsiakasrekisteriToolStripMenuItem.PerformClick(),
+        Ohjelma.Dialogissa(Of frmAsiakasRekisteri)(Sub() ikkuna.AsiakasrekisteriToolStripMenuItem.PerformClick(),
             Sub(f) teksti = Ohjelma.Raportti(Of frmTulostaAsiakasrekisteri)(Sub() f.PrintToolStripButton.PerformClick()))
 
         Assert.StartsWith("Raportti: ValraZo.Asiakasrekisteri.rdlc", teksti)
@@ -220,7 +219,7 @@ Public Class TulosteetTests
         Ohjelma.OmaLasku(ikkuna, "Kalle Edellinen", "XYZ-999", Date.Today)
         Ohjelma.OmaLasku(ikkuna, "Liisa Laskutettava", "ABC-123", Date.Today)
         Dim teksti As String = Nothing
-        Ohjelma.Ikkunassa(Of frmAsiakasRekisteri)(Sub() ikkuna.AsiakasrekisteriToolStripMenuItem.PerformClick(),
+        Ohjelma.Dialogissa(Of frmAsiakasRekisteri)(Sub() ikkuna.AsiakasrekisteriToolStripMenuItem.PerformClick(),
             Sub(f)
                 Dim rivi = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(1).Value) = "Liisa Laskutettava").Index
                 teksti = Ohjelma.Raportti(Of frmTietosuojaTuloste)(Sub() Ohjelma.Klikkaa(f.DataGridView1, "CellDoubleClick", rivi))
@@ -265,7 +264,7 @@ Public Class TulosteetTests
         Ohjelma.OmaLasku(ikkuna, "Liisa Laskutettava", "ABC-123", Date.Today)
         Ohjelma.Kysely("UPDATE tblLaskut SET AsentajaTunnus = @p0 WHERE Rivi = @p1", "Pekka", Ohjelma.OmaLasku(ikkuna, "Kalle Edellinen", "XYZ-999", Date.Today))
         Dim teksti As String = Nothing
-        Ohjelma.Ikkunassa(Of frmAsentajat)(Sub() ikkuna.AsentajaRaporttiToolStripMenuItem.PerformClick(),
+        Ohjelma.Dialogissa(Of frmAsentajat)(Sub() ikkuna.AsentajaRaporttiToolStripMenuItem.PerformClick(),
             Sub(f)
                 f.TblAsentajatDataGridView.CurrentCell = f.TblAsentajatDataGridView.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(0).Value) = "Matti").Cells(0)
                 teksti = Ohjelma.Raportti(Of frmAsentajanTunnit)(Sub() f.btnTunnit.PerformClick())
@@ -291,7 +290,7 @@ Public Class TulosteetTests
         Ohjelma.OmaLasku(ikkuna, "Maija Maaliskuu", "MAA-331", New Date(2026, 3, 31))
         Ohjelma.OmaLasku(ikkuna, "Matti Myohainen", "MMM-111", New Date(2026, 4, 1))
         Dim aikavali As String = Nothing, kuukausi As String = Nothing
-        Ohjelma.Ikkunassa(Of frmMyyntiraportti)(Sub() ikkuna.KuukausimyyntiToolStripMenuItem.PerformClick(),
+        Ohjelma.Dialogissa(Of frmMyyntiraportti)(Sub() ikkuna.KuukausimyyntiToolStripMenuItem.PerformClick(),
             Sub(f)
                 f.txtAlku.Text = "1.3.2026"
                 f.txtLoppu.Text = "31.3.2026"
@@ -318,7 +317,7 @@ Public Class TulosteetTests
         Ohjelma.OmaLasku(ikkuna, "Kalle Edellinen", "XYZ-999", New Date(2026, 2, 28))
         Ohjelma.OmaLasku(ikkuna, "Liisa Laskutettava", "ABC-123", New Date(2026, 3, 31))
         Dim rivit As List(Of String) = Nothing
-        Ohjelma.Ikkunassa(Of frmMyydytOsat)(Sub() ikkuna.MyydytVaraosatToolStripMenuItem.PerformClick(),
+        Ohjelma.Dialogissa(Of frmMyydytOsat)(Sub() ikkuna.MyydytVaraosatToolStripMenuItem.PerformClick(),
             Sub(f)
                 f.txtAlku.Text = "1.3.2026"
                 f.txtLoppu.Text = "31.3.2026"
@@ -341,7 +340,7 @@ Public Class TulosteetTests
         Dim ikkuna = Ohjelma.Pääikkuna()
         Ohjelma.Varasto()
         Dim inventaari As String = Nothing, puutteet As String = Nothing
-        Ohjelma.Ikkunassa(Of frmVaraosavarasto)(Sub() ikkuna.VaraosavarastoToolStripMenuItem.PerformClick(),
+        Ohjelma.Dialogissa(Of frmVaraosavarasto)(Sub() ikkuna.VaraosavarastoToolStripMenuItem.PerformClick(),
             Sub(f)
                 f.chePoistaNollat.Checked = True
                 inventaari = Ohjelma.Raportti(Of frmTulostaVarastolista)(Sub() f.btnInventaari.PerformClick())
@@ -365,8 +364,8 @@ Public Class TulosteetTests
         Dim ikkuna = Ohjelma.Pääikkuna()
         Ohjelma.Varasto()
         Dim teksti As String = Nothing
-        Ohjelma.Ikkunassa(Of frmVaraosavarasto)(Sub() ikkuna.VaraosavarastoToolStripMenuItem.PerformClick(),
-            Sub(f) Ohjelma.Ikkunassa(Of frmVaraosat_viivakoodi)(Sub() f.btnVarasto.PerformClick(),
+        Ohjelma.Dialogissa(Of frmVaraosavarasto)(Sub() ikkuna.VaraosavarastoToolStripMenuItem.PerformClick(),
+            Sub(f) Ohjelma.Dialogissa(Of frmVaraosat_viivakoodi)(Sub() f.btnVarasto.PerformClick(),
                 Sub(v)
                     v.btnLuoKoodit.PerformClick()
                     teksti = v.ReportViewer1.Controls(0).Text
@@ -396,7 +395,7 @@ Public Class TulosteetTests
         Dim csv = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "historia.csv")
         Dim tulosteet = Ohjelma.Tulosteet()
         Dim naytetyt As List(Of String) = Nothing
-        Ohjelma.Ikkunassa(Of TulostaAsiakasraportti)(Sub() ikkuna.AsiakkaanHistoriaToolStripMenuItem.PerformClick(),
+        Ohjelma.Dialogissa(Of TulostaAsiakasraportti)(Sub() ikkuna.AsiakkaanHistoriaToolStripMenuItem.PerformClick(),
             Sub(f)
                 f.cboLaji.Text = "Asiakkaan"
                 f.cboTyyppi.Text = "Työt"
@@ -404,8 +403,7 @@ Public Class TulosteetTests
                 f.btnNäytä.PerformClick()
                 naytetyt = f.AsiakasDataGridView.Rows.Cast(Of DataGridViewRow).Select(Function(r) String.Join(";", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value.ToString())) & ";").ToList()
                 f.btnTuloste.PerformClick()
-                Ohjelma.TallennaNimella(csv)
-                f.btnCSVtiedostoon.PerformClick()
+                Ohjelma.Tiedostodialogissa(AddressOf f.btnCSVtiedostoon.PerformClick, csv)
                 Ohjelma.Klikkaa(f.AsiakasDataGridView, "CellClick", 0)
                 f.btnAvaaLasku.PerformClick()
             End Sub)
@@ -462,7 +460,7 @@ Partial Public Class Ohjelma
                "VALUES (@p0, 1, @p1, 1.5, 'h', 62.00, 0, 93.00, 93.00, 18.00, 75.00, '')", laskuRivi, työ)
         Kysely("INSERT INTO tblOsaerittely (Laskurivi, Rivi, Kuvaus, Määrä, Yksikkö, Veloitus, AleProsentti, Yhteensä, YhteensäALV, ALV, AlvPro, YhtEiAlv) " &
                "VALUES (@p0, 1, 'Jarrupala', 2, 'kpl', 24.80, 0, 49.60, 49.60, 9.60, 24, 40.00)", laskuRivi)
-        Ikkunassa(Of frmValitseLasku)(Sub() ikkuna.HallinnoiLaskujaToolStripMenuItem.PerformClick(),
+        Dialogissa(Of frmValitseLasku)(Sub() ikkuna.HallinnoiLaskujaToolStripMenuItem.PerformClick(),
             Sub(f)
                 f.LaskutDataGridView.CurrentCell = f.LaskutDataGridView.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells(0).Value) = laskuRivi).Cells(1)
                 f.btnValitse.PerformClick()
@@ -477,72 +475,10 @@ Partial Public Class Ohjelma
     ''' </summary>
     Public Shared Function Raportti(Of T As Form)(avaa As Action) As String
         Dim teksti As String = Nothing
-        Ikkunassa(Of T)(avaa,
-            Sub(f) teksti = String.Join(vbLf, Katsojat(f).Select(Function(v) v.Controls(0).Text).Where(Function(x) x <> "")),
-            Function(f) Katsojat(f).Any(Function(v) v.Controls(0).Text <> ""))
+        Dialogissa(Of T)(avaa,
+            Sub(f) teksti = String.Join(vbLf, Kaikki(f).OfType(Of ReportViewer).Select(Function(v) v.Controls(0).Text).Where(Function(x) x <> "")),
+            Function(f) Kaikki(f).OfType(Of ReportViewer).Any(Function(v) v.Controls(0).Text <> ""))
         Return teksti
-    End Function
-
-    ''' <summary>Runs toimi on the next form of type T that opens (Kun runs it on each one).</summary>
-    Public Shared Sub Kerran(Of T As Form)(toimi As Action(Of T))
-        Dim tehty = False
-        Kun(Of T)(
-            Sub(f)
-                If tehty Then Return
-                tehty = True
-                toimi(f)
-            End Sub)
-    End Sub
-
-    ''' <summary>
-    ''' Opens the dialog T by avaa (a click), runs toimi in it once valmis holds (a Load that pumps
-    ''' messages may still be running when the form shows), then closes it. A failure in toimi fails
-    ''' the caller.
-    ''' </summary>
-    Public Shared Sub Ikkunassa(Of T As Form)(avaa As Action, toimi As Action(Of T), Optional valmis As Func(Of T, Boolean) = Nothing)
-        Dim lomake As T = Nothing
-        Dim virhe As Exception = Nothing
-        Kerran(Of T)(
-            Sub(f)
-                Dim loppu = Date.Now.AddSeconds(20)
-                Dim ajastin As New Timer With {.Interval = 50}
-                AddHandler ajastin.Tick,
-                    Sub()
-                        If valmis IsNot Nothing AndAlso Not valmis(f) AndAlso Date.Now < loppu Then Return
-                        ajastin.Dispose()
-                        Try
-                            If valmis IsNot Nothing AndAlso Not valmis(f) Then Throw New TimeoutException("valmis")
-                            toimi(f)
-                        Catch ex As Exception
-                            virhe = ex
-                        End Try
-                        f.Close()
-                        lomake = f
-                    End Sub
-                ajastin.Start()
-            End Sub)
-        avaa()
-        Odota(Function() lomake IsNot Nothing AndAlso Not lomake.Visible)
-        ' A dialog closed stays as the form's default instance; the next click shows it again.
-        Hoidetut.Remove(lomake)
-        If virhe IsNot Nothing Then Throw New Exception(GetType(T).Name & ": " & virhe.Message, virhe)
-    End Sub
-
-    ''' <summary>Answers the next file dialog with the file name polku and its Save button.</summary>
-    Public Shared Sub TallennaNimella(polku As String)
-        Dim tehty = False
-        ' Mono's file dialogs are managed forms: a file-name box and a Save button.
-        Kun(Of Form)(
-            Sub(f)
-                If tehty OrElse f.GetType().Name <> "DialogForm" Then Return
-                tehty = True
-                Kaikki(f).OfType(Of ComboBox).Single(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = polku
-                Kaikki(f).OfType(Of Button).Single(Function(b) b.Text = "Save").PerformClick()
-            End Sub)
-    End Sub
-
-    Private Shared Function Kaikki(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Kaikki(x)))
     End Function
 
     ''' <summary>
@@ -592,16 +528,6 @@ Partial Public Class Ohjelma
         Using muunnin = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & tiedosto & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8})
             Return muunnin.StandardOutput.ReadToEnd()
         End Using
-    End Function
-
-    ''' <summary>Raises a grid's cell event (CellClick, CellDoubleClick) on a row, as a click does.</summary>
-    Public Shared Sub Klikkaa(taulukko As DataGridView, tapahtuma As String, rivi As Integer)
-        taulukko.CurrentCell = taulukko.Rows(rivi).Cells(1)
-        taulukko.GetType().GetMethod("On" & tapahtuma, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(taulukko, {New DataGridViewCellEventArgs(1, rivi)})
-    End Sub
-
-    Private Shared Function Katsojat(c As Control) As IEnumerable(Of ReportViewer)
-        Return c.Controls.OfType(Of ReportViewer).Concat(c.Controls.Cast(Of Control).SelectMany(AddressOf Katsojat))
     End Function
 
 End Class

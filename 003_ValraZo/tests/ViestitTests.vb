@@ -46,59 +46,14 @@ Partial Public Class Ohjelma
                "INSERT INTO tblOsaerittely (Laskurivi, Rivi, Kuvaus, Määrä, Yksikkö, Veloitus, AleProsentti, Yhteensä, YhteensäALV, ALV, AlvPro, YhtEiAlv) VALUES (@p0, 1, 'Jarrupalat', 2, 'kpl', 24.80, 0, 49.60, 49.60, 9.60, 24, 40)",
                rivi, auto, asiakas)
         If avaa Then
-            Kun(Of frmValitseLasku)(
+            Dialogissa(Of frmValitseLasku)(AddressOf Global.ValraZo.My.MyProject.Forms.FrmMDIpää.HallinnoiLaskujaToolStripMenuItem.PerformClick,
                 Sub(f)
                     f.LaskutDataGridView.CurrentCell = f.LaskutDataGridView.Rows.Cast(Of DataGridViewRow).First(Function(r) CLng(r.Cells(0).Value) = rivi).Cells(1)
                     f.btnValitse.PerformClick()
                 End Sub)
-            Global.ValraZo.My.MyProject.Forms.FrmMDIpää.HallinnoiLaskujaToolStripMenuItem.PerformClick()
         End If
         Return rivi
     End Function
-
-    ''' <summary>
-    ''' Disposes the dialogs that the scenario acted on, the newest first: Mono finalizes the forms
-    ''' still alive at exit, and a dialog finalized after its owner lays out from the finalizer
-    ''' thread, which fails.
-    ''' </summary>
-    Public Shared Sub Hävitä()
-        For Each f In Hoidetut.Reverse().ToList()
-            f.Dispose()
-        Next
-    End Sub
-
-    ''' <summary>
-    ''' Like Kun, but acts only once valmis holds for the form and no message box is open: frmMail's
-    ''' and frmSMS's Load let messages through (their warnings), and would be acted on half-way.
-    ''' </summary>
-    Public Shared Sub KunValmis(Of T As Form)(valmis As Func(Of T, Boolean), toimi As Action(Of T))
-        Kun(Of T)(
-            Sub(f)
-                If valmis(f) AndAlso Not Application.OpenForms.Cast(Of Form).Any(Function(l) l.GetType().Name = "MessageBoxForm") Then
-                    toimi(f)
-                Else
-                    Hoidetut.Remove(f)
-                End If
-            End Sub)
-    End Sub
-
-    ''' <summary>Saves as polku in the file dialog that opens (Mono's FileDialog shows a form of its own).</summary>
-    Public Shared Sub Tallenna(polku As String)
-        Const Kentat = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        Kun(Of Form)(
-            Sub(f)
-                Dim dialogi = TryCast(f.GetType().GetField("owner", Kentat)?.GetValue(f), FileDialog)
-                If dialogi Is Nothing Then Return
-                ' Mono fills the file list from a thread of its own, which fails when the dialog has
-                ' closed before it has done: the dialog is answered once the list is there.
-                If CType(GetType(FileDialog).GetField("mwfFileView", Kentat).GetValue(dialogi), ListView).Items.Count = 0 Then
-                    Hoidetut.Remove(f)
-                    Return
-                End If
-                CType(GetType(FileDialog).GetField("fileNameComboBox", Kentat).GetValue(dialogi), ComboBox).Text = polku
-                CType(GetType(FileDialog).GetField("openSaveButton", Kentat).GetValue(dialogi), Button).PerformClick()
-            End Sub)
-    End Sub
 
     ''' <summary>The messages that the test's SMTP server got from lähettäjä, as they were sent.</summary>
     Public Shared Function Postit(lähettäjä As String) As List(Of String)
@@ -127,26 +82,24 @@ Public Class ViestitTests
 
     Public Shared Sub Sahkopostiasetukset()
         Dim ikkuna = Ohjelma.Pääikkuna()
-        Ohjelma.Kun(Of frmEmailSettings)(
-            Sub(f)
-                f.txtSMTP.Text = ""
-                f.btnTallenna.PerformClick()
-                f.txtSMTP.Text = "127.0.0.1"
-                f.cboTapa.Text = "SSL salattu"
-                f.btnTallenna.PerformClick()
-                f.txtTunnus.Text = "korjaamo"
-                f.btnTallenna.PerformClick()
-                f.txtSalasana.Text = "salainen"
-                f.cboPortti.Text = "2525"
-                f.txtAllekirjoitus.Text = "Terveisin Autokorjaamo"
-                f.btnTallenna.PerformClick()
+        Ohjelma.Dialogissa(Of frmYritys)(AddressOf ikkuna.YrityksenTiedotToolStripMenuItem.PerformClick,
+            Sub(y)
+                Ohjelma.Dialogissa(Of frmEmailSettings)(AddressOf y.btnSähköposti.PerformClick,
+                    Sub(f)
+                        f.txtSMTP.Text = ""
+                        f.btnTallenna.PerformClick()
+                        f.txtSMTP.Text = "127.0.0.1"
+                        f.cboTapa.Text = "SSL salattu"
+                        f.btnTallenna.PerformClick()
+                        f.txtTunnus.Text = "korjaamo"
+                        f.btnTallenna.PerformClick()
+                        f.txtSalasana.Text = "salainen"
+                        f.cboPortti.Text = "2525"
+                        f.txtAllekirjoitus.Text = "Terveisin Autokorjaamo"
+                        f.btnTallenna.PerformClick()
+                    End Sub)
+                y.Cancel_Button.PerformClick()
             End Sub)
-        Ohjelma.Kun(Of frmYritys)(
-            Sub(f)
-                f.btnSähköposti.PerformClick()
-                f.Cancel_Button.PerformClick()
-            End Sub)
-        ikkuna.YrityksenTiedotToolStripMenuItem.PerformClick()
         Assert.Equal({"ValraZo: Olisiko aika tehdä varmuuskopiointi?", "Varoitus: Palvelimen osoite puuttuu!",
                       "Varoitus: Käyttäjätunnus puuttuu!", "Varoitus: Salasana puuttuu!"}, Ohjelma.Viestit)
         Dim yritys = Ohjelma.Kysely("SELECT SMTP, Salaus, Portti, MailTunnus, Salasana, Allekirjoitus FROM tblYritys").Rows(0)
@@ -155,7 +108,6 @@ Public Class ViestitTests
         Assert.NotEqual("salainen", CStr(yritys("Salasana")))
         ikkuna.NewToolStripButton.PerformClick()
         Assert.Equal({"127.0.0.1", "SSL salattu", "2525", "korjaamo", "salainen"}, {Perus.SMTP, Perus.Salaus, Perus.Portti, Perus.MailTunnus, Perus.Salasana})
-        Ohjelma.Hävitä()
     End Sub
 
     ' J15: "Lähetä lasku sähköpostilla" renders the invoice to a PDF and mails it to the payer.
@@ -168,13 +120,12 @@ Public Class ViestitTests
         Dim ikkuna = Ohjelma.Pääikkuna()
         Dim lähettäjä = Ohjelma.Postiasetukset()
         Dim rivi = Ohjelma.ViestiLasku(1001, Date.Today)
-        Ohjelma.KunValmis(Of frmMail)(Function(f) f.txtLiite.Text <> "",
+        ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
+        Ohjelma.Dialogissa(Of frmMail)(AddressOf ikkuna.btnMailPdf.PerformClick,
             Sub(f)
                 Assert.Equal("maija@example.fi", f.txtTo.Text)
                 f.OK_Button.PerformClick()
-            End Sub)
-        ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
-        ikkuna.btnMailPdf.PerformClick()
+            End Sub, Function(f) f.txtLiite.Text <> "")
         Dim viesti = Assert.Single(Ohjelma.Postit(lähettäjä))
         Assert.Contains("X-RcptTo: maija@example.fi", viesti)
         Assert.Contains("Subject: Lasku", viesti)
@@ -185,7 +136,6 @@ Public Class ViestitTests
         ' The bank barcode: 4, the IBAN's digits, the cents, 000, the reference, the due date.
         Assert.Equal("4" & "2112345600000785" & "00012400" & "000" & "10013".PadLeft(20, "0"c) & Date.Today.AddDays(14).ToString("yyMMdd"),
                      CStr(Ohjelma.Kysely("SELECT VirtuaaliViivakoodi FROM tblLaskut WHERE Rivi = @p0", rivi).Rows(0)(0)))
-        Ohjelma.Hävitä()
     End Sub
 
     ' J16 by e-mail: "SMS" fills the text from the SMSviesti setting and the payer's GSM number and,
@@ -206,15 +156,13 @@ Public Class ViestitTests
         Ohjelma.Kysely("UPDATE tblYritys SET Tunnus = @p0, Vastuuhenkilö = @p1", "Autokorjaamo Oy", "Pekka")
         Dim lähettäjä = Ohjelma.Postiasetukset()
         Ohjelma.ViestiLasku(1001, Date.Today)
-        Ohjelma.KunValmis(Of frmSMS)(Function(f) f.txtBody.Text <> "", Sub(f) f.OK_Button.PerformClick())
         ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
-        ikkuna.btnSMS.PerformClick()
+        Ohjelma.Dialogissa(Of frmSMS)(AddressOf ikkuna.btnSMS.PerformClick, Sub(f) f.OK_Button.PerformClick(), Function(f) f.txtBody.Text <> "")
         Assert.Contains("OK_Button_Click: Viesti lähetetty", Ohjelma.Viestit)
         Dim viesti = Assert.Single(Ohjelma.Postit(lähettäjä))
         Assert.Contains("X-RcptTo: +358401234567@smsapi.quriiri.fi", viesti)
         Assert.Contains("Subject: avain-123", viesti)
         Assert.Contains("Autonne ABC-123 (Volvo V70) on valmis. Autokorjaamo Oy, Pekka", viesti)
-        Ohjelma.Hävitä()
     End Sub
 
     ' J16 by the modem: with Quriiri off, "Lähetä" sends the text through SMS.SMSCOMMS on the COM
@@ -234,16 +182,14 @@ Public Class ViestitTests
         End With
         Dim ikkuna = Ohjelma.Pääikkuna()
         Ohjelma.ViestiLasku(1001, Date.Today)
-        Ohjelma.KunValmis(Of frmSMS)(Function(f) f.txtBody.Text <> "",
+        ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
+        Ohjelma.Dialogissa(Of frmSMS)(AddressOf ikkuna.btnSMS.PerformClick,
             Sub(f)
                 f.OK_Button.PerformClick()
                 f.Cancel_Button.PerformClick()
-            End Sub)
-        ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
-        ikkuna.btnSMS.PerformClick()
+            End Sub, Function(f) f.txtBody.Text <> "")
         Assert.EndsWith("AT" & vbLf & "AT+CMGF=1" & vbLf & "AT+CMGS=""+358401234567""" & vbLf & "+358401234567: Autonne ABC-123 on valmis." & vbLf,
                         File.ReadAllText(Environment.GetEnvironmentVariable("VALRAZO_TEST_MODEM_LOG")))
-        Ohjelma.Hävitä()
     End Sub
 
     ' J41: "Vie laskujen tiedot tiedostoon" writes the finished invoices of the dates as ;-CSV with a
@@ -260,26 +206,23 @@ Public Class ViestitTests
         Ohjelma.ViestiLasku(1002, #1/31/2024#, avaa:=False)
         Ohjelma.ViestiLasku(1003, #2/1/2024#, avaa:=False)
         Ohjelma.ViestiLasku(1004, #1/15/2024#, avaa:=False, valmis:=False)
-        Ohjelma.Kun(Of FrmLaskutCSV)(
+        ' "OK" asks for the file, writes it and opens frmMailCSV, all in its own handler.
+        Ohjelma.Dialogissa(Of FrmLaskutCSV)(AddressOf ikkuna.VieTiedotCSVToolStripMenuItem.PerformClick,
             Sub(f)
                 f.txtAlku.Text = "1.1.2024"
                 f.txtLoppu.Text = "31.1.2024"
-                f.OK_Button.PerformClick()
+                Ohjelma.Dialogissa(Of frmMailCSV)(Sub() Ohjelma.Tiedostodialogissa(AddressOf f.OK_Button.PerformClick, Path.GetFullPath("Laskut_tammikuu.csv")),
+                    Sub(m)
+                        Assert.Equal("Kuukauden 1/2024 laskut", m.txtHeader.Text)
+                        m.txtTo.Text = "kirjanpito@example.fi"
+                        m.OK_Button.PerformClick()
+                    End Sub)
             End Sub)
-        Ohjelma.Tallenna(Path.GetFullPath("Laskut_tammikuu.csv"))
-        Ohjelma.Kun(Of frmMailCSV)(
-            Sub(f)
-                Assert.Equal("Kuukauden 1/2024 laskut", f.txtHeader.Text)
-                f.txtTo.Text = "kirjanpito@example.fi"
-                f.OK_Button.PerformClick()
-            End Sub)
-        ikkuna.VieTiedotCSVToolStripMenuItem.PerformClick()
         Dim viesti = Assert.Single(Ohjelma.Postit(lähettäjä))
         Assert.Contains("Subject: Kuukauden 1/2024 laskut", viesti)
         Dim rivit = Text.Encoding.UTF8.GetString(Ohjelma.Liite(viesti, "Laskut_tammikuu.csv")).Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
         Assert.Equal("Laskunpvm;Rekisteritunnus;Merkki;Malli;Omistaja;Haltija;Maksaja;Tyot;Osat;Alv;Yhteensa;Viitenumero;Erapvm;Laskunumero;Maksutapa;OM_asnro;HA_asnro;MA_asnro", rivit(0))
         Assert.Equal({"1001", "1002"}, rivit.Skip(1).Select(Function(r) r.Split(";"c)(13)).OrderBy(Function(n) n))
-        Ohjelma.Hävitä()
     End Sub
 
     ' frmMail without the company's SMTP server: Load warns, and "Lähetä" refuses a missing recipient
@@ -295,20 +238,18 @@ Public Class ViestitTests
         Ohjelma.Kysely("UPDATE tblYritys SET SMTP = NULL")
         ikkuna.NewToolStripButton.PerformClick()
         Ohjelma.ViestiLasku(1001, Date.Today)
-        Ohjelma.KunValmis(Of frmMail)(Function(f) f.txtLiite.Text <> "",
+        ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
+        Ohjelma.Dialogissa(Of frmMail)(AddressOf ikkuna.btnMailPdf.PerformClick,
             Sub(f)
                 f.txtTo.Text = ""
                 f.OK_Button.PerformClick()
                 f.txtTo.Text = "maija@example.fi"
                 f.OK_Button.PerformClick()
                 f.Cancel_Button.PerformClick()
-            End Sub)
-        ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
-        ikkuna.btnMailPdf.PerformClick()
+            End Sub, Function(f) f.txtLiite.Text <> "")
         Assert.Equal({"Varoitus: SMTP-palvelimen osoite puuttuu!" & Environment.NewLine & "Lisää palvelin perustietoihin.",
                       "Varoitus: Vastaanottaja puuttuu!", "Varoitus: SMTP-palvelimen osoite puuttuu!"}, Ohjelma.Viestit.Skip(1))
         Assert.Empty(Ohjelma.Postit(lähettäjä))
-        Ohjelma.Hävitä()
     End Sub
 
     ' frmSMS: a number that starts with "+" is kept as it is; only the placeholders as written are
@@ -327,19 +268,17 @@ Public Class ViestitTests
         Ohjelma.Kysely("UPDATE tblYritys SET Tunnus = @p0", "Autokorjaamo Oy")
         ikkuna.NewToolStripButton.PerformClick()
         Ohjelma.ViestiLasku(1001, Date.Today, gsm:="+46701234567")
-        Ohjelma.KunValmis(Of frmSMS)(Function(f) f.txtBody.Text <> "",
+        ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
+        Ohjelma.Dialogissa(Of frmSMS)(AddressOf ikkuna.btnSMS.PerformClick,
             Sub(f)
                 Assert.Equal("+46701234567", f.txtTo.Text)
                 Assert.Equal("ABC-123 [REKKARI] Volvo V70 Autokorjaamo Oy", f.txtBody.Text)
                 f.txtTo.Text = ""
                 f.OK_Button.PerformClick()
                 f.Cancel_Button.PerformClick()
-            End Sub)
-        ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
-        ikkuna.btnSMS.PerformClick()
+            End Sub, Function(f) f.txtBody.Text <> "")
         Assert.Equal({"Varoitus: COM-portin tiedot puuttuu!" & Environment.NewLine & "Lisää portti perustietoihin.",
                       "Varoitus: Vastaanottaja puuttuu!"}, Ohjelma.Viestit.Skip(1))
-        Ohjelma.Hävitä()
     End Sub
 
     ' FrmLaskutCSV: a date that doesn't parse is refused; "Procountor testi" writes, without a header,
@@ -355,7 +294,7 @@ Public Class ViestitTests
         Ohjelma.ViestiLasku(1001, #1/10/2024#, avaa:=False)
         Ohjelma.ViestiLasku(1002, #1/20/2024#, avaa:=False)
         Dim tiedosto = Path.GetFullPath("Procountor.csv")
-        Ohjelma.Kun(Of FrmLaskutCSV)(
+        Ohjelma.Dialogissa(Of FrmLaskutCSV)(AddressOf ikkuna.VieTiedotCSVToolStripMenuItem.PerformClick,
             Sub(f)
                 f.txtAlku.Text = "32.1.2024"
                 f.OK_Button.PerformClick()
@@ -363,18 +302,14 @@ Public Class ViestitTests
                 f.txtLoppu.Text = "31.1.2024"
                 f.cheProC.Checked = True
                 f.txtlkm.Text = "1"
-                f.OK_Button.PerformClick()
+                Ohjelma.Dialogissa(Of frmMailCSV)(Sub() Ohjelma.Tiedostodialogissa(AddressOf f.OK_Button.PerformClick, tiedosto), Sub(m) m.Cancel_Button.PerformClick())
             End Sub)
-        Ohjelma.Tallenna(tiedosto)
-        Ohjelma.Kun(Of frmMailCSV)(Sub(f) f.Cancel_Button.PerformClick())
-        ikkuna.VieTiedotCSVToolStripMenuItem.PerformClick()
         Assert.Equal({"Virhe_VieLaskuCSV: Alkaen pvm virheellinen"}, Ohjelma.Viestit.Skip(1))
         Dim rivit = File.ReadAllLines(tiedosto)
         Assert.Equal(3, rivit.Length)
         Assert.StartsWith("M;EUR;", rivit(0))
         Assert.StartsWith(";Jarrujen huolto;;1.50;h;49.60;", rivit(1))
         Assert.StartsWith(";Jarrupalat;;2.00;kpl;24.80;", rivit(2))
-        Ohjelma.Hävitä()
     End Sub
 
 End Class
