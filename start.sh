@@ -11,9 +11,9 @@ port=${VALRAZO_SQL_PORT:-14330} smtp=${VALRAZO_SMTP_PORT:-2525} com=${VALRAZO_CO
 registry="${MONO_REGISTRY_PATH:-/etc/mono/registry}/LocalMachine/software/microsoft/microsoft sql server"
 
 if [ -z "${DISPLAY:-}" ]; then
-  Xvfb :77 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+  Xvfb :77 -screen 0 1280x1024x24 -noreset >/dev/null 2>&1 &
   export DISPLAY=:77
-  sleep 1
+  for _ in $(seq 50); do [ -S /tmp/.X11-unix/X77 ] && break; sleep 0.2; done
 fi
 
 # 001 runs the SQL Server setup from the Documents folder ($HOME under Mono) when the instance is not

@@ -14,8 +14,10 @@ cleanup() { for p in "${pids[@]}"; do kill "$p" 2>/dev/null && wait "$p" 2>/dev/
 trap cleanup EXIT
 
 if [ -z "${DISPLAY:-}" ]; then
-  Xvfb :78 -screen 0 1280x1024x24 >/dev/null 2>&1 & pids+=($!)
+  # -noreset: the server would reset whenever its last client goes, refusing a test that connects then.
+  Xvfb :78 -screen 0 1280x1024x24 -noreset >/dev/null 2>&1 & pids+=($!)
   export DISPLAY=:78
+  for _ in $(seq 50); do [ -S /tmp/.X11-unix/X78 ] && break; sleep 0.2; done
 fi
 
 # Printing: CUPS, with Debian's PDF printer (cups-pdf, writing to ~/PDF) as the default printer.
