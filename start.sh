@@ -35,6 +35,9 @@ case "${1:-}" in
       dotnet "$bin/stubs/SqlServer/SqlServer.dll" --port "$port" >/dev/null 2>&1 &
       for _ in $(seq 50); do (exec 3<>"/dev/tcp/127.0.0.1/$port") 2>/dev/null && break; sleep 0.2; done
     fi
+    # The program's data folder (%AppData%\<company>\ValraZo), where it keeps its copy of the settings.
+    data="${XDG_CONFIG_HOME:-$HOME/.config}/IT-Apu Norrivex/ValraZo"
+    mkdir -p "$data"
     # The program's server-mode settings point at the stand-in, unless the user has settings already.
     # Mono keeps them in ~/.local/share/<company>/<exe>_Url_<sha1 of the exe's file URL>/user.config.
     hash=$(printf '%s' "file://$bin/ValraZo.exe" | sha1sum | cut -d' ' -f1)
@@ -58,6 +61,8 @@ case "${1:-}" in
   </ValraZo.My.MySettings></userSettings>
 </configuration>
 XML
+      # The settings form first copies the data folder's user.config over this file: the same file goes there.
+      [ -f "$data/user.config" ] || cp "$config" "$data/user.config"
     fi
     # Mail: an SMTP server on 127.0.0.1 port $smtp (Debian's aiosmtpd) that keeps each message as a
     # file in ~/.local/share/ValraZoMail/new, unless something listens there already.
@@ -71,10 +76,17 @@ XML
     pgrep -f "stubs/Modem/modem.py $bin/COM$com " >/dev/null ||
       python3 "$here/stubs/Modem/modem.py" "$bin/COM$com" "$HOME/.local/share/ValraZoSms.log" >/dev/null 2>&1 &
     export LD_PRELOAD="$bin/stubs/Modem/libptyserial.so${LD_PRELOAD:+:$LD_PRELOAD}"
-    # The program's data folder (%AppData%\<company>\ValraZo), where it keeps its copy of the settings.
-    mkdir -p "${XDG_CONFIG_HOME:-$HOME/.config}/IT-Apu Norrivex/ValraZo"
+    # Printing: unless CUPS runs, it is started with Debian's PDF printer (cups-pdf, writing to ~/PDF)
+    # as the default printer, as test.sh does.
+    if ! LC_ALL=C lpstat -r 2>/dev/null | grep -q "is running" && cupsd 2>/dev/null; then
+      for _ in $(seq 50); do LC_ALL=C lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 0.2; done
+      lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null
+      lpadmin -d PDF
+    fi
     cd "$bin"
-    exec mono "$bin/ValraZo.exe" ;;
+    # Run by bin/ValraZo (stubs/Launcher), which hosts Mono's runtime, the process is "ValraZo" as on
+    # Windows, so that PalautaWanha finds and ends it; under mono it would be named mono-sgen.
+    exec "$bin/ValraZo" "$bin/ValraZo.exe" ;;
   *)
     echo "usage: bash start.sh ValraZo | AsennaSQLServer | PalautaWanha" >&2
     exit 2 ;;

@@ -12,7 +12,7 @@ Public Class Form1Tests
     Private ReadOnly appData As String = Path.Combine(root, "config")
 
     Public Sub New()
-        ' The job ends every running ValraZo (Mono names a managed process by its assembly).
+        ' The job ends every running ValraZo: none runs but the test's own.
         Assert.Empty(Process.GetProcessesByName("ValraZo"))
         Directory.CreateDirectory(program)
         File.WriteAllText(Path.Combine(program, "ValraZo.exe"), "current")
@@ -48,9 +48,19 @@ Public Class Form1Tests
     End Function
 
     <Fact>
-    Public Sub TeeWanhanPalautus_CopiesChosenFileOverValraZoAndRecordsDate()
-        Assert.Equal("PalautaWanha Yes" & vbLf & "PalautaWanha Open" & vbLf & "PalautaWanha OK" & vbLf &
-                     "WanhaPalautettu=" & Now.ToString("d.M.yyyy"), Run("Yes"))
+    Public Sub TeeWanhanPalautus_EndsValraZoCopiesChosenFileOverItAndRecordsDate()
+        ' A ValraZo as start.sh starts it: a program hosted by bin/ValraZo (stubs/Launcher), the process "ValraZo".
+        Dim tests = AppDomain.CurrentDomain.BaseDirectory
+        Dim launcher = Path.Combine(tests, "..", "..", "..", "..", "..", "bin", "ValraZo")
+        Dim valrazo = Process.Start(New ProcessStartInfo(launcher, """" & Path.Combine(tests, "PalautaWanha.Tests.exe") & """ odota") With {.UseShellExecute = False})
+        Try
+            Assert.True(Threading.SpinWait.SpinUntil(Function() Process.GetProcessesByName("ValraZo").Any(), 10000))
+            Assert.Equal("PalautaWanha Yes" & vbLf & "PalautaWanha Open" & vbLf & "PalautaWanha OK" & vbLf &
+                         "WanhaPalautettu=" & Now.ToString("d.M.yyyy"), Run("Yes"))
+            Assert.True(valrazo.WaitForExit(10000))
+        Finally
+            If Not valrazo.HasExited Then valrazo.Kill()
+        End Try
         Assert.Equal("old", File.ReadAllText(Path.Combine(program, "ValraZo.exe")))
     End Sub
 
@@ -62,9 +72,11 @@ Public Class Form1Tests
 End Class
 
 ' The child: args are the answer to the question and the folder of the built tests. Form1 runs in an
-' AppDomain of its own, as under the test host, so My.Application.Info is PalautaWanha's.
+' AppDomain of its own, as under the test host, so My.Application.Info is PalautaWanha's. With "odota"
+' it only waits, as a running ValraZo.
 Public Module Driver
     Public Function Main(args As String()) As Integer
+        If args(0) = "odota" Then Threading.Thread.Sleep(Threading.Timeout.Infinite)
         Dim domain = AppDomain.CreateDomain("PalautaWanha", Nothing, New AppDomainSetup With {.ApplicationBase = args(1)})
         domain.SetData("answer", args(0))
         domain.DoCallBack(AddressOf ClickRestore)

@@ -73,6 +73,20 @@ Public Class frmMail
     End Sub
 
     Private Sub frmMail_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' The invoice is saved with its own barcode first, so that the report shows it as saved.
+        ' Spaces are stripped from the reference number before it goes into the barcode; the due
+        ' date and total are passed as they appear on screen.
+        FrmMDIpää.txtViivakoodi.Text = YleisetApurit.LaskunViivakoodi(FrmMDIpää.txtEräpäivä.Text, FrmMDIpää.txtYhteensä_eur.Text, FrmMDIpää.txtViitenro.Text.Replace(" ", ""))
+
+        Cursor.Current = Cursors.WaitCursor
+        Tietokanta.TallennaLasku(Lasku.LaskuRivi.ToString)
+        ' The "OM" customer is always linked; "HA" and "MA" are linked only when a name is shown
+        ' and the number is positive.
+        Tietokanta.LisääLaskunAsiakas(Lasku.LaskuRivi.ToString, "OM")
+        If FrmMDIpää.txtHaNimi.Text <> "" And Asiakas.HaNro > 0 Then Tietokanta.LisääLaskunAsiakas(Lasku.LaskuRivi.ToString, "HA")
+        If FrmMDIpää.txtMaNimi.Text <> "" And Asiakas.MaNro > 0 Then Tietokanta.LisääLaskunAsiakas(Lasku.LaskuRivi.ToString, "MA")
+        Tietokanta.LisääLaskunAuto(Lasku.LaskuRivi.ToString, Auto.Rivi.ToString)
+
         Me.tblAsiakkaatTableAdapter.Fill(Me.ValraZoDataSet.tblAsiakkaat)
         ' These tables are filtered by the current invoice row and must be filled before
         ' RefreshReport and Render read them.
@@ -87,19 +101,6 @@ Public Class frmMail
         ' Images referenced by path in the report are not loaded unless this is enabled.
         ReportViewer1.LocalReport.EnableExternalImages = True
         ReportViewer1.RefreshReport()
-
-        ' Spaces are stripped from the reference number before it goes into the barcode; the due
-        ' date and total are passed as they appear on screen.
-        FrmMDIpää.txtViivakoodi.Text = YleisetApurit.LaskunViivakoodi(FrmMDIpää.txtEräpäivä.Text, FrmMDIpää.txtYhteensä_eur.Text, FrmMDIpää.txtViitenro.Text.Replace(" ", ""))
-
-        Cursor.Current = Cursors.WaitCursor
-        Tietokanta.TallennaLasku(Lasku.LaskuRivi.ToString)
-        ' The "OM" customer is always linked; "HA" and "MA" are linked only when a name is shown
-        ' and the number is positive.
-        Tietokanta.LisääLaskunAsiakas(Lasku.LaskuRivi.ToString, "OM")
-        If FrmMDIpää.txtHaNimi.Text <> "" And Asiakas.HaNro > 0 Then Tietokanta.LisääLaskunAsiakas(Lasku.LaskuRivi.ToString, "HA")
-        If FrmMDIpää.txtMaNimi.Text <> "" And Asiakas.MaNro > 0 Then Tietokanta.LisääLaskunAsiakas(Lasku.LaskuRivi.ToString, "MA")
-        Tietokanta.LisääLaskunAuto(Lasku.LaskuRivi.ToString, Auto.Rivi.ToString)
 
         'PDF-tulostukset. Muutin Lasku.rdlc resurssi projektin Lasku_uusi.rdlc resurssi projektiksi.
         Dim PDFdata As Byte()

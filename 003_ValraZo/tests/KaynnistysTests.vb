@@ -43,4 +43,40 @@ Public Class KaynnistysTests
         Assert.Contains("Matti", ikkuna.cboAsentaja.Items.Cast(Of Object).Select(Function(o) o.ToString()))
     End Sub
 
+    ' An exception that no handler takes, such as "Add new" twice in Maksutavat (the empty key),
+    ' shows Windows Forms' exception dialog, as the start-up sets it: Ignore goes on, Abort quits.
+    <Fact>
+    Public Sub KasittelematonPoikkeus_DialogiJatkaaTaiLopettaa()
+        Dim tuloste = Ohjelma.Aja("KaynnistysTests.KasittelematonPoikkeus")
+        Assert.Contains("Ignore: jatkuu", tuloste)
+        Assert.DoesNotContain("Abort: jatkuu", tuloste)
+    End Sub
+
+    Public Shared Sub KasittelematonPoikkeus()
+        Dim ikkuna = Ohjelma.Pääikkuna()
+        ' The application framework raises Startup as the program starts.
+        GetType(ApplicationServices.WindowsFormsApplicationBase).GetMethod("OnStartup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(Global.ValraZo.My.MyProject.Application, {New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({}))})
+        ikkuna.AsetuksetToolStripMenuItem.PerformClick()
+        Dim asetukset = Global.ValraZo.My.MyProject.Forms.frmAsetukset
+        Ohjelma.Odota(Function() asetukset.Visible)
+        Dim poikkeus As Exception = Nothing
+        Ohjelma.Dialogissa(Of frmMaksutavat)(AddressOf asetukset.btnMaksutavat.PerformClick,
+            Sub(m)
+                m.BindingNavigatorAddNewItem.PerformClick()
+                poikkeus = Record.Exception(AddressOf m.BindingNavigatorAddNewItem.PerformClick)
+            End Sub)
+        Assert.IsType(Of NoNullAllowedException)(poikkeus)
+        ' The message loop hands such an exception to Application.OnThreadException.
+        For Each nappi In {"Ignore", "Abort"}
+            Ohjelma.Dialogissa(Of ThreadExceptionDialog)(Sub() Application.OnThreadException(poikkeus),
+                Sub(d)
+                    Assert.Contains(Ohjelma.Kaikki(d), Function(c) c.Text.Contains(poikkeus.Message))
+                    Ohjelma.Kaikki(d).OfType(Of Button)().Single(Function(b) b.Text.Replace("&", "") = nappi).PerformClick()
+                End Sub)
+            Assert.True(ikkuna.Visible)
+            Console.WriteLine(nappi & ": jatkuu")
+        Next
+    End Sub
+
 End Class

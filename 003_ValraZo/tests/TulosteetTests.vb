@@ -7,7 +7,8 @@ Imports Microsoft.Reporting.WinForms
 Public Class TulosteetTests
 
     ' J08: "Tulosta lasku" on a work order just marked ready: saved, the bank barcode made, and the
-    ' invoice previewed on the "Ilman pankkisiirtoa" template with that invoice's rows only.
+    ' invoice previewed on the "Ilman pankkisiirtoa" template with that invoice's rows only, then
+    ' printed from the viewer to the default printer, CUPS' PDF printer.
     <Fact>
     Public Sub Lasku_ViivakoodiJaEsikatseluLaskunRiveista()
         Ohjelma.Aja("TulosteetTests.Lasku")
@@ -19,7 +20,8 @@ Public Class TulosteetTests
         Dim rivi = Ohjelma.OmaLasku(ikkuna, "Liisa Laskutettava", "ABC-123", Date.Today, valmis:=False)
         ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
         ikkuna.cheValmisLaskutettavaksi.Checked = True
-        Dim teksti = Ohjelma.Raportti(Of frmTuloasta_LaskuALVerittely)(Sub() ikkuna.btnTulosta.PerformClick())
+        Dim tulosteet = Ohjelma.Tulosteet()
+        Dim teksti = Ohjelma.Raportti(Of frmTuloasta_LaskuALVerittely)(Sub() ikkuna.btnTulosta.PerformClick(), tulosta:=True)
 
         Dim lasku = Ohjelma.Kysely("SELECT Laskunumero, Viitenumero, Eräpvm, Valmis, Viivakoodi, VirtuaaliViivakoodi FROM tblLaskut WHERE Rivi = @p0", rivi).Rows(0)
         Assert.True(CBool(lasku("Valmis")))
@@ -35,6 +37,11 @@ Public Class TulosteetTests
         Dim koodi = "4" & "2112345600000785" & "00014260" & "000" & CStr(lasku("Viitenumero")).Replace(" ", "").PadLeft(20, "0"c) & CDate(lasku("Eräpvm")).ToString("yyMMdd")
         Assert.Equal(koodi, lasku("VirtuaaliViivakoodi"))
         Assert.Equal(koodi, Ohjelma.LueViivakoodi(CStr(lasku("Viivakoodi"))))
+        Ohjelma.Odota(Function() Ohjelma.Tulosteet().Except(tulosteet).Any())
+        Dim pdf = Ohjelma.PdfTeksti(Ohjelma.Tulosteet().Except(tulosteet).Single())
+        For Each tieto In {"Lasku_ALV_erittely", CStr(lasku("Laskunumero")), CStr(lasku("Viitenumero")), "Jarrupalojen vaihto", "Jarrupala", "142,60"}
+            Assert.Contains(tieto, pdf)
+        Next
     End Sub
 
     ' The virtual barcode's fields from the texts of the invoice window: thousands of euros, a due
@@ -471,12 +478,15 @@ Partial Public Class Ohjelma
 
     ''' <summary>
     ''' Opens the report form T by avaa (a click), reads the text that its report viewer shows,
-    ''' closes it and returns the text.
+    ''' prints it with the viewer's print button when tulosta, closes it and returns the text.
     ''' </summary>
-    Public Shared Function Raportti(Of T As Form)(avaa As Action) As String
+    Public Shared Function Raportti(Of T As Form)(avaa As Action, Optional tulosta As Boolean = False) As String
         Dim teksti As String = Nothing
         Dialogissa(Of T)(avaa,
-            Sub(f) teksti = String.Join(vbLf, Kaikki(f).OfType(Of ReportViewer).Select(Function(v) v.Controls(0).Text).Where(Function(x) x <> "")),
+            Sub(f)
+                teksti = String.Join(vbLf, Kaikki(f).OfType(Of ReportViewer).Select(Function(v) v.Controls(0).Text).Where(Function(x) x <> ""))
+                If tulosta Then CType(Kaikki(f).OfType(Of ReportViewer).Single().Controls(1), ToolStrip).Items(0).PerformClick()
+            End Sub,
             Function(f) Kaikki(f).OfType(Of ReportViewer).Any(Function(v) v.Controls(0).Text <> ""))
         Return teksti
     End Function

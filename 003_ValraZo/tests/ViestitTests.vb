@@ -110,7 +110,8 @@ Public Class ViestitTests
         Assert.Equal({"127.0.0.1", "SSL salattu", "2525", "korjaamo", "salainen"}, {Perus.SMTP, Perus.Salaus, Perus.Portti, Perus.MailTunnus, Perus.Salasana})
     End Sub
 
-    ' J15: "Lähetä lasku sähköpostilla" renders the invoice to a PDF and mails it to the payer.
+    ' J15: "Lähetä lasku sähköpostilla" saves the invoice with its bank barcode, renders it to a PDF
+    ' and mails it to the payer; after "Uusi", the next invoice's mail shows that invoice's own barcode.
     <Fact>
     Public Sub LaskuSahkopostilla_LahettaaPdfnMaksajalle()
         Ohjelma.Aja("ViestitTests.LaskuSahkopostilla")
@@ -120,23 +121,37 @@ Public Class ViestitTests
         Dim ikkuna = Ohjelma.Pääikkuna()
         Dim lähettäjä = Ohjelma.Postiasetukset()
         Dim rivi = Ohjelma.ViestiLasku(1001, Date.Today)
-        ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
-        Ohjelma.Dialogissa(Of frmMail)(AddressOf ikkuna.btnMailPdf.PerformClick,
-            Sub(f)
-                Assert.Equal("maija@example.fi", f.txtTo.Text)
-                f.OK_Button.PerformClick()
-            End Sub, Function(f) f.txtLiite.Text <> "")
-        Dim viesti = Assert.Single(Ohjelma.Postit(lähettäjä))
-        Assert.Contains("X-RcptTo: maija@example.fi", viesti)
-        Assert.Contains("Subject: Lasku", viesti)
-        Dim pdf = Text.Encoding.GetEncoding("iso-8859-1").GetString(Ohjelma.Liite(viesti, "Lasku_liite.pdf"))
+        Dim pdf = Postita(ikkuna, lähettäjä, "maija@example.fi")
         Assert.StartsWith("%PDF", pdf)
         Assert.Contains("Jarrujen huolto", pdf)
         Assert.Contains("Jarrupalat", pdf)
-        ' The bank barcode: 4, the IBAN's digits, the cents, 000, the reference, the due date.
-        Assert.Equal("4" & "2112345600000785" & "00012400" & "000" & "10013".PadLeft(20, "0"c) & Date.Today.AddDays(14).ToString("yyMMdd"),
-                     CStr(Ohjelma.Kysely("SELECT VirtuaaliViivakoodi FROM tblLaskut WHERE Rivi = @p0", rivi).Rows(0)(0)))
+        ' The bank barcode: 4, the IBAN's digits, the cents, 000, the reference, the due date; the
+        ' report shows its first 39 digits.
+        Dim koodi = CStr(Ohjelma.Kysely("SELECT VirtuaaliViivakoodi FROM tblLaskut WHERE Rivi = @p0", rivi).Rows(0)(0))
+        Assert.Equal("4" & "2112345600000785" & "00012400" & "000" & "10013".PadLeft(20, "0"c) & Date.Today.AddDays(14).ToString("yyMMdd"), koodi)
+        Assert.Contains(koodi.Substring(0, 39), pdf)
+
+        ikkuna.NewToolStripButton.PerformClick()
+        Dim toinen = Ohjelma.OmaLasku(ikkuna, "Liisa Laskutettava", "XYZ-999", Date.Today)
+        pdf = Postita(ikkuna, lähettäjä, "liisa@example.com")
+        Dim toinenKoodi = CStr(Ohjelma.Kysely("SELECT VirtuaaliViivakoodi FROM tblLaskut WHERE Rivi = @p0", toinen).Rows(0)(0))
+        Assert.StartsWith("4211234560000078500014260", toinenKoodi)
+        Assert.Contains(toinenKoodi.Substring(0, 39), pdf)
+        Assert.DoesNotContain(koodi.Substring(0, 39), pdf)
     End Sub
+
+    ' Mails the invoice in the main window to vastaanottaja and returns the PDF that it got.
+    Private Shared Function Postita(ikkuna As FrmMDIpää, lähettäjä As String, vastaanottaja As String) As String
+        ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
+        Ohjelma.Dialogissa(Of frmMail)(AddressOf ikkuna.btnMailPdf.PerformClick,
+            Sub(f)
+                Assert.Equal(vastaanottaja, f.txtTo.Text)
+                f.OK_Button.PerformClick()
+            End Sub, Function(f) f.txtLiite.Text <> "")
+        Dim viesti = Assert.Single(Ohjelma.Postit(lähettäjä).Where(Function(v) v.Contains("X-RcptTo: " & vastaanottaja)))
+        Assert.Contains("Subject: Lasku", viesti)
+        Return Text.Encoding.GetEncoding("iso-8859-1").GetString(Ohjelma.Liite(viesti, "Lasku_liite.pdf"))
+    End Function
 
     ' J16 by e-mail: "SMS" fills the text from the SMSviesti setting and the payer's GSM number and,
     ' with the Quriiri setting on, mails it to the gateway with the API key as the subject.
