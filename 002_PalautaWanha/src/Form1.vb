@@ -22,7 +22,11 @@ Public Class Form1
                 ' Killing the processes releases the lock on ValraZo.exe so that FileCopy
                 ' can overwrite it.
                 prs.Kill()  'lopettaa
-                prs.CloseMainWindow()  'sulkee
+                Try
+                    prs.CloseMainWindow()  'sulkee
+                Catch ex As InvalidOperationException
+                    ' Mono throws here once the killed process is gone; .NET returns False.
+                End Try
             Next
 
             'kopioi
