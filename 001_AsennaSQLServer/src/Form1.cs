@@ -88,6 +88,13 @@ namespace AsennaSQLServer
 
             Netticlient.DownloadProgressChanged -= client_ProgressChanged;
             Netticlient.DownloadFileCompleted -= client_DownloadCompleted;
+            if (e.Error != null || e.Cancelled) {
+                if (File.Exists(strKohde)) {
+                    File.Delete(strKohde);
+                }
+                Close();
+                return;
+            }
             Application.DoEvents();
             // Step 2: Install 
             // Specify path to the installer, the arguments you want to provide, etc.

@@ -1,5 +1,7 @@
 using System;
 using System.IO;
+using System.Net;
+using System.Net.Sockets;
 using System.Windows.Forms;
 using Microsoft.Win32;
 using Xunit;
@@ -23,11 +25,9 @@ namespace AsennaSQLServer.Tests
         }
 
         [Fact]
-        public void Shown_RunsSetupAndDeletesIt_ThenClosesOnceInstanceExists()
+        public void Shown_ClosesOnFailedDownload_RunsSetupAndDeletesIt_ThenClosesOnceInstanceExists()
         {
-            // The setup stand-in goes where Form1 looks for it (File.Copy leaves a file already there alone).
             string setup = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "SQLEXPR_x86_ENU.exe");
-            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SQLEXPR_x86_ENU.exe"), setup);
             // Mono keeps HKLM under MONO_REGISTRY_PATH; set before anything reads the registry,
             // and inherited by the setup that Form1 starts.
             string registry = Path.Combine(Path.GetTempPath(), "AsennaSQLServer.Tests." + Guid.NewGuid().ToString("N"));
@@ -37,6 +37,29 @@ namespace AsennaSQLServer.Tests
             {
                 Assert.Null(Registry.LocalMachine.OpenSubKey(Instances));
 
+                // With no setup in Documents, Form1 downloads it; through a proxy port that nothing
+                // listens on, the download fails: the form closes and leaves no setup behind.
+                var port = new TcpListener(IPAddress.Loopback, 0);
+                port.Start();
+                port.Stop();
+                IWebProxy proxy = WebRequest.DefaultWebProxy;
+                WebRequest.DefaultWebProxy = new WebProxy("127.0.0.1", ((IPEndPoint)port.LocalEndpoint).Port);
+                try
+                {
+                    var failed = new Form1();
+                    ShowAndPump(failed);
+                    for (DateTime until = DateTime.Now.AddSeconds(30); !failed.IsDisposed && DateTime.Now < until; )
+                        Application.DoEvents();
+                    Assert.True(failed.IsDisposed);
+                    Assert.False(File.Exists(setup));
+                }
+                finally
+                {
+                    WebRequest.DefaultWebProxy = proxy;
+                }
+
+                // The setup stand-in goes where Form1 looks for it.
+                File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SQLEXPR_x86_ENU.exe"), setup);
                 using (var form = new Form1())
                     ShowAndPump(form);
 
