@@ -1,4 +1,4 @@
-' The appointment book (J45): bookings over half-hour slots in a week grid by week and by
+' The appointment book: bookings over half-hour slots in a week grid by week and by
 ' mechanic, opened, changed, moved, deleted, and turned into a work order in the main window.
 Public Class AjanvarausTests
 

@@ -1,10 +1,10 @@
-' The Apuohjelmat and Tietoja menus: the invoices' VAT recalculated (J42), deleted parts brought
-' back from a ;-file (J44), the registration that refuses a key and removes a stored one (J47), the
-' previous version's restorer started (J50), the about box (J51), and the program's end from the
-' menu (J52) and after the idle time.
+' The Apuohjelmat and Tietoja menus: the invoices' VAT recalculated, deleted parts brought
+' back from a ;-file, the registration that refuses a key and removes a stored one, the
+' previous version's restorer started, the about box, and the program's end from the
+' menu and after the idle time.
 Public Class ApuohjelmatTests
 
-    ' ---- J42 the invoices' VAT recalculated ----
+    ' ---- the invoices' VAT recalculated ----
 
     <Fact>
     Public Sub KorjaaLaskujenAlvt_LaskeeOsienJaToidenAlvitLaskuille()
@@ -24,7 +24,7 @@ Public Class ApuohjelmatTests
         Assert.Equal("ALVn korjaus: Laskenta on valmis.", Ohjelma.Viestit.Last())
     End Sub
 
-    ' ---- J44 deleted parts rows back from a ;-file ----
+    ' ---- deleted parts rows back from a ;-file ----
 
     <Fact>
     Public Sub PalautaPoistetutVaraosarivit_TuoRivitVarastoon()
@@ -45,7 +45,7 @@ Public Class ApuohjelmatTests
         Assert.Equal(": Tuotiin 3 riviä", Ohjelma.Viestit.Last())
     End Sub
 
-    ' ---- J47 registration ----
+    ' ---- registration ----
 
     <Fact>
     Public Sub Rekisterointi_HylkaaAvaimenJaPoistaaTallennetun()
@@ -86,7 +86,7 @@ Public Class ApuohjelmatTests
         Assert.Equal(": Lisenssi on poistettu, tulostaminen ei ole mahdollista!", Ohjelma.Viestit.Last())
     End Sub
 
-    ' ---- J50 the previous version's restorer, J51 the about box ----
+    ' ---- the previous version's restorer, the about box ----
 
     <Fact>
     Public Sub PalautaEdellinenOhjelmaversio_KaynnistaaPalautaWanhan()
@@ -138,7 +138,7 @@ Public Class ApuohjelmatTests
         Assert.Matches("^\d+\.\d+\.\d+\.\d+$", Muuttujat.VersioNro)
     End Sub
 
-    ' ---- J52 "Lopeta ohjelma" and the idle exit: the program ends (seen as the child's exit) ----
+    ' ---- "Lopeta ohjelma" and the idle exit: the program ends (seen as the child's exit) ----
 
     <Fact>
     Public Sub LopetaOhjelma_PaattaaOhjelman()

@@ -1,8 +1,8 @@
-' The company details, the settings, payment methods and mechanics (J26-J28): what the user saves
+' The company details, the settings, payment methods and mechanics: what the user saves
 ' lands in the database or the settings, and the main window reads it as the program does.
 Public Class AsetuksetTests
 
-    ' ---- J26 company details ----
+    ' ---- company details ----
 
     <Fact>
     Public Sub YrityksenTiedot_TallentuvatJaUusiLaskuLukeeNe()
@@ -36,7 +36,7 @@ Public Class AsetuksetTests
         Assert.Empty(Ohjelma.Viestit.Skip(1))
     End Sub
 
-    ' ---- J27 settings, J28 payment methods and the mechanics from the settings ----
+    ' ---- settings, payment methods and the mechanics from the settings ----
 
     <Fact>
     Public Sub Asetukset_MaksutavatJaAsentajat_UusiKaynnistysKayttaaNiita()

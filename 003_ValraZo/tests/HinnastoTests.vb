@@ -1,4 +1,4 @@
-' The spare-part price lists: the import of each supplier's file (J25), and the lists' window (J24)
+' The spare-part price lists: the import of each supplier's file, and the lists' window
 ' whose parts are copied to the own stock and from there picked on an invoice. The suppliers'
 ' files are samples of our own, in the fields that the import reads.
 Public Class HinnastoTests
@@ -36,7 +36,7 @@ Public Class HinnastoTests
             Select(Function(r) String.Join("|", r.ItemArray)).ToArray()
     End Function
 
-    ' ---- J25 the import of each supplier's format ----
+    ' ---- the import of each supplier's format ----
 
     <Fact>
     Public Sub TuoVaraosahinnasto_KiinteanLevyisetAutofuturJaOrum()
@@ -100,7 +100,7 @@ Public Class HinnastoTests
         Assert.Equal({": Tuotiin 4 riviä", ": Tuotiin 2 riviä", ": Tuotiin 2 riviä"}, Ohjelma.Viestit.Skip(1))
     End Sub
 
-    ' ---- J24 price lists: copy to stock, then on an invoice ----
+    ' ---- price lists: copy to stock, then on an invoice ----
 
     <Fact>
     Public Sub Varaosahinnastot_KopioiTuodunOsanVarastoonJaSeLoytyyLaskulle()

@@ -1,4 +1,4 @@
-' The invoice and work-order workflow of the main window (jobs J01-J07): the car, the customers, the
+' The invoice and work-order workflow of the main window: the car, the customers, the
 ' labour and parts rows, finishing and saving, and finding the invoice again from "Hallinnoi laskuja".
 Partial Public Class Ohjelma
 
@@ -57,7 +57,7 @@ End Class
 
 Public Class LaskutusTests
 
-    ' J01: "Uusi" on an invoice with unsaved rows asks whether to save it, saves on Yes and empties
+    ' "Uusi" on an invoice with unsaved rows asks whether to save it, saves on Yes and empties
     ' the tabs for the next one.
     <Fact>
     Public Sub Uusi_KysyyTallennustaJaTyhjentaa()
@@ -79,7 +79,7 @@ Public Class LaskutusTests
         Assert.Equal(0, ikkuna.TyöerittelyDataGridView.Rows.Count + ikkuna.OsaerittelyDataGridView.Rows.Count)
     End Sub
 
-    ' J02: a new plate adds a car; a known one brings its make, model and the owner of its last
+    ' A new plate adds a car; a known one brings its make, model and the owner of its last
     ' invoice; "Tallenna" saves what was changed.
     <Fact>
     Public Sub Auto_UusiLisataanJaTunnettuTuoTiedotJaOmistajan()
@@ -108,7 +108,7 @@ Public Class LaskutusTests
         Assert.Equal(2, Ohjelma.Kysely("SELECT Rivi FROM tblAutot").Rows.Count)
     End Sub
 
-    ' J03: the owner picked with "Hae...", a new holder with its town from the postal code and a
+    ' The owner picked with "Hae...", a new holder with its town from the postal code and a
     ' checked Y-tunnus, and the holder chosen as the payer.
     <Fact>
     Public Sub Asiakas_HaeUusiJaMaksajanValinta()
@@ -155,7 +155,7 @@ Public Class LaskutusTests
         Assert.DoesNotContain(Ohjelma.Viestit, Function(v) v.Contains("numerolla"))
     End Sub
 
-    ' J04: a labour row added, one edited and one deleted.
+    ' A labour row added, one edited and one deleted.
     <Fact>
     Public Sub Tyorivit_LisaysMuokkausJaPoisto()
         Ohjelma.Aja("LaskutusTests.Tyorivit")
@@ -186,7 +186,7 @@ Public Class LaskutusTests
         Assert.Equal("180,00", ikkuna.txtTyöRivitYhteensä.Text)
     End Sub
 
-    ' J05: a part taken from stock lowers the stock and warns at the alarm limit; "Poista" puts it
+    ' A part taken from stock lowers the stock and warns at the alarm limit; "Poista" puts it
     ' back; "Ylös" moves a row up.
     <Fact>
     Public Sub Osarivit_VarastoHalytysPoistoJaSiirto()
@@ -216,7 +216,7 @@ Public Class LaskutusTests
         Assert.Equal("1 Jarrupala; JP-1 120,00 23,23", String.Join(" ", rivit.Rows.Cast(Of DataRow).Single().ItemArray))
     End Sub
 
-    ' J04: the billing surcharge row from tblYritys, an own work taken by its code, and its linked
+    ' The billing surcharge row from tblYritys, an own work taken by its code, and its linked
     ' part offered and added from stock; an own work picked from "Omat työt" with "Hae".
     <Fact>
     Public Sub Tyorivit_LaskutuslisaJaOmatTyot()
@@ -257,7 +257,7 @@ Public Class LaskutusTests
         Assert.Equal("275,00", ikkuna.txtTyöRivitYhteensä.Text)
     End Sub
 
-    ' J05: a part at VAT 0 %, the small-supplies row, a part picked from the stock list when its
+    ' A part at VAT 0 %, the small-supplies row, a part picked from the stock list when its
     ' code matches two parts, with its linked work offered, and a price-list part, which has no
     ' stock to lower.
     <Fact>
@@ -351,7 +351,7 @@ Public Class LaskutusTests
         Return CStr(Ohjelma.Kysely("SELECT Määrä FROM tblVaraosaVarasto WHERE Koodi = @p0", koodi).Rows(0)(0))
     End Function
 
-    ' J06: the first save of an invoice needs an owner and a payer.
+    ' The first save of an invoice needs an owner and a payer.
     <Fact>
     Public Sub Tallennus_VaatiiOmistajanJaMaksajan()
         Ohjelma.Aja("LaskutusTests.OmistajaPuuttuu")
@@ -378,7 +378,7 @@ Public Class LaskutusTests
         Assert.Equal(0, Ohjelma.Kysely("SELECT Rivi FROM tblLaskut").Rows.Count)
     End Sub
 
-    ' J07: "Hallinnoi laskuja" finds the invoice by its customer and brings it back whole; its
+    ' "Hallinnoi laskuja" finds the invoice by its customer and brings it back whole; its
     ' payment is saved; "Poista" deletes it with its rows.
     <Fact>
     Public Sub Hallinta_ValitseMaksettuJaPoisto()
@@ -439,7 +439,7 @@ Public Class LaskutusTests
         Assert.Equal(1, Ohjelma.Kysely("SELECT Rivi FROM tblLaskut").Rows.Count)
     End Sub
 
-    ' J06: "Valmis laskutettavaksi" and "Tallenna" give the next number, totals, VAT, the reference
+    ' "Valmis laskutettavaksi" and "Tallenna" give the next number, totals, VAT, the reference
     ' number and the dates; the stock went down (the rest of the workflow through UusiLasku).
     <Fact>
     Public Sub Lasku_TallentuuSeuraavallaNumerolla()

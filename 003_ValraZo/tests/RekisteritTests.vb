@@ -1,4 +1,4 @@
-' The registers and the parts stock (J17-J21), run from the main window's menus as a user runs them;
+' The registers and the parts stock, run from the main window's menus as a user runs them;
 ' and the helpers that the other test files of these jobs use for grids.
 Public Class RekisteritTests
 
@@ -15,7 +15,7 @@ Public Class RekisteritTests
         grid.EndEdit()
     End Sub
 
-    ' ---- J17 vehicle register ----
+    ' ---- vehicle register ----
 
     <Fact>
     Public Sub Ajoneuvorekisteri_LisaaMuuttaaJaPoistaaAutoja()
@@ -46,7 +46,7 @@ Public Class RekisteritTests
         Assert.Empty(Ohjelma.Viestit.Skip(1))
     End Sub
 
-    ' ---- J18 customer register ----
+    ' ---- customer register ----
 
     <Fact>
     Public Sub Asiakasrekisteri_LisaaMuuttaaJaPoistaaAsiakkaita()
@@ -76,7 +76,7 @@ Public Class RekisteritTests
         Assert.Empty(Ohjelma.Viestit.Skip(1))
     End Sub
 
-    ' ---- J19 own works and the parts linked to a work ----
+    ' ---- own works and the parts linked to a work ----
 
     <Fact>
     Public Sub OmatTyot_TallentaaTyonJaSenOsat()
@@ -120,7 +120,7 @@ Public Class RekisteritTests
         Assert.Empty(Ohjelma.Viestit.Skip(1))
     End Sub
 
-    ' ---- J20 parts stock ----
+    ' ---- parts stock ----
 
     <Fact>
     Public Sub Varaosavarasto_HakeeTallentaaPoistaaHinnastorivitJaLiittaaTyon()
@@ -167,7 +167,7 @@ Public Class RekisteritTests
                       ": Kaikki hinnastorivit on poistettu"}, Ohjelma.Viestit)
     End Sub
 
-    ' ---- J21 price change by supplier or product group ----
+    ' ---- price change by supplier or product group ----
 
     <Fact>
     Public Sub Hintojenmuutos_KorottaaToimittajanTaiTuoteryhmanHinnat()

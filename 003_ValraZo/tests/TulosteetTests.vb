@@ -1,12 +1,12 @@
 Imports System.Xml.Linq
 Imports Microsoft.Reporting.WinForms
 
-' Printouts, reports and files (J08-J14, J18, J22, J23, J29, J31-J37), each started where a user
+' Printouts, reports and files, each started where a user
 ' starts it, on invoices of the test's own (Ohjelma.OmaLasku). The report viewer stand-in shows a
 ' report as text: its name, its parameters and the rows of each data source (Ohjelma.Rivit).
 Public Class TulosteetTests
 
-    ' J08: "Tulosta lasku" on a work order just marked ready: saved, the bank barcode made, and the
+    ' "Tulosta lasku" on a work order just marked ready: saved, the bank barcode made, and the
     ' invoice previewed on the "Ilman pankkisiirtoa" template with that invoice's rows only, then
     ' printed from the viewer to the default printer, CUPS' PDF printer.
     <Fact>
@@ -61,7 +61,7 @@ Public Class TulosteetTests
         Assert.Contains("LaskunViivakoodi: Viivakoodin muodostaminen ei onnistu!", Ohjelma.Viestit)
     End Sub
 
-    ' J09: with "Luo Finvoice tiedosto" ticked, "Tulosta lasku" writes the invoice as Finvoice XML.
+    ' With "Luo Finvoice tiedosto" ticked, "Tulosta lasku" writes the invoice as Finvoice XML.
     <Fact>
     Public Sub Finvoice_LaskunNumeroRivitJaSummat()
         Ohjelma.Aja("TulosteetTests.Finvoice")
@@ -91,7 +91,7 @@ Public Class TulosteetTests
         Assert.Equal("FI2112345600000785", arvo("EpiAccountID"))
     End Sub
 
-    ' J10: a cash payment prints a receipt instead of an invoice.
+    ' A cash payment prints a receipt instead of an invoice.
     <Fact>
     Public Sub Kuitti_KateismaksustaKuitti()
         Ohjelma.Aja("TulosteetTests.Kuitti")
@@ -111,7 +111,7 @@ Public Class TulosteetTests
         Assert.Equal({"Liisa Laskutettava"}, Ohjelma.Rivit(teksti, "ValraZoDataSet_tblLaskunbAsiakkaat").Select(Function(r) r("AsiakkaanNimi")))
     End Sub
 
-    ' J11, and J08's template with a bank transfer form: a payment reminder, its subreport too.
+    ' A payment reminder on the invoice's template with a bank transfer form, its subreport too.
     <Fact>
     Public Sub Maksuhuomautus_PankkisiirtopohjallaOtsikkoJaAliraportti()
         Ohjelma.Aja("TulosteetTests.Maksuhuomautus")
@@ -136,7 +136,7 @@ Public Class TulosteetTests
         Assert.False(ikkuna.cheMaksuhuomautus.Checked)
     End Sub
 
-    ' J12: the work order lists the labour rows, then the part rows numbered after the labour
+    ' The work order lists the labour rows, then the part rows numbered after the labour
     ' rows that the settings give (TyoRiveja), as many as OsaRiveja allows.
     <Fact>
     Public Sub Tyomaarays_TyotJaOsatAsetustenRiveilla()
@@ -158,7 +158,7 @@ Public Class TulosteetTests
         Assert.Equal({"1 Jarrupalojen vaihto"}, Ohjelma.Rivit(teksti, "ValraZoDataSet_tblTyöerittely").Select(Function(r) r("Rivi") & " " & r("Kuvaus")))
     End Sub
 
-    ' J13: the cost estimate.
+    ' The cost estimate.
     <Fact>
     Public Sub Kustannusarvio_ArvionRivit()
         Ohjelma.Aja("TulosteetTests.Kustannusarvio")
@@ -178,7 +178,7 @@ Public Class TulosteetTests
         Assert.Equal({"ABC-123"}, Ohjelma.Rivit(teksti, "ValraZoDataSet_tblLaskunAutot").Select(Function(r) r("Rekisteritunnus")))
     End Sub
 
-    ' J14: the invoice's additional info.
+    ' The invoice's additional info.
     <Fact>
     Public Sub Lisatiedot_LaskunLisatiedot()
         Ohjelma.Aja("TulosteetTests.Lisatiedot")
@@ -196,7 +196,7 @@ Public Class TulosteetTests
         Assert.Equal({"ABC-123 Volvo"}, Ohjelma.Rivit(teksti, "ValraZoDataSet_tblLaskunAutot").Select(Function(r) r("Rekisteritunnus") & " " & r("Merkki")))
     End Sub
 
-    ' J18: the customer register's "Print" lists the customers by name.
+    ' The customer register's "Print" lists the customers by name.
     <Fact>
     Public Sub Asiakasrekisteri_TulostaaAsiakkaat()
         Ohjelma.Aja("TulosteetTests.Asiakasrekisteri")
@@ -214,7 +214,7 @@ Public Class TulosteetTests
         Assert.Equal({"Kalle Edellinen", "Liisa Laskutettava"}, Ohjelma.Rivit(teksti, "DataSet1").Select(Function(r) r("AsiakkaanNimi")))
     End Sub
 
-    ' J34: a double-click on a customer in the register prints that customer's data, with the
+    ' A double-click on a customer in the register prints that customer's data, with the
     ' company that keeps the register.
     <Fact>
     Public Sub TietosuojaTuloste_RekisteristaAsiakkaanTiedot()
@@ -237,7 +237,7 @@ Public Class TulosteetTests
         Assert.Equal({"2 Liisa Laskutettava Kotikatu 2 0401234567"}, Ohjelma.Rivit(teksti, "DataSet2").Select(Function(r) r("Rivi") & " " & r("AsiakkaanNimi") & " " & r("Laskutusosoite") & " " & r("GSM")))
     End Sub
 
-    ' J36 and J37: the privacy statement and the register description show the company.
+    ' The privacy statement and the register description show the company.
     <Fact>
     Public Sub Selosteet_YrityksenTiedot()
         Ohjelma.Aja("TulosteetTests.Selosteet")
@@ -257,7 +257,7 @@ Public Class TulosteetTests
         Next
     End Sub
 
-    ' J29 and J35: one mechanic's hours, chosen in the mechanics' list, and all mechanics' hours,
+    ' One mechanic's hours, chosen in the mechanics' list, and all mechanics' hours,
     ' from the ready invoices' labour rows in hours.
     <Fact>
     Public Sub AsentajienTunnit_AsentajanJaKaikkien()
@@ -284,7 +284,7 @@ Public Class TulosteetTests
         Assert.Equal({"Matti 2 1,50", "Pekka 3 1,50"}, Ohjelma.Rivit(kaikki, "DataSet1").Select(Function(r) r("AsentajaTunnus") & " " & r("Laskunumero") & " " & r("Tunnit")))
     End Sub
 
-    ' J32: the sales of a period, by a date range and by a month, its first and last day in.
+    ' The sales of a period, by a date range and by a month, its first and last day in.
     <Fact>
     Public Sub Myyntiraportti_AikavalinJaKuukaudenLaskut()
         Ohjelma.Aja("TulosteetTests.Myyntiraportti")
@@ -313,7 +313,7 @@ Public Class TulosteetTests
         Assert.Equal({"2 Liisa Laskutettava 142,60", "3 Maija Maaliskuu 142,60"}, Ohjelma.Rivit(kuukausi, "ValraZoDataSet_qryMyyntiraportti").Select(Function(r) r("Laskunumero") & " " & r("AsiakkaanNimi") & " " & r("Yhteensä_eur")))
     End Sub
 
-    ' J33: the parts sold in a period.
+    ' The parts sold in a period.
     <Fact>
     Public Sub MyydytOsat_KaudenOsarivit()
         Ohjelma.Aja("TulosteetTests.MyydytOsat")
@@ -336,7 +336,7 @@ Public Class TulosteetTests
         Assert.Equal({"2 31.3.2026 Jarrupala 2,00 kpl 24,80 0,00 49,60"}, rivit)
     End Sub
 
-    ' J22: the inventory list without the rows counted to zero, and the shortage list: the parts
+    ' The inventory list without the rows counted to zero, and the shortage list: the parts
     ' at or under their alarm limit, counts written with a decimal comma too.
     <Fact>
     Public Sub Varastolistat_InventaariJaPuutteet()
@@ -360,7 +360,7 @@ Public Class TulosteetTests
         Assert.Equal({"JP-100", "ÖS-200"}, Ohjelma.Rivit(puutteet, "ValraZoDataSet_tblVaraosaVarasto").Select(Function(r) r("Koodi")))
     End Sub
 
-    ' J23: "Luo viivakoodit" makes a barcode image of each stock part, links it to the part and
+    ' "Luo viivakoodit" makes a barcode image of each stock part, links it to the part and
     ' lists the parts with their images.
     <Fact>
     Public Sub Viivakoodit_KuvaJokaisestaVaraosasta()
@@ -387,7 +387,7 @@ Public Class TulosteetTests
         Assert.Equal({"JP-100", "OS-200", "SP-300", "AL-400"}, Ohjelma.Rivit(teksti, "ValraZoDataSet_tblVaraosaVarasto").Select(Function(r) r("Koodi")))
     End Sub
 
-    ' J31: the customer's history: shown, printed on the printer, saved as ;-CSV, and its invoice
+    ' The customer's history: shown, printed on the printer, saved as ;-CSV, and its invoice
     ' opened back in the main window.
     <Fact>
     Public Sub AsiakkaanHistoria_NaytaTulostaVieJaAvaa()

@@ -1,6 +1,6 @@
 Imports System.Text.RegularExpressions
 
-' E-mail, SMS and the invoice CSV export (jobs J15, J16, J30, J41). The mail goes to the SMTP server
+' E-mail, SMS and the invoice CSV export. The mail goes to the SMTP server
 ' that test.sh starts on loopback (VALRAZO_TEST_SMTP_PORT), which keeps each message as a file in
 ' VALRAZO_TEST_SMTP_DIR/new; the SMS modem is the stand-in on a pseudo-terminal linked as
 ' VALRAZO_TEST_MODEM (COM<n>), which writes what it was sent to VALRAZO_TEST_MODEM_LOG.
@@ -72,7 +72,7 @@ End Class
 
 Public Class ViestitTests
 
-    ' J30: "Sähköpostiasetukset" of "Yrityksen tiedot" refuses a missing server, and a missing user
+    ' "Sähköpostiasetukset" of "Yrityksen tiedot" refuses a missing server, and a missing user
     ' for SSL, with its own messages; then saves the settings, the password encrypted, and "Uusi"
     ' reads them back.
     <Fact>
@@ -110,7 +110,7 @@ Public Class ViestitTests
         Assert.Equal({"127.0.0.1", "SSL salattu", "2525", "korjaamo", "salainen"}, {Perus.SMTP, Perus.Salaus, Perus.Portti, Perus.MailTunnus, Perus.Salasana})
     End Sub
 
-    ' J15: "Lähetä lasku sähköpostilla" saves the invoice with its bank barcode, renders it to a PDF
+    ' "Lähetä lasku sähköpostilla" saves the invoice with its bank barcode, renders it to a PDF
     ' and mails it to the payer; after "Uusi", the next invoice's mail shows that invoice's own barcode.
     <Fact>
     Public Sub LaskuSahkopostilla_LahettaaPdfnMaksajalle()
@@ -153,7 +153,7 @@ Public Class ViestitTests
         Return Text.Encoding.GetEncoding("iso-8859-1").GetString(Ohjelma.Liite(viesti, "Lasku_liite.pdf"))
     End Function
 
-    ' J16 by e-mail: "SMS" fills the text from the SMSviesti setting and the payer's GSM number and,
+    ' An SMS by e-mail: "SMS" fills the text from the SMSviesti setting and the payer's GSM number and,
     ' with the Quriiri setting on, mails it to the gateway with the API key as the subject.
     <Fact>
     Public Sub TekstiviestiQuriirilla_LahettaaPostinaYhdyskaytavalle()
@@ -180,7 +180,7 @@ Public Class ViestitTests
         Assert.Contains("Autonne ABC-123 (Volvo V70) on valmis. Autokorjaamo Oy, Pekka", viesti)
     End Sub
 
-    ' J16 by the modem: with Quriiri off, "Lähetä" sends the text through SMS.SMSCOMMS on the COM
+    ' An SMS by the modem: with Quriiri off, "Lähetä" sends the text through SMS.SMSCOMMS on the COM
     ' port of the ComPortti setting (Mono opens COM<n> from the working folder).
     <Fact>
     Public Sub TekstiviestiModeemilla_LahettaaAtKomennoin()
@@ -207,7 +207,7 @@ Public Class ViestitTests
                         File.ReadAllText(Environment.GetEnvironmentVariable("VALRAZO_TEST_MODEM_LOG")))
     End Sub
 
-    ' J41: "Vie laskujen tiedot tiedostoon" writes the finished invoices of the dates as ;-CSV with a
+    ' "Vie laskujen tiedot tiedostoon" writes the finished invoices of the dates as ;-CSV with a
     ' header, and frmMailCSV mails the file.
     <Fact>
     Public Sub LaskutCsv_KirjoittaaKaudenLaskutJaLahettaa()
