@@ -6,7 +6,6 @@ using System.ComponentModel;
 using AsennaSQLServer.My;
 
 using Microsoft.VisualBasic;
-using Microsoft.VisualBasic.CompilerServices;
 
 namespace AsennaSQLServer
 {
@@ -35,7 +34,7 @@ namespace AsennaSQLServer
             string strKohta = "https://download.microsoft.com/download/8/D/D/8DD7BDBA-CEF7-4D8E-8C16-D9F69527F909/ENU/x86/SQLEXPR32_x86_ENU.exe";
             string strKohts = "https://download.microsoft.com/download/8/D/D/8DD7BDBA-CEF7-4D8E-8C16-D9F69527F909/ENU/x86/SQLEXPR_x86_ENU.exe";
             string strKohtt = "https://download.microsoft.com/download/8/D/D/8DD7BDBA-CEF7-4D8E-8C16-D9F69527F909/ENU/x64/SQLEXPR_x64_ENU.exe";
-            if (Operators.CompareString(System.Globalization.CultureInfo.CurrentUICulture.ThreeLetterWindowsLanguageName, "FIN", false) == 0) {
+            if (System.Globalization.CultureInfo.CurrentUICulture.ThreeLetterWindowsLanguageName == "FIN") {
                 strSQLasennus = "/QS /ACTION=Install /AGTSVCACCOUNT=\"NT-hallinta\\Verkkopalvelu\" /ENU=true /FEATURES=SQLENGINE /IACCEPTSQLSERVERLICENSETERMS=true /INDICATEPROGRESS=\"False\" /INSTANCEID=KORJAAMOSQL /INSTANCENAME=KORJAAMOSQL /ISSVCACCOUNT=\"NT Service\\MSSQL$KORJAAMOSQL\" /SQLCOLLATION=Finnish_Swedish_CI_AS /SQLSVCACCOUNT=\"NT Service\\MSSQL$KORJAAMOSQL\" /SQLSYSADMINACCOUNTS=\"BUILTIN\\Käyttäjät\" /X86=\"False\"";
             }
             else {
@@ -75,10 +74,10 @@ namespace AsennaSQLServer
 
         private void client_ProgressChanged(object sender, DownloadProgressChangedEventArgs e)
         {
-            double yhdistetty = double.Parse(e.BytesReceived.ToString());
-            double yleinen = double.Parse(e.TotalBytesToReceive.ToString());
+            double yhdistetty = e.BytesReceived;
+            double yleinen = e.TotalBytesToReceive;
             double kokonaismaara = yhdistetty / yleinen * 100;
-            ProgressBar1.Value = int.Parse(System.Math.Truncate(kokonaismaara).ToString());
+            ProgressBar1.Value = (int)kokonaismaara;
             Application.DoEvents(); //this is important, it updates the GUI, else we will not see any changes until done downloading
 
         }
