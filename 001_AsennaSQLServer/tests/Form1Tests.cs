@@ -19,9 +19,15 @@ namespace AsennaSQLServer.Tests
             bool shown = false;
             form.Shown += (sender, e) => shown = true;
             form.Show();
-            for (DateTime until = DateTime.Now.AddSeconds(30); !shown && DateTime.Now < until; )
-                Application.DoEvents();
+            PumpUntil(() => shown);
             Assert.True(shown);
+        }
+
+        // Pumps messages until done() holds, for at most 30 s.
+        static void PumpUntil(Func<bool> done)
+        {
+            for (DateTime until = DateTime.Now.AddSeconds(30); !done() && DateTime.Now < until; )
+                Application.DoEvents();
         }
 
         [Fact]
@@ -48,8 +54,7 @@ namespace AsennaSQLServer.Tests
                 {
                     var failed = new Form1();
                     ShowAndPump(failed);
-                    for (DateTime until = DateTime.Now.AddSeconds(30); !failed.IsDisposed && DateTime.Now < until; )
-                        Application.DoEvents();
+                    PumpUntil(() => failed.IsDisposed);
                     Assert.True(failed.IsDisposed);
                     Assert.False(File.Exists(setup));
                 }
