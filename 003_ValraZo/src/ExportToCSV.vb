@@ -34,7 +34,7 @@ Module ExportToCSV
                 sb = New StringBuilder()
 
                 For Each col As DataColumn In table.Columns
-                    sb.Append(sSep).Append(row(col.ColumnName))
+                    sb.Append(sSep).Append(CsvField(row(col.ColumnName), sepChar))
                     sSep = sepChar
                 Next
                 writer.WriteLine(sb.ToString())
@@ -43,6 +43,15 @@ Module ExportToCSV
             If writer IsNot Nothing Then writer.Close()
         End Try
     End Sub
+
+    ' Lainausmerkitään arvo, jos se sisältää erottimen, lainausmerkin tai rivinvaihdon
+    Private Function CsvField(ByVal value As Object, ByVal sep As String) As String
+        Dim s As String = Convert.ToString(value)
+        If (Not String.IsNullOrEmpty(sep) AndAlso s.Contains(sep)) OrElse s.Contains("""") OrElse s.Contains(vbCr) OrElse s.Contains(vbLf) Then
+            Return """" & s.Replace("""", """""") & """"
+        End If
+        Return s
+    End Function
 
 
 
