@@ -159,6 +159,7 @@ SELECT '' as A,
 '' AS [AU]
 FROM tblTyöerittely CROSS JOIN tblYritys
 where Laskurivi = @LaskuRivi
+AND EXISTS (SELECT 1 FROM tblLaskunbAsiakkaat AS MA INNER JOIN tblLaskunbAsiakkaat AS OM ON MA.LaskuRivi = OM.LaskuRivi WHERE MA.LaskuRivi = @LaskuRivi AND MA.Rooli = N'MA' AND OM.Rooli = N'OM')
 
 UNION ALL
 --osat
@@ -211,6 +212,7 @@ SELECT '' as A,
 '' AS [AU]
 FROM tblOsaerittely CROSS JOIN  tblYritys
 where Laskurivi = @LaskuRivi
+AND EXISTS (SELECT 1 FROM tblLaskunbAsiakkaat AS MA INNER JOIN tblLaskunbAsiakkaat AS OM ON MA.LaskuRivi = OM.LaskuRivi WHERE MA.LaskuRivi = @LaskuRivi AND MA.Rooli = N'MA' AND OM.Rooli = N'OM')
 
 
 
@@ -238,12 +240,16 @@ DEALLOCATE MY_CURSOR
             If cheProC.Checked = True Then command.Parameters.Add("@lkm", SqlDbType.Int).Value = CInt(listaus)
             Dim adapter As New SqlDataAdapter
             adapter.SelectCommand = command
-            connect.Open()
-
             Dim ds As New DataSet
-            adapter.Fill(ds, "Result")
-
-            connect.Close()
+            connect.Open()
+            Try
+                adapter.Fill(ds, "Result")
+            Finally
+                connect.Close()
+            End Try
+            For i As Integer = 1 To ds.Tables.Count - 1
+                ds.Tables("Result").Merge(ds.Tables(i))
+            Next
 
             sfdSave.Title = "Tallenna CSV-tiedosto"
             sfdSave.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
