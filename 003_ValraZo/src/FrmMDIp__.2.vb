@@ -638,7 +638,7 @@ Partial Public Class FrmMDIpää
                 For j = 0 To rows.GetUpperBound(0)
                     Dim col As DataColumn
                     For Each col In table.Columns
-                        Console.WriteLine(col.ColumnName, rows(j).GetColumnError(col))
+                        Console.WriteLine("{0} {1}", col.ColumnName, rows(j).GetColumnError(col))
                     Next col
                     rows(j).ClearErrors()
                 Next
