@@ -330,7 +330,9 @@ Partial Public Class FrmMDIpää
     Private Sub TxtLaskutuslisä_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLaskutuslisä.TextChanged
         ' Setting the checkbox fires CheckLaskutuslisä's handler, which writes this text again.
         ' The loop stops because setting an unchanged state does not fire CheckedChanged.
-        If CDbl(txtLaskutuslisä.Text) > 0 Then
+        Dim Lisä As Double
+        If Not Double.TryParse(txtLaskutuslisä.Text, Lisä) Then Exit Sub
+        If Lisä > 0 Then
             cheLaskutuslisä.CheckState = CheckState.Checked
         Else
             cheLaskutuslisä.CheckState = CheckState.Unchecked
