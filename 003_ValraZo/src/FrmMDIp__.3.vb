@@ -81,7 +81,7 @@ Partial Public Class FrmMDIpää
                 ' enter the hidden tab, whose Enter locks these fields again (Luo työmääräys).
                 If txtSelite.CanSelect Then txtSelite.Select()
                 ' The row count is captured when add mode opens. LaskeTyörivi numbers the new row
-                ' as this value + 1.
+                ' as this value + 1, or above the highest number left after a deletion.
                 Työ.Rivejä = TyöerittelyDataGridView.RowCount
                 txtTyöRivi.Text = TyöerittelyDataGridView.RowCount.ToString
                 txtOmaTyöRivi.Text = "-1"
@@ -145,7 +145,7 @@ Partial Public Class FrmMDIpää
         If LaskuRivi = 0 Then Tietokanta.LisääLasku()
         ' Jos rivi on tyhjä niin lisätään uusi rivi erittelytauluun
         If txtTyöRivi.Text = "" Then
-            Tietokanta.LisääTyörivi(Työ.Rivejä + 1)
+            Tietokanta.LisääTyörivi(Math.Max(Työ.Rivejä, SuurinRivinumero(TyöerittelyDataGridView)) + 1)
         Else
             Tietokanta.PäivitäTyörivi(txtTyöRivi.Text)
         End If

@@ -252,7 +252,7 @@ Partial Public Class FrmMDIpää
 
     ''' <summary>
     ''' Saves the part row being edited. An empty txtOsaRivi inserts a new row as number Rivejä + 1,
-    ''' and any other number updates that row. If there is no invoice yet, an invoice is created
+    ''' or above the highest number left after a deletion, and any other number updates that row. If there is no invoice yet, an invoice is created
     ''' first so the row has an invoice to belong to.
     ''' </summary>
     Sub LaskeOsarivi(ByVal blnMuokkaus As Boolean)
@@ -303,7 +303,7 @@ Partial Public Class FrmMDIpää
         'VARMISTETTU NYT, ETTÄ LISÄYS TAPAHTUU OIKEIN
         If txtOsaRivi.Text = "" Then
             'JOS OSARIVIÄ EI OLE OLEMASSA, LISÄTÄÄN UUSI
-            LisääOsarivi(Rivejä + 1)
+            LisääOsarivi(Math.Max(Rivejä, SuurinRivinumero(OsaerittelyDataGridView)) + 1)
             ' Stock is reduced only when a new row is inserted and that row is linked to a stock
             ' row. Resetting to "-1" keeps the next new row from drawing on the same stock row.
             ' Row number "999" is the small-supplies row; it is neither inserted nor updated here.
@@ -325,6 +325,16 @@ Partial Public Class FrmMDIpää
         txtOsienALVyht.Text = LaskeOsienAlv(LaskuRivi.ToString).ToString
 
     End Sub
+
+    ' Highest row number (column 6) in a work or part grid, leaving out row 999.
+    Private Function SuurinRivinumero(ByVal taulukko As DataGridView) As Integer
+        Dim suurin As Integer = 0
+        For Each r As DataGridViewRow In taulukko.Rows
+            Dim n As Integer
+            If Integer.TryParse(Convert.ToString(r.Cells(6).Value), n) AndAlso n <> 999 AndAlso n > suurin Then suurin = n
+        Next
+        Return suurin
+    End Function
 
     Private Sub BtnMuutaOsa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMuutaOsa.Click
 
@@ -403,6 +413,8 @@ Partial Public Class FrmMDIpää
             End If
 
             If strSolu(9) <> "-1" Then PäivitäVarastoKoodi(strSolu(9), strSolu(8), False) 'Var tietokantaan takaisin
+
+            txtVerotonMyynti.Text = LaskeVerotonOsaMyynti(LaskuRivi.ToString).ToString
 
             txtOsienALVyht.Text = LaskeOsienAlv(LaskuRivi.ToString).ToString
 
