@@ -9,8 +9,8 @@ Partial Public Class FrmMDIpää
 
     Private Sub OsaerittelyDataGridView_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles OsaerittelyDataGridView.CellBeginEdit
         ' Keeps the quantity from column 1 as it was before the edit. If that cell holds no value,
-        ' ToString throws, and the exception is not caught here.
-        strAlkuperMäärä = OsaerittelyDataGridView.Rows(e.RowIndex).Cells(1).Value.ToString()
+        ' Convert.ToString gives "".
+        strAlkuperMäärä = Convert.ToString(OsaerittelyDataGridView.Rows(e.RowIndex).Cells(1).Value)
         ' Column 6 holds the row number shown in txtOsaRivi. Convert.ToString gives "" for an
         ' empty cell.
         txtOsaRivi.Text = Convert.ToString(OsaerittelyDataGridView.Item(6, e.RowIndex).Value)
@@ -191,20 +191,20 @@ Partial Public Class FrmMDIpää
 
                 ' SQL Server keeps its .mdf file open while the instance runs, so the file is
                 ' copied between this stop call and the start call below. If either copy throws,
-                ' control goes to the Catch and the start call is not reached.
+                ' the start call in the Finally still runs before control goes to the Catch.
                 StopService("MSSQL$KORJAAMOSERVER")
+                Try
+                    'Kopoidaan tietokanta
+                    FileCopy(My.Settings.ServerData & "\ValraZo.mdf", My.Settings.BackupPath & "\ValraZo_" & DateTime.Now.ToString("yyyyMMdd") & ".bak")
 
-                'Kopoidaan tietokanta
-                FileCopy(My.Settings.ServerData & "\ValraZo.mdf", My.Settings.BackupPath & "\ValraZo_" & DateTime.Now.ToString("yyyyMMdd") & ".bak")
-
-                ' VIIMEISIMMÄN VARMUUSKOPION PÄIVÄYS REKISTERIIN !!!
-                SaveSetting("ValraZo", "Param", "Varmuuskopioitu", Now.ToString("d.M.yyyy"))
-                'Kopoidaan User.config
-                FileCopy(ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal).FilePath, My.Settings.BackupPath & "\user.config")
-
-                ' Restarts the instance stopped above. The user.config copy has already been
-                ' written by this point.
-                StartService("MSSQL$KORJAAMOSERVER")
+                    ' VIIMEISIMMÄN VARMUUSKOPION PÄIVÄYS REKISTERIIN !!!
+                    SaveSetting("ValraZo", "Param", "Varmuuskopioitu", Now.ToString("d.M.yyyy"))
+                    'Kopoidaan User.config
+                    FileCopy(ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal).FilePath, My.Settings.BackupPath & "\user.config")
+                Finally
+                    ' Restarts the instance stopped above, whether or not the copies succeeded.
+                    StartService("MSSQL$KORJAAMOSERVER")
+                End Try
 
                 MessageBox.Show("Varmuuskopiointi tehty. Tiedosto löytyy kansiosta " & My.Settings.BackupPath, "KorjamoLastu")
             End If
@@ -343,7 +343,7 @@ Partial Public Class FrmMDIpää
     ''' <summary>
     ''' Copies every row of Asiakkaat in the given database into tblAsiakkaat and returns the number
     ''' of rows inserted. Rows are inserted one at a time with no transaction, so after a failure
-    ''' the rows already written remain and the function returns 0. Nothing here checks for existing
+    ''' the rows already written remain and the exception is passed on to the caller. Nothing here checks for existing
     ''' customers, so running it twice adds every customer again.
     ''' </summary>
     Private Function PerformAsiakasImportToSql(ByVal Filename As String) As Long
@@ -419,6 +419,7 @@ Partial Public Class FrmMDIpää
             MessageBox.Show("Tuonti epäonnistui: " & _
                 System.Environment.NewLine & System.Environment.NewLine & _
                 e.ToString())
+            Throw
         Finally
             cmdaccess.Dispose()
             cmdSql.Dispose()
@@ -510,6 +511,7 @@ Partial Public Class FrmMDIpää
             MessageBox.Show("Tuonti epäonnistui: " & _
                 System.Environment.NewLine & System.Environment.NewLine & _
                 e.ToString())
+            Throw
         Finally
             cmdaccess.Dispose()
             cmdSql.Dispose()
@@ -608,14 +610,18 @@ Partial Public Class FrmMDIpää
         If TabControl1.SelectedIndex = e.Index Then
             br = New SolidBrush(Color.LightSteelBlue)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(t.ForeColor)
             g.DrawString(strTitle, TabControl1.Font, br, r, sf)
         Else
             br = New SolidBrush(Color.WhiteSmoke)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Black)
             g.DrawString(strTitle, TabControl1.Font, br, r, sf)
         End If
+        br.Dispose()
+        sf.Dispose()
     End Sub
 
 End Class

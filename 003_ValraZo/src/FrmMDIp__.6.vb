@@ -25,8 +25,6 @@ Partial Public Class FrmMDIpää
                 If ofd.ShowDialog() = DialogResult.OK Then
                     Kansio = ofd.FileName
                     Asentajienmäärä = PerformAsentajatImportToSql(Kansio)
-                    ' After a failure the import shows its own error and returns 0, so this
-                    ' message then reports 0 mechanics.
                     MessageBox.Show("Tuotiin " & CStr(Asentajienmäärä) & "-asentajaa onnistuneesti!")
                 End If
 
@@ -45,7 +43,7 @@ Partial Public Class FrmMDIpää
     End Sub
     ''' <summary>
     ''' Copies every row of the Jet table tblAsentajat into the SQL Server table, storing Nimi as
-    ''' Tunnus. Returns the number of rows inserted, or 0 after an error dialog. Rows inserted
+    ''' Tunnus. Returns the number of rows inserted; an error is shown and passed on. Rows inserted
     ''' before a failing row stay in the SQL table.
     ''' </summary>
     Private Function PerformAsentajatImportToSql(Filename As String) As Long
@@ -104,6 +102,7 @@ Partial Public Class FrmMDIpää
             MessageBox.Show("Tuonti epäonnistui: " & Environment.NewLine _
                                        & Environment.NewLine _
                                        & ex.ToString())
+            Throw
         Finally
             cmd.Dispose()
             cmdSql.Dispose()
@@ -113,7 +112,7 @@ Partial Public Class FrmMDIpää
     End Function
     ''' <summary>
     ''' Copies only vehicles whose register number contains a hyphen and whose Merkki is neither
-    ''' empty nor null. Returns the inserted count, or 0 after an error dialog.
+    ''' empty nor null. Returns the inserted count; an error is shown and passed on.
     ''' </summary>
     Private Function PerformAutotImportToSql(Filename As String) As Long
         ' Suoritetaan importti
@@ -172,6 +171,7 @@ Partial Public Class FrmMDIpää
             MessageBox.Show("Tuonti epäonnistui: " & Environment.NewLine _
                                        & Environment.NewLine _
                                        & ex.ToString())
+            Throw
         Finally
             cmd.Dispose()
             cmdSql.Dispose()
@@ -234,6 +234,7 @@ Partial Public Class FrmMDIpää
             MessageBox.Show("Tuonti epäonnistui: " & Environment.NewLine _
                                        & Environment.NewLine _
                                        & ex.ToString())
+            Throw
         Finally
             cmd.Dispose()
             cmdSql.Dispose()
