@@ -51,6 +51,7 @@ Partial Public Class FrmMDIpää
 
             laskuri = 0
 
+            Try
 
             Do While objReader.Peek() <> -1
 
@@ -146,10 +147,13 @@ Partial Public Class FrmMDIpää
 
             LueCSV = laskuri
 
+            Finally
+            objReader.Close()
             cmd.Dispose()
 
             If Connect.State = ConnectionState.Open Then Connect.Close()
             Connect.Dispose()
+            End Try
 
         Else
             ' When the file is missing, nothing is inserted and the function returns 0.
@@ -240,8 +244,7 @@ Partial Public Class FrmMDIpää
 
         Try
 
-            ' The save handler runs here and again in Finally, so a successful save runs twice and
-            ' a failed one is retried. An exception from the second call is not caught.
+            ' The save handler runs once here. An error from it is shown in a message.
             BtnTallennaLasku_Click(sender, e)
 
         Catch ex As Exception
@@ -249,8 +252,6 @@ Partial Public Class FrmMDIpää
 
 
         Finally
-
-            BtnTallennaLasku_Click(sender, e)
 
             ' The estimate dialog opens after the save whether or not the first save failed, but
             ' only when the licence check passes.
@@ -266,10 +267,10 @@ Partial Public Class FrmMDIpää
 
     Public Sub StopService(ByVal myServiceName As String)
 
-        Dim myService As New System.ServiceProcess.ServiceController(myServiceName)
+        Using myService As New System.ServiceProcess.ServiceController(myServiceName)
 
-        ' A service that is already stopped is left alone. All errors are swallowed, so the caller
-        ' cannot tell whether the stop succeeded.
+        ' A service that is already stopped is left alone. Errors are passed on to the caller, so
+        ' the caller can tell whether the stop succeeded.
         If myService.Status <> ServiceProcess.ServiceControllerStatus.Stopped Then
 
             Try
@@ -281,15 +282,16 @@ Partial Public Class FrmMDIpää
                 myService.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped)
 
             Catch ex As Exception
-
+                Throw
             End Try
 
         End If
+        End Using
 
     End Sub
 
     Public Sub StartService(ByVal myServiceName As String)
-        Dim NetFX4Service As New System.ServiceProcess.ServiceController(myServiceName)
+        Using NetFX4Service As New System.ServiceProcess.ServiceController(myServiceName)
 
 
         Try
@@ -306,6 +308,7 @@ Partial Public Class FrmMDIpää
         Catch ex As Exception
 
         End Try
+        End Using
 
     End Sub
 
