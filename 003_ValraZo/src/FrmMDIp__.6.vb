@@ -288,6 +288,8 @@ Partial Public Class FrmMDIpää
 
         Dim versioNo As String = Muuttujat.VersioNro ' Nykyinen ohjelman versio (string)
         Dim VersioNroWeb As String = sr.ReadToEnd() ' Webin versio (string)
+        sr.Close()
+        wClient.Dispose()
         Dim versioNroArr(5) As Integer ' Nykyisen ohjelman versio (int array)
         Dim VersioNroWebArr(5) As Integer ' Webin versio (int array)
 
@@ -308,9 +310,9 @@ Partial Public Class FrmMDIpää
         VersioNroWeb = VersioNroWeb.Remove(0, InStr(VersioNroWeb, "."))
         VersioNroWebArr(4) = CInt(VersioNroWeb.Substring(0))
 
-        ' Each component is compared only with the same component of the installed version. A
-        ' larger value in any one of them offers the update.
-        If VersioNroWebArr(1) > versioNroArr(1) Or VersioNroWebArr(2) > versioNroArr(2) Or VersioNroWebArr(3) > versioNroArr(3) Or VersioNroWebArr(4) > versioNroArr(4) Then
+        ' The components are compared in order, so the first one that differs decides whether the
+        ' web version is newer.
+        If VersioNroWebArr(1) > versioNroArr(1) OrElse (VersioNroWebArr(1) = versioNroArr(1) AndAlso (VersioNroWebArr(2) > versioNroArr(2) OrElse (VersioNroWebArr(2) = versioNroArr(2) AndAlso (VersioNroWebArr(3) > versioNroArr(3) OrElse (VersioNroWebArr(3) = versioNroArr(3) AndAlso VersioNroWebArr(4) > versioNroArr(4)))))) Then
             Dim strPath As String = System.IO.Path.GetDirectoryName(Application.ExecutablePath)
             If Not Directory.Exists(Muuttujat.Datapolku & "\WanhatVersiot") Then
                 Directory.CreateDirectory(Muuttujat.Datapolku & "\WanhatVersiot")
@@ -326,7 +328,11 @@ Partial Public Class FrmMDIpää
             File.Copy(strPath & "\ValraZo.exe", ADSFileFull)
             ' The release notes open before the close prompt, so they can be read whatever the
             ' answer.
-            Process.Start("iexplore", julkaisuPath)
+            Try
+                Process.Start("iexplore", julkaisuPath)
+            Catch ex As Exception
+                Process.Start(julkaisuPath)
+            End Try
 
             ' On Yes the End statement ends the process at once, so form closing events do not
             ' run.

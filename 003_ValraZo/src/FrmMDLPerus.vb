@@ -313,6 +313,8 @@ Partial Public Class FrmMDIpää
         Dim strWebVersioNro As String
         strVanhaVersioNro = Muuttujat.VersioNro
         strWebVersioNro = Reader.ReadToEnd()
+        Reader.Close()
+        WebClient1.Dispose()
         Dim OmaVersioNro(5) As Integer
         Dim WebVersioNro(5) As Integer
         OmaVersioNro(1) = CInt(strVanhaVersioNro.Substring(0, InStr(strVanhaVersioNro, ".") - 1))
@@ -329,7 +331,7 @@ Partial Public Class FrmMDIpää
         WebVersioNro(3) = CInt(strWebVersioNro.Substring(0, InStr(strWebVersioNro, ".") - 1))
         strWebVersioNro = strWebVersioNro.Remove(0, InStr(strWebVersioNro, "."))
         WebVersioNro(4) = CInt(strWebVersioNro.Substring(0))
-        If WebVersioNro(1) > OmaVersioNro(1) Or WebVersioNro(2) > OmaVersioNro(2) Or WebVersioNro(3) > OmaVersioNro(3) Or WebVersioNro(4) > OmaVersioNro(4) Then
+        If WebVersioNro(1) > OmaVersioNro(1) OrElse (WebVersioNro(1) = OmaVersioNro(1) AndAlso (WebVersioNro(2) > OmaVersioNro(2) OrElse (WebVersioNro(2) = OmaVersioNro(2) AndAlso (WebVersioNro(3) > OmaVersioNro(3) OrElse (WebVersioNro(3) = OmaVersioNro(3) AndAlso WebVersioNro(4) > OmaVersioNro(4)))))) Then
             Dim appPath As String = System.IO.Path.GetDirectoryName(Application.ExecutablePath)
             If System.IO.Directory.Exists(Muuttujat.Datapolku & "\WanhatVersiot") = False Then
                 System.IO.Directory.CreateDirectory(Muuttujat.Datapolku & "\WanhatVersiot")
@@ -342,7 +344,11 @@ Partial Public Class FrmMDIpää
                 Kill(strWanhaTallenna)
             End If
             System.IO.File.Copy(strNykyinenAsennus, strWanhaTallenna)
-            Process.Start("iexplore", AsennaToiminnot)
+            Try
+                Process.Start("iexplore", AsennaToiminnot)
+            Catch ex As Exception
+                Process.Start(AsennaToiminnot)
+            End Try
             ' Yes ends the program with End, which stops at once without raising the forms'
             ' closing events.
             If MessageBox.Show("Ohjelma on suljettava asennuksen ajaksi. Suljetaanko ohjelma?", "Beta-version asennus", MessageBoxButtons.YesNo) = DialogResult.Yes Then
