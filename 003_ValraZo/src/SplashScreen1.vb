@@ -17,8 +17,9 @@ Public NotInheritable Class SplashScreen1
             ApplicationTitle.Text = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
         End If
         ' Reads the version attribute from the second child node of the executable's .manifest
-        ' file. This runs before On Error, so a missing or differently shaped manifest makes Load
-        ' throw.
+        ' file. Errors are ignored, so a missing or differently shaped manifest leaves the version
+        ' text as it is.
+        On Error Resume Next
         doc.Load(Application.ExecutablePath & ".manifest")
         Version.Text = doc.ChildNodes.Item(1).ChildNodes.Item(0).Attributes.GetNamedItem("version").Value
         Copyright.Text = "Copyright © 2014-" & Date.Now.Year.ToString & " IT-Apu Norrivex"
@@ -28,11 +29,11 @@ Public NotInheritable Class SplashScreen1
         On Error Resume Next
 
         ' The EkaKerta.txt marker makes the database folder delete happen once, because the marker
-        ' is removed right after.
+        ' is removed once the folder is gone.
         If My.Computer.FileSystem.FileExists(dataDirectory & "\EkaKerta.txt") Then
             'Poistetaan kopioitu tietokanta
             Directory.Delete(Polkunimi & "\Microsoft\Microsoft SQL Server Data\KORJAAMOSQL", True)
-            My.Computer.FileSystem.DeleteFile(dataDirectory & "\EkaKerta.txt")
+            If Not Directory.Exists(Polkunimi & "\Microsoft\Microsoft SQL Server Data\KORJAAMOSQL") Then My.Computer.FileSystem.DeleteFile(dataDirectory & "\EkaKerta.txt")
         End If
 
         StartService()
@@ -47,8 +48,7 @@ Public NotInheritable Class SplashScreen1
     Private Sub StartService()
 
         'SQL-palvelimen käynnistäminen
-        Dim sc As ServiceController
-        sc = New ServiceController("SQL Server (KORJAAMOSQL)")
+        Using sc As New ServiceController("SQL Server (KORJAAMOSQL)")
 
         Dim psi As New System.Diagnostics.ProcessStartInfo
         Dim psi2 As New System.Diagnostics.ProcessStartInfo
@@ -67,8 +67,10 @@ Public NotInheritable Class SplashScreen1
                     'Continue a service after it is paused.
                     sc.Continue()
                 Else
-                    System.Diagnostics.Process.Start(psi)
-                    System.Diagnostics.Process.Start(psi2)
+                    Using p As System.Diagnostics.Process = System.Diagnostics.Process.Start(psi)
+                    End Using
+                    Using p2 As System.Diagnostics.Process = System.Diagnostics.Process.Start(psi2)
+                    End Using
                     'Start a service immediately. 
                     sc.Start()
                 End If
@@ -76,6 +78,7 @@ Public NotInheritable Class SplashScreen1
 
             End Try
         End If
+        End Using
 
     End Sub
 
