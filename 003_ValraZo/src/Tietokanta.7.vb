@@ -11,8 +11,8 @@ Partial Module Tietokanta
             Dim strSQL As String
 
             ' Removing the row for this invoice and role first keeps at most one customer per role
-            ' on an invoice. The delete and the insert are not in a transaction, so a failing
-            ' insert leaves the role with no row.
+            ' on an invoice. The delete and the insert share one transaction, so a failing
+            ' insert leaves the earlier row in place.
             strSQL = "DELETE FROM tblLaskunbAsiakkaat WHERE LaskuRivi = @LaskuRivi AND Rooli = @Rooli"
 
             With sqlConnection1
@@ -23,6 +23,7 @@ Partial Module Tietokanta
             comInsert.CommandTimeout = 600
             comInsert.CommandText = strSQL
             comInsert.Connection = sqlConnection1
+            comInsert.Transaction = sqlConnection1.BeginTransaction()
             comInsert.Parameters.AddWithValue("@LaskuRivi", strLaskuRivi)
             comInsert.Parameters.AddWithValue("@Rooli", strRooli)
             comInsert.ExecuteNonQuery()
@@ -35,8 +36,8 @@ Partial Module Tietokanta
             comInsert.Parameters.AddWithValue("@LaskuRivi", strLaskuRivi)
 
             ' Only OM, HA and MA append a VALUES clause. With any other role the statement stays
-            ' incomplete, the server rejects it, and the message box appears after the delete has
-            ' already run.
+            ' incomplete, the server rejects it, the message box appears and the delete is
+            ' rolled back when the connection closes.
             Select Case strRooli
                 Case "OM"
                     ' The role goes in as a literal, so it always matches the Case. The customer
@@ -54,6 +55,7 @@ Partial Module Tietokanta
 
             comInsert.CommandText = strSQL
             comInsert.ExecuteNonQuery()
+            comInsert.Transaction.Commit()
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Virhe_LisääLaskunAsiakas")
@@ -123,9 +125,13 @@ Partial Module Tietokanta
                 If strUusiSarake = "" And strTyyppi = "" And strLuoTaulu <> "" Then
                 Else
                     'kolumnia ei löydy, lisätään se
-                    strSQL = "ALTER TABLE " & strTaulu & " ADD " & strUusiSarake & " " & strTyyppi & ";"
-                    cmd.CommandText = strSQL
-                    cmd.ExecuteNonQuery()
+                    Try
+                        strSQL = "ALTER TABLE " & strTaulu & " ADD " & strUusiSarake & " " & strTyyppi & ";"
+                        cmd.CommandText = strSQL
+                        cmd.ExecuteNonQuery()
+                    Catch ex2 As Exception
+                        MessageBox.Show(ex2.Message & ": " & Err.Number, "Virhe_PaivitaKanta")
+                    End Try
                 End If
 
             Catch ex As Exception

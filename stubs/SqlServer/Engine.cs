@@ -385,7 +385,19 @@ namespace SqlServer
 
         public Session(Catalog cat) { Cat = cat; }
 
-        public void Reset() { lastIdentity = null; rowCount = 0; fetchStatus = -1; }
+        public void Reset() { End(false); lastIdentity = null; rowCount = 0; fetchStatus = -1; }
+
+        // A local transaction (begun and ended by TDS transaction manager requests): the session
+        // holds its catalog from the begin to the commit or rollback, so other sessions wait.
+        bool inTransaction;
+        public void Begin() { System.Threading.Monitor.Enter(Cat.Lock); Cat.Run("BEGIN"); inTransaction = true; }
+        public void End(bool commit)
+        {
+            if (!inTransaction) return;
+            inTransaction = false;
+            try { Cat.Run(commit ? "COMMIT" : "ROLLBACK"); }
+            finally { System.Threading.Monitor.Exit(Cat.Lock); }
+        }
 
         Tuple<object, SqlType> Var(string name)
         {

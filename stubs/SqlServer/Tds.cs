@@ -1,8 +1,8 @@
 // Stand-in for SQL Server (a server that can't be had here), handed on to SQLite: the TDS 7.4
 // protocol as the SqlClient of the .NET Framework / Mono speaks it: PRELOGIN (no encryption),
-// LOGIN7 with a SQL login, SQL batches, RPC sp_executesql with typed parameters, ATTENTION and
-// the reset-connection flag of pooled connections. Results go out as COLMETADATA/ROW/DONE tokens,
-// errors as ERROR tokens.
+// LOGIN7 with a SQL login, SQL batches, RPC sp_executesql with typed parameters, ATTENTION, local
+// transactions and the reset-connection flag of pooled connections. Results go out as
+// COLMETADATA/ROW/DONE tokens, errors as ERROR tokens.
 using System;
 using System.Collections.Generic;
 using System.Globalization;
@@ -46,6 +46,7 @@ namespace SqlServer
                             case 0x01: Results(w, session.Execute(Encoding.Unicode.GetString(data, Headers(data), data.Length - Headers(data)), null), false); break;
                             case 0x03: Rpc(data, w); break;
                             case 0x06: w.Done(0xFD, 0x20, 0, 0); break;
+                            case 0x0E: Transaction(data, w); break;
                             default: w.Error(new TsqlException(4014, "Unsupported TDS message " + type + ".")); w.Done(0xFD, 2, 0, 0); break;
                         }
                     }
@@ -60,7 +61,7 @@ namespace SqlServer
             }
             catch (IOException) { }
             catch (Exception e) { Console.Error.WriteLine(e); }
-            finally { net.Close(); }
+            finally { session?.End(false); net.Close(); }
         }
 
         // One message: its packets read until the one marked end-of-message.
@@ -126,6 +127,22 @@ namespace SqlServer
             ack.B(1); ack.Bytes(new byte[] { 0x74, 0, 0, 4 }); ack.BVarchar("Microsoft SQL Server"); ack.Bytes(new byte[] { 11, 0, 0x0C, 0x38 });
             w.B(0xAD); w.U16(ack.Length); w.Bytes(ack.ToArray());
             w.EnvChange(4, PacketSize.ToString(), PacketSize.ToString());
+            w.Done(0xFD, 0, 0, 0);
+        }
+
+        // Transaction manager request: begin (5), commit (7) or rollback (8) of a local transaction,
+        // answered with the ENVCHANGE that carries the transaction's descriptor.
+        void Transaction(byte[] d, W w)
+        {
+            int request = BitConverter.ToUInt16(d, Headers(d));
+            var descriptor = BitConverter.GetBytes((long)spid);
+            if (request == 5) session.Begin();
+            else if (request == 7 || request == 8) session.End(request == 7);
+            else throw new TsqlException(4014, "Unsupported transaction request " + request + ".");
+            w.B(0xE3); w.U16(11); w.B(request == 5 ? 8 : request == 7 ? 9 : 10);
+            if (request != 5) w.B(0);
+            w.B(8); w.Bytes(descriptor);
+            if (request == 5) w.B(0);
             w.Done(0xFD, 0, 0, 0);
         }
 
