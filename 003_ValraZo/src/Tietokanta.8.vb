@@ -159,6 +159,12 @@ Partial Module Tietokanta
 
             End If
 
+            If cnPaivitys.State = ConnectionState.Open Then
+
+                cnPaivitys.Close()
+
+            End If
+
 
         End Try
 
