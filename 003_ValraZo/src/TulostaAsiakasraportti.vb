@@ -171,12 +171,12 @@ Public Class TulostaAsiakasraportti
                             laskuRiviTeksti = Convert.ToString(AsiakasDataGridView(7, rivi).Value)
                             rekTunnus = Convert.ToString(AsiakasDataGridView(1, rivi).Value)
                     End Select
-                Case "Auton"
+                Case "Auton", "Automerkin"
                     Select Case cboTyyppi.Text
                         Case "Työt" ' tblAutot.Rekisteritunnus, tblLaskunbAsiakkaat.AsiakkaanNimi, tblAutot.Merkki, tblAutot.Malli, tblLaskut.Laskunpvm, tblTyöerittely.Kuvaus, tblLaskut.Rivi
                             laskuRiviTeksti = Convert.ToString(AsiakasDataGridView(6, rivi).Value)
-                            ' In the Auton queries Rekisteritunnus comes first, so the
-                            ' registration is read from column 0 here instead of column 1.
+                            ' In the Auton and Automerkin queries Rekisteritunnus comes first,
+                            ' so the registration is read from column 0 here instead of column 1.
                             rekTunnus = Convert.ToString(AsiakasDataGridView(0, rivi).Value)
                         Case "Osat" ' tblAutot.Rekisteritunnus, tblLaskunbAsiakkaat.AsiakkaanNimi, tblAutot.Merkki, tblAutot.Malli, tblLaskut.Laskunpvm, tblOsaerittely.Kuvaus, tblOsaerittely.Määrä, tblLaskut.Rivi
                             laskuRiviTeksti = Convert.ToString(AsiakasDataGridView(7, rivi).Value)
