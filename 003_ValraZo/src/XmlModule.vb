@@ -25,7 +25,7 @@ Module XmlModule
         ' XmlWriter.Create replaces any existing file with the same invoice number. The folder has
         ' to exist beforehand because Create does not make folders.
         Using writer As XmlWriter = XmlWriter.Create(Muuttujat.Datapolku & "\FinvoiceLaskut" & "\" & Lasku.Laskunro.ToString & ".xml", Settings)
-            Dim cn As SqlConnection = New SqlConnection
+            Using cn As SqlConnection = New SqlConnection
             Dim cm As SqlCommand = New SqlCommand
             Dim rd As SqlDataReader
 
@@ -38,7 +38,8 @@ Module XmlModule
             cm.CommandText = "SELECT * FROM tblYritys"
             cm.Connection = cn
             rd = cm.ExecuteReader
-            ' Every query in this method must return at least one row. If one returns none, the
+            ' Every query in this method, apart from the labour and parts itemisations, must return
+            ' at least one row. If one returns none, the
             ' method returns at once and the Using block closes the writer, so the file keeps only
             ' what was written up to that point. Here nothing has been written yet.
             If Not rd.HasRows Then Return
@@ -353,9 +354,9 @@ FROM            tblLaskut INNER JOIN
             writer.WriteStartElement("InvoiceRow")
             strAlvPro = Convert.ToString(rd("AlvPro")).TrimEnd.Replace(",00", "")
             ' The divisor turns a gross amount into a net amount. For example, at 24 % it is 124,
-            ' so 124,00 * 100 / 124 = 100,00. Convert.ToInt32 rounds a fractional rate to a whole
-            ' number, with halves going to the even number, while strAlvPro keeps the fraction.
-            Dim intJakoluku As Integer = 100 + Convert.ToInt32(rd("AlvPro"))
+            ' so 124,00 * 100 / 124 = 100,00. A fractional rate keeps its fraction, as in strAlvPro,
+            ' and the net amount is written with two decimals.
+            Dim intJakoluku As Decimal = 100 + Convert.ToDecimal(rd("AlvPro"))
 
             ' Työt
 
@@ -363,7 +364,7 @@ FROM            tblLaskut INNER JOIN
             writer.WriteElementString("SubArticleName", "Työt yhteensä")
             writer.WriteElementString("SubRowActionCode", "1120091")
             writer.WriteElementString("SubRowVatRatePercent", strAlvPro)
-            Dim strVeroton As String = (Decimal.Round(((Convert.ToDecimal(rd("TyötYhteensä_eur")) * 100) / intJakoluku), 2, MidpointRounding.AwayFromZero)).ToString
+            Dim strVeroton As String = (Decimal.Round(((Convert.ToDecimal(rd("TyötYhteensä_eur")) * 100) / intJakoluku), 2, MidpointRounding.AwayFromZero)).ToString("0.00")
             Dim strverollinen As String = Convert.ToString(rd("TyötYhteensä_eur")).TrimEnd
             writer.WriteStartElement("SubRowVatAmount")
             writer.WriteAttributeString("AmountCurrencyIdentifier", "EUR")
@@ -385,7 +386,7 @@ FROM            tblLaskut INNER JOIN
             writer.WriteElementString("SubArticleName", "Varaosat yhteensä")
             writer.WriteElementString("SubRowActionCode", "1120090")
             writer.WriteElementString("SubRowVatRatePercent", strAlvPro)
-            Dim strVeroton1 As String = (Decimal.Round(((Convert.ToDecimal(rd("OsatYhteensä_eur")) * 100) / intJakoluku), 2, MidpointRounding.AwayFromZero)).ToString
+            Dim strVeroton1 As String = (Decimal.Round(((Convert.ToDecimal(rd("OsatYhteensä_eur")) * 100) / intJakoluku), 2, MidpointRounding.AwayFromZero)).ToString("0.00")
             Dim strverollinen1 As String = Convert.ToString(rd("OsatYhteensä_eur")).TrimEnd
             writer.WriteStartElement("SubRowVatAmount")
             writer.WriteAttributeString("AmountCurrencyIdentifier", "EUR")
@@ -410,7 +411,6 @@ FROM            tblLaskut INNER JOIN
             cm.CommandText = "SELECT * FROM tblTyöerittely WHERE LaskuRivi = @LaskuRivi ORDER BY Rivi "
             cm.Connection = cn
             rd = cm.ExecuteReader
-            If Not rd.HasRows Then Return
 
             Do While rd.Read
                 writer.WriteStartElement("InvoiceRow")
@@ -437,8 +437,8 @@ FROM            tblLaskut INNER JOIN
                 writer.WriteEndElement()
                 writer.WriteStartElement("RowVatExcludedAmount")
                 writer.WriteAttributeString("AmountCurrencyIdentifier", "EUR")
-                ' The net row amount is the row's gross minus its VAT, worked out in Double.
-                writer.WriteString((Convert.ToDouble(rd("YhteensäALV")) - Convert.ToDouble(rd("ALV"))).ToString)
+                ' The net row amount is the row's gross minus its VAT, worked out in Decimal.
+                writer.WriteString((Convert.ToDecimal(rd("YhteensäALV")) - Convert.ToDecimal(rd("ALV"))).ToString)
                 writer.WriteEndElement()
                 writer.WriteStartElement("RowAmount")
                 writer.WriteAttributeString("AmountCurrencyIdentifier", "EUR")
@@ -453,7 +453,6 @@ FROM            tblLaskut INNER JOIN
             cm.CommandText = "SELECT * FROM tblOsaerittely WHERE LaskuRivi = @LaskuRivi ORDER BY Rivi "
             cm.Connection = cn
             rd = cm.ExecuteReader
-            If Not rd.HasRows Then Return
 
             Do While rd.Read
                 writer.WriteStartElement("InvoiceRow")
@@ -479,7 +478,7 @@ FROM            tblLaskut INNER JOIN
                 writer.WriteEndElement()
                 writer.WriteStartElement("RowVatExcludedAmount")
                 writer.WriteAttributeString("AmountCurrencyIdentifier", "EUR")
-                writer.WriteString((Convert.ToDouble(rd("YhteensäALV")) - Convert.ToDouble(rd("ALV"))).ToString)
+                writer.WriteString((Convert.ToDecimal(rd("YhteensäALV")) - Convert.ToDecimal(rd("ALV"))).ToString)
                 writer.WriteEndElement()
                 writer.WriteStartElement("RowAmount")
                 writer.WriteAttributeString("AmountCurrencyIdentifier", "EUR")
@@ -570,6 +569,7 @@ FROM            tblLaskut INNER JOIN
             writer.WriteEndDocument()
             rd.Close()
             cm.Dispose()
+            End Using
         End Using
     End Sub
 
