@@ -16,9 +16,9 @@ Public Class Ytunnus
                 Return False
             Else
 
-                ' The index always works out to 7. Input shorter than eight characters throws here
-                ' and lands in the Catch.
-                If Not Ytunnus.Substring(Ytunnus.Length - (Ytunnus.Length - 7), 1) = "-" Then
+                ' The dash must be the second-to-last character. Input shorter than two characters
+                ' throws here and lands in the Catch.
+                If Not Ytunnus.Substring(Ytunnus.Length - 2, 1) = "-" Then
                     MessageBox.Show("Tunnus pitää olla muotoa 1234567-8")
                     Return False
                 Else
