@@ -15,6 +15,8 @@ Public Class frmAjanvaraus
         System.Threading.Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("fi-FI")
         Me.txtVuosi.Text = SelDate0.Year.ToString
         Me.txtViikko.Text = CultureInfo.CurrentCulture.Calendar.GetWeekOfYear(SelDate0, CalendarWeekRule.FirstFourDayWeek, DayOfWeek.Monday).ToString 'labels week of the year
+        ' A January date in the previous year's last week belongs to that year.
+        If CInt(txtViikko.Text) > 50 AndAlso SelDate0.Month = 1 Then Me.txtVuosi.Text = (SelDate0.Year - 1).ToString
         Me.txtViikonpäivä.Text = SelDate0.DayOfWeek.ToString
         Me.txtPvm.Text = SelDate0.ToShortDateString
         Me.txtPvmKalenteri.Text = SelDate0.ToShortDateString
@@ -26,18 +28,19 @@ Public Class frmAjanvaraus
         ' An empty mechanic shows the whole week, and otherwise only that mechanic's bookings.
         ' Every refresh below follows this rule.
         If strAsentaja = "" Then
-            Me.TblAjanvarausTableAdapter.FillByVuosiViikko(Me.ValraZoDataSet.tblAjanvaraus, SelDate0.Year, CultureInfo.CurrentCulture.Calendar.GetWeekOfYear(SelDate0, CalendarWeekRule.FirstFourDayWeek, DayOfWeek.Monday))
+            Me.TblAjanvarausTableAdapter.FillByVuosiViikko(Me.ValraZoDataSet.tblAjanvaraus, txtVuosi.Text, txtViikko.Text)
         Else
-            Me.TblAjanvarausTableAdapter.FillByAsentaja(Me.ValraZoDataSet.tblAjanvaraus, SelDate0.Year, CultureInfo.CurrentCulture.Calendar.GetWeekOfYear(SelDate0, CalendarWeekRule.FirstFourDayWeek, DayOfWeek.Monday), strAsentaja)
+            Me.TblAjanvarausTableAdapter.FillByAsentaja(Me.ValraZoDataSet.tblAjanvaraus, txtVuosi.Text, txtViikko.Text, strAsentaja)
         End If
     End Sub
 
     Private Sub frmAjanvaraus_Load(sender As Object, e As EventArgs) Handles Me.Load
         txtVuosi.Text = Date.Now.Year.ToString
         txtViikko.Text = CultureInfo.CurrentCulture.Calendar.GetWeekOfYear(DateTime.Now, CalendarWeekRule.FirstFourDayWeek, DayOfWeek.Monday).ToString
+        If CInt(txtViikko.Text) > 50 AndAlso Date.Now.Month = 1 Then txtVuosi.Text = (Date.Now.Year - 1).ToString
         intViikko = txtViikko.Text
         intVuosi = txtVuosi.Text
-        txtPvm.Text = Date.Now.Date.ToShortDateString
+        txtPvm.Text = Date.Now.Date.ToString("d.M.yyyy", CultureInfo.InvariantCulture)
         txtViikonpäivä.Text = Date.Now.DayOfWeek.ToString
         Tietokanta.HaeAsentajatAjanvaraus()
         ' cboAsentaja is read only after the mechanic list call, so its text then decides the
@@ -59,11 +62,10 @@ Public Class frmAjanvaraus
     End Sub
 
     Private Sub btnEd_Click(sender As Object, e As EventArgs) Handles btnEd.Click 'yksi viikko ed.
-        ' Stepping treats every year as 52 weeks. Going back from week 1 lands on week 52 of the
-        ' previous year.
+        ' Going back from week 1 lands on the last week of the previous year.
         If intViikko - 1 = 0 Then
-            intViikko = 52
             intVuosi = intVuosi - 1
+            intViikko = CultureInfo.CurrentCulture.Calendar.GetWeekOfYear(New Date(intVuosi, 12, 28), CalendarWeekRule.FirstFourDayWeek, DayOfWeek.Monday)
         Else
             intViikko = intViikko - 1
         End If
@@ -78,8 +80,8 @@ Public Class frmAjanvaraus
     End Sub
 
     Private Sub btnSeur_Click(sender As Object, e As EventArgs) Handles btnSeur.Click 'yksi viikko eteenpän
-        ' Going forward from week 52 lands on week 1 of the next year.
-        If intViikko + 1 = 53 Then
+        ' Going forward from the last week of the year lands on week 1 of the next year.
+        If intViikko + 1 > CultureInfo.CurrentCulture.Calendar.GetWeekOfYear(New Date(intVuosi, 12, 28), CalendarWeekRule.FirstFourDayWeek, DayOfWeek.Monday) Then
             intViikko = 1
             intVuosi = intVuosi + 1
         Else
@@ -131,6 +133,11 @@ Public Class frmAjanvaraus
                   Globalization.DateTimeFormatInfo.InvariantInfo).Year.ToString
         txtViikko.Text = CultureInfo.CurrentCulture.Calendar.GetWeekOfYear(DateTime.ParseExact(txtPvm.Text.Replace(".", "/"), "d/M/yyyy",
                   Globalization.DateTimeFormatInfo.InvariantInfo), CalendarWeekRule.FirstFourDayWeek, DayOfWeek.Monday).ToString
+        ' A January date in the previous year's last week belongs to that year.
+        If CInt(txtViikko.Text) > 50 AndAlso DateTime.ParseExact(txtPvm.Text.Replace(".", "/"), "d/M/yyyy",
+                  Globalization.DateTimeFormatInfo.InvariantInfo).Month = 1 Then
+            txtVuosi.Text = (CInt(txtVuosi.Text) - 1).ToString
+        End If
         txtViikonpäivä.Text = DateTime.ParseExact(txtPvm.Text.Replace(".", "/"), "d/M/yyyy",
                   Globalization.DateTimeFormatInfo.InvariantInfo).DayOfWeek.ToString
 
