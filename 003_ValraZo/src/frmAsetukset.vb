@@ -16,8 +16,8 @@ Public Class frmAsetukset
             My.Settings.Laskupohja = cboLaskupohja.Text
             Laskupohja = cboLaskupohja.Text
 
-            ' CInt throws on empty or non-numeric text. The empty Catch then ends the handler
-            ' before Save, so nothing is saved and the dialog stays open.
+            ' CInt throws on empty or non-numeric text. The Catch then shows the error and ends
+            ' the handler before Save, so nothing is saved and the dialog stays open.
             My.Settings.TyoRiveja = CInt(txtTyoRiveja.Text)
             My.Settings.OsaRiveja = CInt(txtOsaRiveja.Text)
             My.Settings.IdleTime = CInt(txtIdleTime.Text)
@@ -99,7 +99,8 @@ Public Class frmAsetukset
             Me.Close()
             Exit Sub
 
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Asetukset")
         End Try
     End Sub
 
@@ -154,7 +155,7 @@ Public Class frmAsetukset
             ' Datapolku share one settings file.
             Dim config = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal)
             Dim strFilePath As String = config.FilePath
-            If strFilePath <> "" Then
+            If strFilePath <> "" AndAlso File.Exists(Datapolku & "\user.config") Then
                 FileCopy(Datapolku & "\user.config", strFilePath)
             End If
             ' Setting this first makes its CheckedChanged handler disable the server fields; the
@@ -339,7 +340,11 @@ Public Class frmAsetukset
     Private Sub lnkOhjeQU_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkOhjeQU.LinkClicked
 
         ' Opens the same PDF path that is built for this link in Load.
-        Process.Start(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\" + My.Application.Info.CompanyName + "\" + My.Application.Info.AssemblyName + "\Quriiri_ohje.pdf")
+        Try
+            Process.Start(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\" + My.Application.Info.CompanyName + "\" + My.Application.Info.AssemblyName + "\Quriiri_ohje.pdf")
+        Catch ex As Exception
+            MessageBox.Show("Ohje-tiedostoa ei löydy!", "Asetukset")
+        End Try
 
     End Sub
 End Class

@@ -58,8 +58,8 @@ Public Class AsetuksetTests
         ikkuna.AsetuksetToolStripMenuItem.PerformClick()
         Dim f = Global.ValraZo.My.MyProject.Forms.frmAsetukset
         Ohjelma.Odota(Function() f.Visible)
-        ' Without the copy of the settings that the form keeps, its Load stops before it shows them.
-        Assert.Equal("", f.txtPalvelin.Text)
+        ' Without the copy of the settings that the form keeps, it shows those in use.
+        Assert.Equal(Global.ValraZo.My.MySettings.Default.Palvelin, f.txtPalvelin.Text)
         Ohjelma.Dialogissa(Of frmMaksutavat)(AddressOf f.btnMaksutavat.PerformClick,
             Sub(m)
                 Dim grid = m.TblMaksutavatDataGridView
