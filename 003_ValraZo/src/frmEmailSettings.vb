@@ -64,10 +64,8 @@ Public Class frmEmailSettings
     End Sub
 
     Private Sub cheNaytaSalasana_CheckedChanged(sender As Object, e As EventArgs) Handles cheNaytaSalasana.CheckedChanged
-        If txtSalasana.Text.Length > 0 Then
-            Muuttujat.SaaNayttaa = True
-        Else
-            Muuttujat.SaaNayttaa = True
+        If txtSalasana.Text.Length = 0 Then
+            Muuttujat.SaaNayttaa = False
         End If
 
         ' Setting PasswordChar to Nothing gives the null character, which shows the password as
@@ -89,7 +87,7 @@ Public Class frmEmailSettings
         If txtSalasana.Text.Length > 0 Then
             Muuttujat.SaaNayttaa = True
         Else
-            Muuttujat.SaaNayttaa = True
+            Muuttujat.SaaNayttaa = False
         End If
 
     End Sub
