@@ -273,15 +273,26 @@ Public Class frmLaskutCSV
             Tietokantayhteys.Open()
 
             Dim CSV1 As New DataSet
-            Tietoadapteri.Fill(CSV1, "Result")
-            Tietokantayhteys.Close()
+            Try
+                Tietoadapteri.Fill(CSV1, "Result")
+            Finally
+                Tietokantayhteys.Close()
+            End Try
+            ' The test batch returns one result set per invoice; gather them all into "Result".
+            For i As Integer = 1 To CSV1.Tables.Count - 1
+                For Each rivi As DataRow In CSV1.Tables(i).Rows
+                    CSV1.Tables("Result").Rows.Add(rivi.ItemArray)
+                Next
+            Next
 
             dl.Title = "Tallenna CSV-tiedosto"
             dl.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
             ' The month is not zero-padded: year 2023 with month 3 gives Laskut_20233.csv, and
             ' with month 11 gives Laskut_202311.csv.
             dl.FileName = "Laskut_" & txtVuosi.Text & cboKuukausi.Text & ".csv"
-            dl.ShowDialog()
+            If dl.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then
+                Exit Sub
+            End If
 
             vsyht = dl.FileName.ToString
             If ProC = True Then
