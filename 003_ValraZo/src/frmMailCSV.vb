@@ -21,10 +21,12 @@ Public Class frmMailCSV
             Exit Sub
         End If
 
+        Dim uusi_viesti As MailMessage = Nothing
+        Dim vie As SmtpClient = Nothing
         Try
             ' luo uusi sähköposti
-            Dim uusi_viesti As New MailMessage()
-            Dim vie As New SmtpClient(SMTP)
+            uusi_viesti = New MailMessage()
+            vie = New SmtpClient(SMTP)
 
             'lisää lähettäjä
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
@@ -68,6 +70,10 @@ Public Class frmMailCSV
             ' Bad addresses, a missing attachment file, a non-numeric port or a send failure all
             ' end up here and leave the dialog open for correction.
             MessageBox.Show(ex.Message, "OK_Button_Click")
+        Finally
+            ' Disposing the message also releases its attachment file.
+            If uusi_viesti IsNot Nothing Then uusi_viesti.Dispose()
+            If vie IsNot Nothing Then vie.Dispose()
         End Try
     End Sub
 
