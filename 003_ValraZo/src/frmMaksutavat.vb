@@ -18,7 +18,8 @@ Public Class frmMaksutavat
             Me.TblMaksutavatBindingSource.EndEdit()
             Me.TblMaksutavatTableAdapter.Update(Me.ValraZoDataSet.tblMaksutavat)
 
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
