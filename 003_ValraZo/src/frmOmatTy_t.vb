@@ -43,11 +43,14 @@ Public Class frmOmatTyöt
 
 
     Private Sub SaveToolStripButton_Click(sender As Object, e As EventArgs) Handles SaveToolStripButton.Click
-        On Error Resume Next
-        ' Commit the cell being edited before Update writes changes.
-        Me.Validate()
-        Me.TblOmatTyötBindingSource.EndEdit()
-        Me.TblOmatTyötTableAdapter.Update(Me.ValraZoDataSet.tblOmatTyöt)
+        Try
+            ' Commit the cell being edited before Update writes changes.
+            Me.Validate()
+            Me.TblOmatTyötBindingSource.EndEdit()
+            Me.TblOmatTyötTableAdapter.Update(Me.ValraZoDataSet.tblOmatTyöt)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "SaveToolStripButton_Click")
+        End Try
 
 
     End Sub
@@ -68,6 +71,12 @@ Public Class frmOmatTyöt
 
     Private Sub BindingNavigatorDeleteItem_Click(sender As Object, e As EventArgs) Handles BindingNavigatorDeleteItem.Click
         Dim iRivi As Int32 = Me.DataGridView1.CurrentRow.Index
+
+        If Me.ValraZoDataSet.tblOmatTyöt.GetChanges() IsNot Nothing Then
+            If MessageBox.Show("Tallentamattomat muutokset menetetään. Jatketaanko?", "Poista", MessageBoxButtons.YesNo) = DialogResult.No Then
+                Exit Sub
+            End If
+        End If
 
         ' The hidden Rivi value identifies the job to delete; the refill then reloads the table so
         ' the grid matches the database.
