@@ -42,7 +42,7 @@ Public Class frmOsanTyöt
             TallennaOsanTyöt(Convert.ToString(dgvOsanTyöt.Item(2, i).Value()), lblOsaRivi.Text, Convert.ToString(dgvOsanTyöt.Item(3, i).Value()))
         Next
 
-        HaeTyönOsat(lblOsaRivi.Text)
+        HaeOsanTyöt(lblOsaRivi.Text)
 
     End Sub
 End Class
