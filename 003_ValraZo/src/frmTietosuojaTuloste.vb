@@ -15,7 +15,8 @@ Public Class frmTietosuojaTuloste
     End Sub
 
     Private Sub btnNaytaTiedot_Click(sender As Object, e As EventArgs) Handles btnNaytaTiedot.Click
-        ' CLng throws on empty or non-numeric text.
+        ' Empty or non-numeric text is skipped, as CLng would throw on it.
+        If Not IsNumeric(txtAsNro.Text) Then Exit Sub
         Me.qryTietosuojaTableAdapter.Fill(Me.ValraZoDataSet.qryTietosuoja, CLng(txtAsNro.Text))
 
         Me.ReportViewer2.RefreshReport()
