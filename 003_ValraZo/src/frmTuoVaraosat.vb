@@ -22,7 +22,7 @@ Public Class frmTuoVaraosat
     Private Sub cboToimittaja_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboToimittaja.SelectedIndexChanged
         ' "Valitse" is the placeholder text, not a list item. The button is only enabled here,
         ' never disabled again.
-        If cboToimittaja.Text <> "Valitse" Then
+        If cboToimittaja.Text <> "Valitse" AndAlso Cancel_Button.Enabled Then
             btnTuoHinnasto.Enabled = True
         End If
     End Sub
@@ -39,8 +39,8 @@ Public Class frmTuoVaraosat
 
         If fd.ShowDialog() = DialogResult.OK Then
             ' The search index is dropped before the supplier's rows are deleted and reinserted,
-            ' and recreated only after the reader returns. If the reader throws, the Catch below
-            ' skips LuoVaraosaIndeksi, so the index stays dropped until a later import succeeds.
+            ' and recreated after the reader returns. If the reader throws, the Catch below
+            ' recreates it.
             PoistaVaraosaIndeksi()
             Try
                 strFile = fd.FileName.ToString()
@@ -75,6 +75,7 @@ Public Class frmTuoVaraosat
             Catch ex As Exception
                 ' After an error the import button stays disabled until the supplier selection
                 ' changes again.
+                LuoVaraosaIndeksi()
                 Cancel_Button.Enabled = True
                 MessageBox.Show("Varaosahinnaston lukeminen ei onnistunut. Virhe: " & ex.Message)
             End Try
@@ -89,8 +90,9 @@ Public Class frmTuoVaraosat
         strToimittaja As String, blnLisääALV As Boolean) As Long
 
         Dim sqlCon As New SqlClient.SqlConnection
-        Dim sqlCmd As SqlClient.SqlCommand
-        Dim sqlTxtReader As System.IO.StreamReader
+        Dim sqlCmd As SqlClient.SqlCommand = Nothing
+        Dim sqlTxtReader As System.IO.StreamReader = Nothing
+        Dim sqlTrans As SqlClient.SqlTransaction = Nothing
 
         Dim strSQLstring As String = ""
         Dim strKoodi As String
@@ -100,17 +102,20 @@ Public Class frmTuoVaraosat
         Dim lngRivejä As Long
 
         If System.IO.File.Exists(strFile) = True Then
+            Try
             sqlCon.ConnectionString = ConnectionStr
             sqlCon.Open()
             sqlCmd = New SqlClient.SqlCommand
             sqlCmd.CommandTimeout = 600 ' 10 min
             sqlCmd.CommandText = strSQLstring
             sqlCmd.Connection = sqlCon
+            sqlTrans = sqlCon.BeginTransaction()
+            sqlCmd.Transaction = sqlTrans
 
             ' Autofutur rows are deleted by exact name because each "Autofutur - ..." item is
             ' stored under its full combo text, so replacing one variant keeps the others. This
-            ' delete commits on its own before the file is read, so an error later leaves only the
-            ' rows inserted up to that point.
+            ' delete and the inserts share one transaction, so an error that ends the import
+            ' rolls the delete back.
             strSQLstring = "DELETE FROM tblHinnastot WHERE        (Toimittaja = @Toimittaja )"
             sqlCmd.CommandText = strSQLstring
             sqlCmd.Parameters.Clear()
@@ -179,11 +184,16 @@ Public Class frmTuoVaraosat
             End While
             sqlTxtReader.Close()
 
+            sqlTrans.Commit()
             LueAutofutur = lngRivejä
 
-            sqlCmd.Dispose()
+            Finally
+            If sqlTrans IsNot Nothing Then sqlTrans.Dispose()
+            If sqlTxtReader IsNot Nothing Then sqlTxtReader.Close()
+            If sqlCmd IsNot Nothing Then sqlCmd.Dispose()
             If sqlCon.State = ConnectionState.Open Then sqlCon.Close()
             sqlCon.Dispose()
+            End Try
         Else
             MessageBox.Show("Tiedostoa ei voitu lukea!")
         End If
@@ -198,8 +208,9 @@ Public Class frmTuoVaraosat
         strToimittaja As String, blnLisääALV As Boolean) As Long
 
         Dim sqlCon As New SqlClient.SqlConnection
-        Dim sqlCmd As SqlClient.SqlCommand
-        Dim sqlTxtReader As Microsoft.VisualBasic.FileIO.TextFieldParser
+        Dim sqlCmd As SqlClient.SqlCommand = Nothing
+        Dim sqlTxtReader As Microsoft.VisualBasic.FileIO.TextFieldParser = Nothing
+        Dim sqlTrans As SqlClient.SqlTransaction = Nothing
 
         Dim strSQLstring As String = ""
         Dim strKoodi As String
@@ -210,12 +221,15 @@ Public Class frmTuoVaraosat
         Dim currentRow() As String
 
         If System.IO.File.Exists(strFile) = True Then
+            Try
             sqlCon.ConnectionString = ConnectionStr
             sqlCon.Open()
             sqlCmd = New SqlClient.SqlCommand
             sqlCmd.CommandTimeout = 600 ' 10 min
             sqlCmd.CommandText = strSQLstring
             sqlCmd.Connection = sqlCon
+            sqlTrans = sqlCon.BeginTransaction()
+            sqlCmd.Transaction = sqlTrans
 
             ' This delete uses LIKE with a trailing %, so it removes every Toimittaja that begins
             ' with "BMW", not only the exact name.
@@ -289,11 +303,16 @@ Public Class frmTuoVaraosat
             End While
             sqlTxtReader.Close()
 
+            sqlTrans.Commit()
             LueBMW = lngRivejä
 
-            sqlCmd.Dispose()
+            Finally
+            If sqlTrans IsNot Nothing Then sqlTrans.Dispose()
+            If sqlTxtReader IsNot Nothing Then sqlTxtReader.Close()
+            If sqlCmd IsNot Nothing Then sqlCmd.Dispose()
             If sqlCon.State = ConnectionState.Open Then sqlCon.Close()
             sqlCon.Dispose()
+            End Try
         Else
             MessageBox.Show("Tiedostoa ei voitu lukea!")
         End If
@@ -307,8 +326,9 @@ Public Class frmTuoVaraosat
     strToimittaja As String, blnLisääALV As Boolean) As Long
 
         Dim sqlCon As New SqlClient.SqlConnection
-        Dim sqlCmd As SqlClient.SqlCommand
-        Dim sqlTxtReader As Microsoft.VisualBasic.FileIO.TextFieldParser
+        Dim sqlCmd As SqlClient.SqlCommand = Nothing
+        Dim sqlTxtReader As Microsoft.VisualBasic.FileIO.TextFieldParser = Nothing
+        Dim sqlTrans As SqlClient.SqlTransaction = Nothing
 
         Dim strSQLstring As String = ""
         Dim strKoodi As String
@@ -318,12 +338,15 @@ Public Class frmTuoVaraosat
         Dim currentRow() As String
 
         If System.IO.File.Exists(strFile) = True Then
+            Try
             sqlCon.ConnectionString = ConnectionStr
             sqlCon.Open()
             sqlCmd = New SqlClient.SqlCommand
             sqlCmd.CommandTimeout = 600 ' 10 min
             sqlCmd.CommandText = strSQLstring
             sqlCmd.Connection = sqlCon
+            sqlTrans = sqlCon.BeginTransaction()
+            sqlCmd.Transaction = sqlTrans
 
             strSQLstring = "DELETE FROM tblHinnastot WHERE        (Toimittaja like @Toimittaja + '%' )"
             sqlCmd.CommandText = strSQLstring
@@ -385,11 +408,16 @@ Public Class frmTuoVaraosat
             End While
             sqlTxtReader.Close()
 
+            sqlTrans.Commit()
             LueNissens = lngRivejä
 
-            sqlCmd.Dispose()
+            Finally
+            If sqlTrans IsNot Nothing Then sqlTrans.Dispose()
+            If sqlTxtReader IsNot Nothing Then sqlTxtReader.Close()
+            If sqlCmd IsNot Nothing Then sqlCmd.Dispose()
             If sqlCon.State = ConnectionState.Open Then sqlCon.Close()
             sqlCon.Dispose()
+            End Try
         Else
             MessageBox.Show("Tiedostoa ei voitu lukea!")
         End If
@@ -404,8 +432,9 @@ Public Class frmTuoVaraosat
     strToimittaja As String, blnLisääALV As Boolean) As Long
 
         Dim sqlCon As New SqlClient.SqlConnection
-        Dim sqlCmd As SqlClient.SqlCommand
-        Dim sqlTxtReader As Microsoft.VisualBasic.FileIO.TextFieldParser
+        Dim sqlCmd As SqlClient.SqlCommand = Nothing
+        Dim sqlTxtReader As Microsoft.VisualBasic.FileIO.TextFieldParser = Nothing
+        Dim sqlTrans As SqlClient.SqlTransaction = Nothing
 
         Dim strSQLstring As String = ""
         Dim strKoodi As String
@@ -416,12 +445,15 @@ Public Class frmTuoVaraosat
         Dim currentRow() As String
 
         If System.IO.File.Exists(strFile) = True Then
+            Try
             sqlCon.ConnectionString = ConnectionStr
             sqlCon.Open()
             sqlCmd = New SqlClient.SqlCommand
             sqlCmd.CommandTimeout = 600 ' 10 min
             sqlCmd.CommandText = strSQLstring
             sqlCmd.Connection = sqlCon
+            sqlTrans = sqlCon.BeginTransaction()
+            sqlCmd.Transaction = sqlTrans
 
             strSQLstring = "DELETE FROM tblHinnastot WHERE        (Toimittaja like @Toimittaja + '%' )"
             sqlCmd.CommandText = strSQLstring
@@ -495,11 +527,16 @@ Public Class frmTuoVaraosat
             End While
             sqlTxtReader.Close()
 
+            sqlTrans.Commit()
             LueSpecma = lngRivejä
 
-            sqlCmd.Dispose()
+            Finally
+            If sqlTrans IsNot Nothing Then sqlTrans.Dispose()
+            If sqlTxtReader IsNot Nothing Then sqlTxtReader.Close()
+            If sqlCmd IsNot Nothing Then sqlCmd.Dispose()
             If sqlCon.State = ConnectionState.Open Then sqlCon.Close()
             sqlCon.Dispose()
+            End Try
         Else
             MessageBox.Show("Tiedostoa ei voitu lukea!")
         End If
@@ -514,8 +551,9 @@ Public Class frmTuoVaraosat
     strToimittaja As String, blnLisääALV As Boolean) As Long
 
         Dim sqlCon As New SqlClient.SqlConnection
-        Dim sqlCmd As SqlClient.SqlCommand
-        Dim sqlTxtReader As System.IO.StreamReader
+        Dim sqlCmd As SqlClient.SqlCommand = Nothing
+        Dim sqlTxtReader As System.IO.StreamReader = Nothing
+        Dim sqlTrans As SqlClient.SqlTransaction = Nothing
 
         Dim strSQLstring As String = ""
         Dim strKoodi As String
@@ -526,12 +564,15 @@ Public Class frmTuoVaraosat
         Dim strViivakoodi As String
 
         If System.IO.File.Exists(strFile) = True Then
+            Try
             sqlCon.ConnectionString = ConnectionStr
             sqlCon.Open()
             sqlCmd = New SqlClient.SqlCommand
             sqlCmd.CommandTimeout = 600 ' 10 min
             sqlCmd.CommandText = strSQLstring
             sqlCmd.Connection = sqlCon
+            sqlTrans = sqlCon.BeginTransaction()
+            sqlCmd.Transaction = sqlTrans
 
             ' Örum rows are deleted by exact match on the full combo text.
             strSQLstring = "DELETE FROM tblHinnastot WHERE        (Toimittaja = @Toimittaja )"
@@ -606,11 +647,16 @@ Public Class frmTuoVaraosat
             End While
             sqlTxtReader.Close()
 
+            sqlTrans.Commit()
             LueOrum = lngRivejä
 
-            sqlCmd.Dispose()
+            Finally
+            If sqlTrans IsNot Nothing Then sqlTrans.Dispose()
+            If sqlTxtReader IsNot Nothing Then sqlTxtReader.Close()
+            If sqlCmd IsNot Nothing Then sqlCmd.Dispose()
             If sqlCon.State = ConnectionState.Open Then sqlCon.Close()
             sqlCon.Dispose()
+            End Try
         Else
             MessageBox.Show("Tiedostoa ei voitu lukea!")
         End If
@@ -683,7 +729,7 @@ Public Class frmTuoVaraosat
 
             LuoVaraosaIndeksi = True
         Catch ex As Exception
-            If Err.Number = 5 Then
+            If TypeOf ex Is SqlClient.SqlException AndAlso CType(ex, SqlClient.SqlException).Number = 1913 Then
                 LuoVaraosaIndeksi = True
             Else
                 MessageBox.Show(ex.Message & ", " & Err.Number.ToString, "Virhe_LuoVaraosaIndeksi")
