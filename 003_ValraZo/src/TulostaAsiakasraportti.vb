@@ -262,6 +262,7 @@ Public Class TulostaAsiakasraportti
             FrmMDIpää.AcceptButton = FrmMDIpää.btnAutoSeuraava
             Me.Close()
         Catch ex As Exception
+            LaskuHaettu = False
             MessageBox.Show(ex.Message, "btnAvaaLasku_Click")
         End Try
 

@@ -103,6 +103,7 @@ Public Class frmValitseLasku
             Me.Close()
 
         Catch ex As Exception
+            LaskuHaettu = False
             MessageBox.Show(ex.Message, "btnValitse_Click")
         End Try
 
