@@ -143,6 +143,8 @@ Public Class ViestitTests
     ' Mails the invoice in the main window to vastaanottaja and returns the PDF that it got.
     Private Shared Function Postita(ikkuna As FrmMDIpää, lähettäjä As String, vastaanottaja As String) As String
         ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
+        ' The program's one frmMail, shown again for the next mail: its Load fills the attachment again.
+        Global.ValraZo.My.MyProject.Forms.frmMail.txtLiite.Clear()
         Ohjelma.Dialogissa(Of frmMail)(AddressOf ikkuna.btnMailPdf.PerformClick,
             Sub(f)
                 Assert.Equal(vastaanottaja, f.txtTo.Text)
@@ -254,6 +256,8 @@ Public Class ViestitTests
         ikkuna.NewToolStripButton.PerformClick()
         Ohjelma.ViestiLasku(1001, Date.Today)
         ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
+        ' The program's one frmMail, shown again for the next mail: its Load fills the attachment again.
+        Global.ValraZo.My.MyProject.Forms.frmMail.txtLiite.Clear()
         Ohjelma.Dialogissa(Of frmMail)(AddressOf ikkuna.btnMailPdf.PerformClick,
             Sub(f)
                 f.txtTo.Text = ""
