@@ -156,6 +156,15 @@ Public Class AjanvarausTests
         Assert.Empty(kirja.DataGridView1.Rows)
         kirja.btnEd.PerformClick()
         Assert.Equal(4, kirja.DataGridView1.Rows.Count)
+        ' Over New Year: 1.1.2027 lies in week 53 of 2026, which comes before week 1 of 2027.
+        ValitsePaiva(kirja, New Date(2027, 1, 1))
+        Varaa(kirja, "XYZ-9", "Renkaat", "08:00", "", "Pekka")
+        Assert.StartsWith("2026|53|", Varaukset().Last())
+        kirja.btnSeur.PerformClick()
+        Assert.Equal({"Viikko 1", "2027"}, {kirja.lblViikko.Text, kirja.txtVuosi.Text})
+        kirja.btnEd.PerformClick()
+        Assert.Equal({"Viikko 53", "2026"}, {kirja.lblViikko.Text, kirja.txtVuosi.Text})
+        Assert.Equal(1, kirja.DataGridView1.Rows.Count)
         Assert.Equal({"ValraZo: Olisiko aika tehdä varmuuskopiointi?", ": Työ puuttuu!", ": Päättymisaika on virheellinen!"}, Ohjelma.Viestit)
     End Sub
 

@@ -70,6 +70,10 @@ Public Class HinnastoTests
                       "Autofutur - AD|AD-3|Öljytulppa|kpl|2,48|",
                       "Örum|OR-1|Hihna|15,5||6400000000017"}, Hinnasto())
         Assert.Equal({": Tuotiin 1 riviä", ": Tuotiin 2 riviä", ": Tuotiin 1 riviä", ": Tuotiin 3 riviä", ": Tuotiin 2 riviä"}, Ohjelma.Viestit.Skip(1))
+        ' A short line stops an import: the list that it was to replace stays as it was.
+        Tuo(ikkuna, "Autofutur - HL", Tiedosto(Text.Encoding.Default, Rivi(0, "HL-2", 32, "Uusi", 97, "   2,00", 113, "   2,00"), "HL-3"))
+        Assert.StartsWith(": Varaosahinnaston lukeminen ei onnistunut.", Ohjelma.Viestit.Last())
+        Assert.Equal({"Autofutur - HL|HL-1|Vanha|1,00|1,00|"}, Hinnasto().Where(Function(r) r.StartsWith("Autofutur - HL")))
     End Sub
 
     <Fact>

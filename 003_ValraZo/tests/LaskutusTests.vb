@@ -210,10 +210,25 @@ Public Class LaskutusTests
             Assert.Equal("Jarrupala; JP-1", CStr(.OsaerittelyDataGridView.Rows(0).Cells(0).Value))
             Ohjelma.Klikkaa(.OsaerittelyDataGridView, "CellClick", 1)
             .btnPoistaOsa.PerformClick()
+            Assert.Equal("5", Varastossa("OS-ABC-123"))
+            Dim rivit = Ohjelma.Kysely("SELECT Rivi, Kuvaus, Yhteensä, ALV FROM tblOsaerittely WHERE Laskurivi = @p0", rivi)
+            Assert.Equal("1 Jarrupala; JP-1 120,00 23,23", String.Join(" ", rivit.Rows.Cast(Of DataRow).Single().ItemArray))
+            ' A middle row deleted: the tax-free sales drop by it, and the next row is numbered after the last.
+            For Each nimike In {"Pesuneste", "Polttimo", "Pyyhkijä"}
+                .btnLisääOsa.PerformClick()
+                .txtOsaNimike.Text = nimike
+                .txtOsaHinta.Text = "12,40"
+                .cboOsanALV.Text = "0"
+                .btnLisääOsa.PerformClick()
+                If nimike = "Polttimo" Then
+                    Ohjelma.Klikkaa(.OsaerittelyDataGridView, "CellClick", 1)
+                    .btnPoistaOsa.PerformClick()
+                    Assert.Equal("12,4", .txtVerotonMyynti.Text)
+                End If
+            Next
         End With
-        Assert.Equal("5", Varastossa("OS-ABC-123"))
-        Dim rivit = Ohjelma.Kysely("SELECT Rivi, Kuvaus, Yhteensä, ALV FROM tblOsaerittely WHERE Laskurivi = @p0", rivi)
-        Assert.Equal("1 Jarrupala; JP-1 120,00 23,23", String.Join(" ", rivit.Rows.Cast(Of DataRow).Single().ItemArray))
+        Assert.Equal({"1 Jarrupala; JP-1", "3 Polttimo (alv 0%) *", "4 Pyyhkijä (alv 0%) *"}, Ohjelma.Kysely("SELECT Rivi, Kuvaus FROM tblOsaerittely WHERE Laskurivi = @p0 ORDER BY Rivi", rivi).
+                     Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
     End Sub
 
     ' The billing surcharge row from tblYritys, an own work taken by its code, and its linked

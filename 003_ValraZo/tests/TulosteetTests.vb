@@ -89,6 +89,12 @@ Public Class TulosteetTests
         Assert.Equal(CStr(lasku("Viitenumero")), arvo("EpiRemittanceInfoIdentifier"))
         Assert.Equal(CDate(lasku("Eräpvm")).ToString("yyyyMMdd"), arvo("EpiDateOptionDate"))
         Assert.Equal("FI2112345600000785", arvo("EpiAccountID"))
+        ' With no part rows, the file still goes on to the payment details.
+        Ohjelma.Kysely("DELETE FROM tblOsaerittely WHERE Laskurivi = @p0", rivi)
+        Ohjelma.Raportti(Of frmTuloasta_LaskuALVerittely)(Sub() ikkuna.btnTulosta.PerformClick())
+        xml = XDocument.Load(Muuttujat.Datapolku.Replace("\", "/") & "/FinvoiceLaskut/" & CStr(lasku("Laskunumero")) & ".xml")
+        Assert.Equal({"Jarrupalojen vaihto"}, xml.Descendants("ArticleName").Select(Function(n) n.Value))
+        Assert.Equal("FI2112345600000785", arvo("EpiAccountID"))
     End Sub
 
     ' A cash payment prints a receipt instead of an invoice.
