@@ -53,106 +53,106 @@ Partial Public Class FrmMDIpää
 
             Try
 
-            Do While objReader.Peek() <> -1
+                Do While objReader.Peek() <> -1
 
 
-                StrLeft = objReader.ReadLine()
+                    StrLeft = objReader.ReadLine()
 
 
-                ' The counter counts every line read, including the header, rows with an empty
-                ' name and rows whose insert failed. For example, a header plus three rows returns
-                ' 4.
-                laskuri = laskuri + 1
+                    ' The counter counts every line read, including the header, rows with an empty
+                    ' name and rows whose insert failed. For example, a header plus three rows returns
+                    ' 4.
+                    laskuri = laskuri + 1
 
-                ' Keeps the window repainting during a long import. Other UI events can also run
-                ' while the loop is active.
-                Application.DoEvents()
+                    ' Keeps the window repainting during a long import. Other UI events can also run
+                    ' while the loop is active.
+                    Application.DoEvents()
 
-                ' Every line must have at least nine fields. Index 8 is read for the picture path
-                ' and index 7 is never used. A shorter line throws outside the Try, which ends the
-                ' whole import. A line whose first field is "Koodi" is treated as the header and
-                ' skipped.
-                StrArray = StrLeft.Split(";"c)
-                ' 0 Koodi
-                '1 Nimike
-                '2 Yksikköhinta
-                '3 Yksikkö
-                '4 Toimittaja
-                '5 Määrä
-                '6 Netto
-                '8 Kuvapolku
-
-
-                If Trim(StrArray(0)) <> "Koodi" Then '1. rivi otsikko, ei haluta tietokantaan
-
-                    strKoodi = Trim(StrArray(0))
-                    ' Apostrophes in the part name are stored as double quote characters.
-                    strNimike = Replace(Trim(StrArray(1)), "'", Chr(34))
-                    strYksikköhinta = Trim(StrArray(2))
-                    strYksikkö = Trim(StrArray(3))
-                    strToimittaja = Trim(StrArray(4))
-                    strMäärä = Trim(StrArray(5))
-                    strNetto = Trim(StrArray(6))
-                    strKuvapolku = Trim(StrArray(8))
-
-                    ' Rows with an empty name are skipped without any message, but they are still
-                    ' counted.
-                    If strNimike <> "" Then
-                        Try
-
-                            strsql = "INSERT INTO tblVaraosaVarasto (Koodi, Varaosanimike, " _
-                                & "Yksikköhinta, Yksikkö, Toimittaja, Määrä, Netto, KuvaPolku) " _
-                                & "VALUES (@Koodi, " _
-                                & "@Varaosanimike, " _
-                                & "@Yksikkohinta, " _
-                                & "@Yksikko, " _
-                                & "@Toimittaja, " _
-                                & "@Maara, " _
-                                & "@Netto, " _
-                                & "@KuvaPolku) "
+                    ' Every line must have at least nine fields. Index 8 is read for the picture path
+                    ' and index 7 is never used. A shorter line throws outside the Try, which ends the
+                    ' whole import. A line whose first field is "Koodi" is treated as the header and
+                    ' skipped.
+                    StrArray = StrLeft.Split(";"c)
+                    ' 0 Koodi
+                    '1 Nimike
+                    '2 Yksikköhinta
+                    '3 Yksikkö
+                    '4 Toimittaja
+                    '5 Määrä
+                    '6 Netto
+                    '8 Kuvapolku
 
 
-                            cmd.CommandText = strsql
+                    If Trim(StrArray(0)) <> "Koodi" Then '1. rivi otsikko, ei haluta tietokantaan
 
-                            ' The same command object is reused for every row, so the previous
-                            ' row's parameters must be removed before adding new ones.
-                            cmd.Parameters.Clear()
-                            cmd.Parameters.AddWithValue("@Koodi", strKoodi)
-                            cmd.Parameters.AddWithValue("@Varaosanimike", strNimike)
-                            cmd.Parameters.AddWithValue("@Yksikkohinta", strYksikköhinta)
-                            cmd.Parameters.AddWithValue("@Yksikko", strYksikkö)
-                            cmd.Parameters.AddWithValue("@Toimittaja", strToimittaja)
-                            cmd.Parameters.AddWithValue("@Maara", strMäärä)
-                            cmd.Parameters.AddWithValue("@Netto", strNetto)
-                            cmd.Parameters.AddWithValue("@KuvaPolku", strKuvapolku)
+                        strKoodi = Trim(StrArray(0))
+                        ' Apostrophes in the part name are stored as double quote characters.
+                        strNimike = Replace(Trim(StrArray(1)), "'", Chr(34))
+                        strYksikköhinta = Trim(StrArray(2))
+                        strYksikkö = Trim(StrArray(3))
+                        strToimittaja = Trim(StrArray(4))
+                        strMäärä = Trim(StrArray(5))
+                        strNetto = Trim(StrArray(6))
+                        strKuvapolku = Trim(StrArray(8))
 
-                            cmd.ExecuteNonQuery()
+                        ' Rows with an empty name are skipped without any message, but they are still
+                        ' counted.
+                        If strNimike <> "" Then
+                            Try
 
-                        Catch ex As Exception
+                                strsql = "INSERT INTO tblVaraosaVarasto (Koodi, Varaosanimike, " _
+                                    & "Yksikköhinta, Yksikkö, Toimittaja, Määrä, Netto, KuvaPolku) " _
+                                    & "VALUES (@Koodi, " _
+                                    & "@Varaosanimike, " _
+                                    & "@Yksikkohinta, " _
+                                    & "@Yksikko, " _
+                                    & "@Toimittaja, " _
+                                    & "@Maara, " _
+                                    & "@Netto, " _
+                                    & "@KuvaPolku) "
 
-                            ' A failed insert shows a message for that row and the loop continues
-                            ' with the next line, so earlier rows stay in the table.
-                            MessageBox.Show(ex.Message, "Virhe_LueCSV")
 
-                        End Try
+                                cmd.CommandText = strsql
 
+                                ' The same command object is reused for every row, so the previous
+                                ' row's parameters must be removed before adding new ones.
+                                cmd.Parameters.Clear()
+                                cmd.Parameters.AddWithValue("@Koodi", strKoodi)
+                                cmd.Parameters.AddWithValue("@Varaosanimike", strNimike)
+                                cmd.Parameters.AddWithValue("@Yksikkohinta", strYksikköhinta)
+                                cmd.Parameters.AddWithValue("@Yksikko", strYksikkö)
+                                cmd.Parameters.AddWithValue("@Toimittaja", strToimittaja)
+                                cmd.Parameters.AddWithValue("@Maara", strMäärä)
+                                cmd.Parameters.AddWithValue("@Netto", strNetto)
+                                cmd.Parameters.AddWithValue("@KuvaPolku", strKuvapolku)
+
+                                cmd.ExecuteNonQuery()
+
+                            Catch ex As Exception
+
+                                ' A failed insert shows a message for that row and the loop continues
+                                ' with the next line, so earlier rows stay in the table.
+                                MessageBox.Show(ex.Message, "Virhe_LueCSV")
+
+                            End Try
+
+
+                        End If
 
                     End If
 
-                End If
+                Loop
 
-            Loop
+                'Loops through a file until the end of the file is reached. 
 
-            'Loops through a file until the end of the file is reached. 
-
-            LueCSV = laskuri
+                LueCSV = laskuri
 
             Finally
-            objReader.Close()
-            cmd.Dispose()
+                objReader.Close()
+                cmd.Dispose()
 
-            If Connect.State = ConnectionState.Open Then Connect.Close()
-            Connect.Dispose()
+                If Connect.State = ConnectionState.Open Then Connect.Close()
+                Connect.Dispose()
             End Try
 
         Else
@@ -269,45 +269,45 @@ Partial Public Class FrmMDIpää
 
         Using myService As New System.ServiceProcess.ServiceController(myServiceName)
 
-        ' A service that is already stopped is left alone. Errors are passed on to the caller, so
-        ' the caller can tell whether the stop succeeded.
-        If myService.Status <> ServiceProcess.ServiceControllerStatus.Stopped Then
+            ' A service that is already stopped is left alone. Errors are passed on to the caller, so
+            ' the caller can tell whether the stop succeeded.
+            If myService.Status <> ServiceProcess.ServiceControllerStatus.Stopped Then
 
-            Try
-                myService.Refresh()
-                Dim tmpS As String = myService.Status.ToString
-                myService.Stop()
+                Try
+                    myService.Refresh()
+                    Dim tmpS As String = myService.Status.ToString
+                    myService.Stop()
 
-                ' Waits with no timeout on the UI thread until the service reports Stopped.
-                myService.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped)
+                    ' Waits with no timeout on the UI thread until the service reports Stopped.
+                    myService.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped)
 
-            Catch ex As Exception
-                Throw
-            End Try
+                Catch ex As Exception
+                    Throw
+                End Try
 
-        End If
+            End If
         End Using
 
     End Sub
 
     Public Sub StartService(ByVal myServiceName As String)
-        Using NetFX4Service As New System.ServiceProcess.ServiceController(myServiceName)
+            Using NetFX4Service As New System.ServiceProcess.ServiceController(myServiceName)
 
 
-        Try
-            NetFX4Service.Refresh()
-            Dim sNetFX4Service As String = NetFX4Service.Status.ToString
+            Try
+                NetFX4Service.Refresh()
+                Dim sNetFX4Service As String = NetFX4Service.Status.ToString
 
-            ' Starting a service that is already running throws, and that exception is swallowed
-            ' here.
-            NetFX4Service.Start()
+                ' Starting a service that is already running throws, and that exception is swallowed
+                ' here.
+                NetFX4Service.Start()
 
-            ' Blocks with no timeout until the service reports Running.
-            NetFX4Service.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running)
+                ' Blocks with no timeout until the service reports Running.
+                NetFX4Service.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running)
 
-        Catch ex As Exception
+            Catch ex As Exception
 
-        End Try
+            End Try
         End Using
 
     End Sub

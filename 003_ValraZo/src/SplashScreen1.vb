@@ -50,34 +50,34 @@ Public NotInheritable Class SplashScreen1
         'SQL-palvelimen käynnistäminen
         Using sc As New ServiceController("SQL Server (KORJAAMOSQL)")
 
-        Dim psi As New System.Diagnostics.ProcessStartInfo
-        Dim psi2 As New System.Diagnostics.ProcessStartInfo
+            Dim psi As New System.Diagnostics.ProcessStartInfo
+            Dim psi2 As New System.Diagnostics.ProcessStartInfo
 
-        psi.Verb = "runas"
-        psi.FileName = "cmd.exe"
-        psi.Arguments = "/c net stop MSSQL$KORJAAMOSQL"
-        psi2.Verb = "runas"
-        psi2.FileName = "cmd.exe"
-        psi2.Arguments = "/c net start MSSQL$KORJAAMOSQL"
+            psi.Verb = "runas"
+            psi.FileName = "cmd.exe"
+            psi.Arguments = "/c net stop MSSQL$KORJAAMOSQL"
+            psi2.Verb = "runas"
+            psi2.FileName = "cmd.exe"
+            psi2.Arguments = "/c net start MSSQL$KORJAAMOSQL"
 
-        If sc.Status = ServiceControllerStatus.Stopped Then
-            'Start the service if the current status is stopped.
-            Try
-                If sc.Status = ServiceControllerStatus.Paused Then
-                    'Continue a service after it is paused.
-                    sc.Continue()
-                Else
-                    Using p As System.Diagnostics.Process = System.Diagnostics.Process.Start(psi)
-                    End Using
-                    Using p2 As System.Diagnostics.Process = System.Diagnostics.Process.Start(psi2)
-                    End Using
-                    'Start a service immediately. 
-                    sc.Start()
-                End If
-            Catch ex As Exception
+            If sc.Status = ServiceControllerStatus.Stopped Then
+                'Start the service if the current status is stopped.
+                Try
+                    If sc.Status = ServiceControllerStatus.Paused Then
+                        'Continue a service after it is paused.
+                        sc.Continue()
+                    Else
+                        Using p As System.Diagnostics.Process = System.Diagnostics.Process.Start(psi)
+                        End Using
+                        Using p2 As System.Diagnostics.Process = System.Diagnostics.Process.Start(psi2)
+                        End Using
+                        'Start a service immediately. 
+                        sc.Start()
+                    End If
+                Catch ex As Exception
 
-            End Try
-        End If
+                End Try
+            End If
         End Using
 
     End Sub
