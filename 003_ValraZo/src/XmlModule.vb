@@ -24,8 +24,8 @@ Module XmlModule
 
         ' XmlWriter.Create replaces any existing file with the same invoice number. The folder has
         ' to exist beforehand because Create does not make folders.
-        Using writer As XmlWriter = XmlWriter.Create(Muuttujat.Datapolku & "\FinvoiceLaskut" & "\" & Lasku.Laskunro.ToString & ".xml", Settings)
-            Using cn As SqlConnection = New SqlConnection
+        Using writer As XmlWriter = XmlWriter.Create(Muuttujat.Datapolku & "\FinvoiceLaskut" & "\" & Lasku.Laskunro.ToString & ".xml", Settings),
+              cn As SqlConnection = New SqlConnection
             Dim cm As SqlCommand = New SqlCommand
             Dim rd As SqlDataReader
 
@@ -39,9 +39,9 @@ Module XmlModule
             cm.Connection = cn
             rd = cm.ExecuteReader
             ' Every query in this method, apart from the labour and parts itemisations, must return
-            ' at least one row. If one returns none, the
-            ' method returns at once and the Using block closes the writer, so the file keeps only
-            ' what was written up to that point. Here nothing has been written yet.
+            ' at least one row. If one returns none, the method returns at once and the Using block
+            ' closes the writer and the connection, so the file keeps only what was written up to
+            ' that point. Here nothing has been written yet.
             If Not rd.HasRows Then Return
 
             rd.Read()
@@ -356,7 +356,7 @@ FROM            tblLaskut INNER JOIN
             ' The divisor turns a gross amount into a net amount. For example, at 24 % it is 124,
             ' so 124,00 * 100 / 124 = 100,00. A fractional rate keeps its fraction, as in strAlvPro,
             ' and the net amount is written with two decimals.
-            Dim intJakoluku As Decimal = 100 + Convert.ToDecimal(rd("AlvPro"))
+            Dim decJakoluku As Decimal = 100 + Convert.ToDecimal(rd("AlvPro"))
 
             ' Työt
 
@@ -364,7 +364,7 @@ FROM            tblLaskut INNER JOIN
             writer.WriteElementString("SubArticleName", "Työt yhteensä")
             writer.WriteElementString("SubRowActionCode", "1120091")
             writer.WriteElementString("SubRowVatRatePercent", strAlvPro)
-            Dim strVeroton As String = (Decimal.Round(((Convert.ToDecimal(rd("TyötYhteensä_eur")) * 100) / intJakoluku), 2, MidpointRounding.AwayFromZero)).ToString("0.00")
+            Dim strVeroton As String = (Decimal.Round(((Convert.ToDecimal(rd("TyötYhteensä_eur")) * 100) / decJakoluku), 2, MidpointRounding.AwayFromZero)).ToString("0.00")
             Dim strverollinen As String = Convert.ToString(rd("TyötYhteensä_eur")).TrimEnd
             writer.WriteStartElement("SubRowVatAmount")
             writer.WriteAttributeString("AmountCurrencyIdentifier", "EUR")
@@ -386,7 +386,7 @@ FROM            tblLaskut INNER JOIN
             writer.WriteElementString("SubArticleName", "Varaosat yhteensä")
             writer.WriteElementString("SubRowActionCode", "1120090")
             writer.WriteElementString("SubRowVatRatePercent", strAlvPro)
-            Dim strVeroton1 As String = (Decimal.Round(((Convert.ToDecimal(rd("OsatYhteensä_eur")) * 100) / intJakoluku), 2, MidpointRounding.AwayFromZero)).ToString("0.00")
+            Dim strVeroton1 As String = (Decimal.Round(((Convert.ToDecimal(rd("OsatYhteensä_eur")) * 100) / decJakoluku), 2, MidpointRounding.AwayFromZero)).ToString("0.00")
             Dim strverollinen1 As String = Convert.ToString(rd("OsatYhteensä_eur")).TrimEnd
             writer.WriteStartElement("SubRowVatAmount")
             writer.WriteAttributeString("AmountCurrencyIdentifier", "EUR")
@@ -569,7 +569,6 @@ FROM            tblLaskut INNER JOIN
             writer.WriteEndDocument()
             rd.Close()
             cm.Dispose()
-            End Using
         End Using
     End Sub
 
