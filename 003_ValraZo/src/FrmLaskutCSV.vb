@@ -35,8 +35,9 @@ Public Class FrmLaskutCSV
             ' Each cursor pass returns its own result set: one header row marked 'M', then the
             ' invoice's work lines, then its part lines. All three SELECTs must keep the same
             ' column count, and the aliases A to AU come from the first. The header's WHERE on
-            ' Rooli drops invoices lacking either an MA or an OM customer row. TOP(@lkm) has no
-            ' ORDER BY, so which invoices are picked is up to the server.
+            ' Rooli drops invoices lacking either an MA or an OM customer row, and the lines'
+            ' EXISTS drops their lines with them. TOP(@lkm) has no ORDER BY, so which invoices are
+            ' picked is up to the server.
             Dim querystringProC As String = "DECLARE @LaskuRivi int
 
 DECLARE MY_CURSOR CURSOR 

@@ -16,17 +16,14 @@ Public NotInheritable Class SplashScreen1
         Else
             ApplicationTitle.Text = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
         End If
-        ' Reads the version attribute from the second child node of the executable's .manifest
-        ' file. Errors are ignored, so a missing or differently shaped manifest leaves the version
-        ' text as it is.
+        ' From here on every error is ignored, so a missing or differently shaped manifest, a
+        ' failed delete or service start never stops the splash.
         On Error Resume Next
+        ' Reads the version attribute from the second child node of the executable's .manifest
+        ' file; if that fails, the version text stays as it is.
         doc.Load(Application.ExecutablePath & ".manifest")
         Version.Text = doc.ChildNodes.Item(1).ChildNodes.Item(0).Attributes.GetNamedItem("version").Value
         Copyright.Text = "Copyright © 2014-" & Date.Now.Year.ToString & " IT-Apu Norrivex"
-
-        ' From here on every error is ignored, so a failed delete or service start never stops the
-        ' splash.
-        On Error Resume Next
 
         ' The EkaKerta.txt marker makes the database folder delete happen once, because the marker
         ' is removed once the folder is gone.
