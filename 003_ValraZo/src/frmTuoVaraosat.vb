@@ -21,7 +21,7 @@ Public Class frmTuoVaraosat
 
     Private Sub cboToimittaja_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboToimittaja.SelectedIndexChanged
         ' "Valitse" is the placeholder text, not a list item. The button is only enabled here,
-        ' never disabled again.
+        ' never disabled again, and not while an import runs (its Cancel button is off then).
         If cboToimittaja.Text <> "Valitse" AndAlso Cancel_Button.Enabled Then
             btnTuoHinnasto.Enabled = True
         End If
