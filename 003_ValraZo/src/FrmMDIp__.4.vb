@@ -252,8 +252,9 @@ Partial Public Class FrmMDIpää
 
     ''' <summary>
     ''' Saves the part row being edited. An empty txtOsaRivi inserts a new row as number Rivejä + 1,
-    ''' or above the highest number left after a deletion, and any other number updates that row. If there is no invoice yet, an invoice is created
-    ''' first so the row has an invoice to belong to.
+    ''' or above the highest number left after a deletion, and any other number updates that row.
+    ''' If there is no invoice yet, an invoice is created first so the row has an invoice to belong
+    ''' to.
     ''' </summary>
     Sub LaskeOsarivi(ByVal blnMuokkaus As Boolean)
 

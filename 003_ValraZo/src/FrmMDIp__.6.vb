@@ -310,9 +310,7 @@ Partial Public Class FrmMDIpää
         VersioNroWeb = VersioNroWeb.Remove(0, InStr(VersioNroWeb, "."))
         VersioNroWebArr(4) = CInt(VersioNroWeb.Substring(0))
 
-        ' The components are compared in order, so the first one that differs decides whether the
-        ' web version is newer.
-        If VersioNroWebArr(1) > versioNroArr(1) OrElse (VersioNroWebArr(1) = versioNroArr(1) AndAlso (VersioNroWebArr(2) > versioNroArr(2) OrElse (VersioNroWebArr(2) = versioNroArr(2) AndAlso (VersioNroWebArr(3) > versioNroArr(3) OrElse (VersioNroWebArr(3) = versioNroArr(3) AndAlso VersioNroWebArr(4) > versioNroArr(4)))))) Then
+        If UudempiVersio(VersioNroWebArr, versioNroArr) Then
             Dim strPath As String = System.IO.Path.GetDirectoryName(Application.ExecutablePath)
             If Not Directory.Exists(Muuttujat.Datapolku & "\WanhatVersiot") Then
                 Directory.CreateDirectory(Muuttujat.Datapolku & "\WanhatVersiot")

@@ -273,17 +273,12 @@ Partial Public Class FrmMDIpää
             ' the caller can tell whether the stop succeeded.
             If myService.Status <> ServiceProcess.ServiceControllerStatus.Stopped Then
 
-                Try
-                    myService.Refresh()
-                    Dim tmpS As String = myService.Status.ToString
-                    myService.Stop()
+                myService.Refresh()
+                Dim tmpS As String = myService.Status.ToString
+                myService.Stop()
 
-                    ' Waits with no timeout on the UI thread until the service reports Stopped.
-                    myService.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped)
-
-                Catch ex As Exception
-                    Throw
-                End Try
+                ' Waits with no timeout on the UI thread until the service reports Stopped.
+                myService.WaitForStatus(ServiceProcess.ServiceControllerStatus.Stopped)
 
             End If
         End Using
@@ -291,7 +286,7 @@ Partial Public Class FrmMDIpää
     End Sub
 
     Public Sub StartService(ByVal myServiceName As String)
-            Using NetFX4Service As New System.ServiceProcess.ServiceController(myServiceName)
+        Using NetFX4Service As New System.ServiceProcess.ServiceController(myServiceName)
 
 
             Try

@@ -298,6 +298,14 @@ Partial Public Class FrmMDIpää
         End If
     End Sub
 
+    ' Whether the web version (parts 1 to 4) is newer: the first part that differs decides.
+    Private Shared Function UudempiVersio(ByVal web() As Integer, ByVal oma() As Integer) As Boolean
+        For i = 1 To 4
+            If web(i) <> oma(i) Then Return web(i) > oma(i)
+        Next
+        Return False
+    End Function
+
     Private Sub AsennaBetaversioToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AsennaBetaversioToolStripMenuItem.Click
         Dim KorjaamoTestiSivu As String = "https://www.updates.example/BetaVersiot/ValraZo20/default.htm"
         Dim VersioNroLinkki As String = "https://www.updates.example/BetaVersiot/ValraZo20/Versio.txt"
@@ -331,7 +339,7 @@ Partial Public Class FrmMDIpää
         WebVersioNro(3) = CInt(strWebVersioNro.Substring(0, InStr(strWebVersioNro, ".") - 1))
         strWebVersioNro = strWebVersioNro.Remove(0, InStr(strWebVersioNro, "."))
         WebVersioNro(4) = CInt(strWebVersioNro.Substring(0))
-        If WebVersioNro(1) > OmaVersioNro(1) OrElse (WebVersioNro(1) = OmaVersioNro(1) AndAlso (WebVersioNro(2) > OmaVersioNro(2) OrElse (WebVersioNro(2) = OmaVersioNro(2) AndAlso (WebVersioNro(3) > OmaVersioNro(3) OrElse (WebVersioNro(3) = OmaVersioNro(3) AndAlso WebVersioNro(4) > OmaVersioNro(4)))))) Then
+        If UudempiVersio(WebVersioNro, OmaVersioNro) Then
             Dim appPath As String = System.IO.Path.GetDirectoryName(Application.ExecutablePath)
             If System.IO.Directory.Exists(Muuttujat.Datapolku & "\WanhatVersiot") = False Then
                 System.IO.Directory.CreateDirectory(Muuttujat.Datapolku & "\WanhatVersiot")
