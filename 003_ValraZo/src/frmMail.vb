@@ -23,10 +23,13 @@ Public Class frmMail
             Exit Sub
         End If
 
+        Dim mMailMessage As MailMessage = Nothing
+        Dim mSmtpClient As SmtpClient = Nothing
+        Dim Liite As System.Net.Mail.Attachment = Nothing
         Try
 
-            Dim mMailMessage As New MailMessage()
-            Dim mSmtpClient As New SmtpClient(Perus.SMTP, CInt(Perus.Portti))
+            mMailMessage = New MailMessage()
+            mSmtpClient = New SmtpClient(Perus.SMTP, CInt(Perus.Portti))
 
             Cursor.Current = Cursors.WaitCursor
 
@@ -36,7 +39,7 @@ Public Class frmMail
             mMailMessage.Subject = txtHeader.Text
             mMailMessage.Body = txtBody.Text
 
-            Dim Liite As New System.Net.Mail.Attachment(txtLiite.Text) 'Liitteen nimi ja polku
+            Liite = New System.Net.Mail.Attachment(txtLiite.Text) 'Liitteen nimi ja polku
             mMailMessage.Attachments.Add(Liite)
 
             mSmtpClient.Port = CInt(Perus.Portti)
@@ -63,6 +66,12 @@ Public Class frmMail
 
             MessageBox.Show(ex.Message, "OK_Button_Click")
 
+        Finally
+            ' Releases the lock on the PDF when the send fails too, so the next invoice can delete
+            ' and rewrite it.
+            If Liite IsNot Nothing Then Liite.Dispose()
+            If mMailMessage IsNot Nothing Then mMailMessage.Dispose()
+            If mSmtpClient IsNot Nothing Then mSmtpClient.Dispose()
         End Try
 
     End Sub
@@ -124,9 +133,8 @@ Public Class frmMail
             Dim streams As String() = Nothing
             Dim warnings As Warning() = Nothing
 
-            ' The render result goes to a fixed file, which is deleted first. If rendering fails,
-            ' the error is swallowed, and the missing file only shows up when the attachment is
-            ' added on send.
+            ' The render result goes to a fixed file, which is deleted first. If rendering or
+            ' writing fails, the error is shown.
             Dim tmpPdfFile As String = Muuttujat.Datapolku & "\Lasku_liite.pdf"
 
             If System.IO.File.Exists(tmpPdfFile) Then System.IO.File.Delete(tmpPdfFile)
@@ -143,7 +151,9 @@ Public Class frmMail
             FS.Flush()
             FS.Close()
 
-        Catch ex As Exception  'Ei varoituksia. Tiedosto pitäisi avautua ja tulosta, jos tiedot ruudussa. 
+        Catch ex As Exception
+
+            MessageBox.Show(ex.Message, "frmMail_Load")
 
         End Try
 

@@ -121,6 +121,15 @@ Public Class ViestitTests
         Dim ikkuna = Ohjelma.Pääikkuna()
         Dim lähettäjä = Ohjelma.Postiasetukset()
         Dim rivi = Ohjelma.ViestiLasku(1001, Date.Today)
+        ' A send that fails (nothing listens on the port) shows the error and leaves the PDF closed, so
+        ' that the next mail can rewrite it.
+        Dim portti = Perus.Portti
+        Perus.Portti = "1"
+        ikkuna.TabControl1.SelectedTab = ikkuna.tabLaskutus
+        Ohjelma.Dialogissa(Of frmMail)(AddressOf ikkuna.btnMailPdf.PerformClick, Sub(f) f.OK_Button.PerformClick(), Function(f) f.txtLiite.Text <> "")
+        Perus.Portti = portti
+        Assert.Contains(Ohjelma.Viestit, Function(v) v.StartsWith("OK_Button_Click: "))
+        Assert.DoesNotContain(AvoimetTiedostot(), Function(t) t.EndsWith("/Lasku_liite.pdf"))
         Dim pdf = Postita(ikkuna, lähettäjä, "maija@example.fi")
         Assert.StartsWith("%PDF", pdf)
         Assert.Contains("Jarrujen huolto", pdf)
@@ -139,6 +148,16 @@ Public Class ViestitTests
         Assert.Contains(toinenKoodi.Substring(0, 39), pdf)
         Assert.DoesNotContain(koodi.Substring(0, 39), pdf)
     End Sub
+
+    <Runtime.InteropServices.DllImport("libc")>
+    Private Shared Function readlink(polku As String, puskuri As Byte(), koko As IntPtr) As IntPtr
+    End Function
+
+    ''' <summary>The files that this process holds open: the targets of the links in /proc/self/fd.</summary>
+    Private Shared Function AvoimetTiedostot() As List(Of String)
+        Dim puskuri(4095) As Byte
+        Return Directory.GetFiles("/proc/self/fd").Select(Function(fd) Text.Encoding.UTF8.GetString(puskuri, 0, Math.Max(0, CInt(readlink(fd, puskuri, New IntPtr(puskuri.Length)))))).ToList()
+    End Function
 
     ' Mails the invoice in the main window to vastaanottaja and returns the PDF that it got.
     Private Shared Function Postita(ikkuna As FrmMDIpää, lähettäjä As String, vastaanottaja As String) As String
