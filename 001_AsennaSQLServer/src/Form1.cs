@@ -15,6 +15,8 @@ namespace AsennaSQLServer
 
         private string strKohde;
         private string strSQLasennus;
+        // The installing user, and not every local user, becomes the instance's administrator.
+        private string strSysAdmin = Environment.UserDomainName + "\\" + Environment.UserName;
 
         private WebClient Netticlient = new WebClient();
 
@@ -23,7 +25,7 @@ namespace AsennaSQLServer
             Shown += Form1_Shown;
             Closing += Form1_Closing;
             strKohde = Environment.GetFolderPath(Environment.SpecialFolder.Personal) + "\\SQLEXPR_x86_ENU.exe";
-            strSQLasennus = "/QS /ACTION=Install /FEATURES=SQLENGINE /INSTANCENAME=KORJAAMOSQL /INSTANCEID=KORJAAMOSQL /INDICATEPROGRESS=\"False\" /SQLSVCACCOUNT=\"NT AUTHORITY\\NETWORK SERVICE\" /SQLSYSADMINACCOUNTS=\"" + Environment.UserDomainName + "\\" + Environment.UserName + "\"";
+            strSQLasennus = "/QS /ACTION=Install /FEATURES=SQLENGINE /INSTANCENAME=KORJAAMOSQL /INSTANCEID=KORJAAMOSQL /INDICATEPROGRESS=\"False\" /SQLSVCACCOUNT=\"NT AUTHORITY\\NETWORK SERVICE\" /SQLSYSADMINACCOUNTS=\"" + strSysAdmin + "\"";
 
             InitializeComponent();
         }
@@ -34,12 +36,11 @@ namespace AsennaSQLServer
             string strKohta = "https://download.microsoft.com/download/8/D/D/8DD7BDBA-CEF7-4D8E-8C16-D9F69527F909/ENU/x86/SQLEXPR32_x86_ENU.exe";
             string strKohts = "https://download.microsoft.com/download/8/D/D/8DD7BDBA-CEF7-4D8E-8C16-D9F69527F909/ENU/x86/SQLEXPR_x86_ENU.exe";
             string strKohtt = "https://download.microsoft.com/download/8/D/D/8DD7BDBA-CEF7-4D8E-8C16-D9F69527F909/ENU/x64/SQLEXPR_x64_ENU.exe";
-            // The installing user, and not every local user, becomes the instance's administrator.
             if (System.Globalization.CultureInfo.CurrentUICulture.ThreeLetterWindowsLanguageName == "FIN") {
-                strSQLasennus = "/QS /ACTION=Install /AGTSVCACCOUNT=\"NT-hallinta\\Verkkopalvelu\" /ENU=true /FEATURES=SQLENGINE /IACCEPTSQLSERVERLICENSETERMS=true /INDICATEPROGRESS=\"False\" /INSTANCEID=KORJAAMOSQL /INSTANCENAME=KORJAAMOSQL /ISSVCACCOUNT=\"NT Service\\MSSQL$KORJAAMOSQL\" /SQLCOLLATION=Finnish_Swedish_CI_AS /SQLSVCACCOUNT=\"NT Service\\MSSQL$KORJAAMOSQL\" /SQLSYSADMINACCOUNTS=\"" + Environment.UserDomainName + "\\" + Environment.UserName + "\" /X86=\"False\"";
+                strSQLasennus = "/QS /ACTION=Install /AGTSVCACCOUNT=\"NT-hallinta\\Verkkopalvelu\" /ENU=true /FEATURES=SQLENGINE /IACCEPTSQLSERVERLICENSETERMS=true /INDICATEPROGRESS=\"False\" /INSTANCEID=KORJAAMOSQL /INSTANCENAME=KORJAAMOSQL /ISSVCACCOUNT=\"NT Service\\MSSQL$KORJAAMOSQL\" /SQLCOLLATION=Finnish_Swedish_CI_AS /SQLSVCACCOUNT=\"NT Service\\MSSQL$KORJAAMOSQL\" /SQLSYSADMINACCOUNTS=\"" + strSysAdmin + "\" /X86=\"False\"";
             }
             else {
-                strSQLasennus = "/QS /ACTION=Install /AGTSVCACCOUNT=\"NT AUTHORITY\\NETWORK SERVICE\" /ENU=true /FEATURES=SQLENGINE /IACCEPTSQLSERVERLICENSETERMS=true /INDICATEPROGRESS=\"False\" /INSTANCEID=KORJAAMOSQL /INSTANCENAME=KORJAAMOSQL /ISSVCACCOUNT=\"NT Service\\MSSQL$KORJAAMOSQL\" /SQLSVCACCOUNT=\"NT Service\\MSSQL$KORJAAMOSQL\" /SQLSYSADMINACCOUNTS=\"" + Environment.UserDomainName + "\\" + Environment.UserName + "\" /X86=\"False\"";
+                strSQLasennus = "/QS /ACTION=Install /AGTSVCACCOUNT=\"NT AUTHORITY\\NETWORK SERVICE\" /ENU=true /FEATURES=SQLENGINE /IACCEPTSQLSERVERLICENSETERMS=true /INDICATEPROGRESS=\"False\" /INSTANCEID=KORJAAMOSQL /INSTANCENAME=KORJAAMOSQL /ISSVCACCOUNT=\"NT Service\\MSSQL$KORJAAMOSQL\" /SQLSVCACCOUNT=\"NT Service\\MSSQL$KORJAAMOSQL\" /SQLSYSADMINACCOUNTS=\"" + strSysAdmin + "\" /X86=\"False\"";
             }
             if (Environment.Is64BitOperatingSystem) {
                 strKohta = strKohtt;

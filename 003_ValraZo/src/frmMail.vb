@@ -59,17 +59,14 @@ Public Class frmMail
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
             Me.Close()
 
-            ' Releases the lock on the PDF so the next invoice can delete and rewrite it.
-            Liite.Dispose() 'Poistaa liitteeseen syntyvät lukitukset
-
         Catch ex As Exception
 
             MessageBox.Show(ex.Message, "OK_Button_Click")
 
         Finally
-            ' Releases the lock on the PDF when the send fails too, so the next invoice can delete
-            ' and rewrite it.
-            If Liite IsNot Nothing Then Liite.Dispose()
+            ' Releases the lock on the PDF, whether or not the send succeeded, so the next invoice
+            ' can delete and rewrite it.
+            If Liite IsNot Nothing Then Liite.Dispose() 'Poistaa liitteeseen syntyvät lukitukset
             If mMailMessage IsNot Nothing Then mMailMessage.Dispose()
             If mSmtpClient IsNot Nothing Then mSmtpClient.Dispose()
         End Try
